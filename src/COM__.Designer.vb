@@ -74,7 +74,6 @@ Partial Class COM設定
         Me.SerialPort1.DtrEnable = True
         Me.SerialPort1.Handshake = System.IO.Ports.Handshake.RequestToSendXOnXOff
         Me.SerialPort1.Parity = System.IO.Ports.Parity.Odd
-        Me.SerialPort1.ParityReplace = CType(255, Byte)
         Me.SerialPort1.RtsEnable = True
         Me.SerialPort1.WriteTimeout = 300
         '

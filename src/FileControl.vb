@@ -9,6 +9,10 @@ Imports VB = Microsoft.VisualBasic
 ''' </summary>
 Module FileControl
     Private Const SaveData_Propaty As Integer = 1
+    '保存結果 (Data_Save_Function)
+    Public Const Cancel As Integer = 0
+    Public Const Success As Integer = 1
+    Public Const Failed As Integer = 2
     ''' <summary>
     ''' Save writes SaveData_DataValue + 1 fields per line (PRMNumber 0 To 8), and each field ends
     ''' with a comma. The reader counts SaveData_DataValue + crlf_len = 10 items per line. Files

@@ -259,15 +259,15 @@ Partial Public Class Main_Form
     End Function
 
     ''' <summary>
-    ''' Blocks until DifferentTypeStetas leaves NO_CHANGE and returns that status.
+    ''' Blocks until DifferentTypeStetas leaves Non and returns that status.
     ''' </summary>
     Public Function SelectDifferentTypeKind(ByVal bool_data As Boolean)
 
-        While データ.DifferentTypeStetas = デフェクト.DIFFERENT_TYPE_STEP.NO_CHANGE
+        While データ.DifferentTypeStetas = DifferentTypeData.Non
             My.Application.DoEvents()
         End While
         Select Case データ.DifferentTypeStetas
-            Case デフェクト.DIFFERENT_TYPE_STEP.SELECT_CONTROLLER_TYPE1
+            Case DifferentTypeData.Change
                 ' PulseType is the inverse of bool_data: False selects pulse.
                 If bool_data = False Then
                     データ.PulseType = True
@@ -275,16 +275,16 @@ Partial Public Class Main_Form
                     データ.PulseType = False
                 End If
 
-                ' The three refreshes run only for SELECT_CONTROLLER_TYPE1, after PulseType has
+                ' The three refreshes run only for Change, after PulseType has
                 ' been set.
                 PulsePointChange()
                 ControllerTypeVisibleSelect()
 
                 DisplaySizeChange()
-            ' SELECT_CONTROLLER_TYPE2 changes nothing and is returned as is.
-            Case デフェクト.DIFFERENT_TYPE_STEP.SELECT_CONTROLLER_TYPE2
+            ' Start changes nothing and is returned as is.
+            Case DifferentTypeData.Start
 
-            Case デフェクト.DIFFERENT_TYPE_STEP.COMPLETE
+            Case DifferentTypeData.Stay
                 データ.PointPulseCheck = True
         End Select
 

@@ -258,6 +258,79 @@ Partial Public Class Main_Form
     End Sub
 
     ''' <summary>
+    ''' Counterpart of last_syori at the start of each command: disables the command menus,
+    ''' buttons and grids and stops Timer2 so that monitor polls do not interleave with the
+    ''' command. File commands, COM change, model change and version stay usable offline.
+    ''' </summary>
+    Public Sub First_syori()
+        送信ポイントToolStripMenuItem.Enabled = False
+        送信パラメータToolStripMenuItem.Enabled = False
+        送信ゾーンToolStripMenuItem.Enabled = False
+        受信ポイントToolStripMenuItem.Enabled = False
+        受信パラメータToolStripMenuItem.Enabled = False
+        受信ゾーンToolStripMenuItem.Enabled = False
+        初期化ポイントToolStripMenuItem.Enabled = False
+        初期化パラメータToolStripMenuItem.Enabled = False
+        初期化パラメータToolStripMenuItem1.Enabled = False
+        初期化ゾーンToolStripMenuItem.Enabled = False
+        初期化原点ToolStripMenuItem.Enabled = False
+        初期化エラー履歴ToolStripMenuItem.Enabled = False
+        照合ToolStripMenuItem.Enabled = False
+        NSスライダ機種切替ToolStripMenuItem.Enabled = False
+        フリーコマンド送受信ToolStripMenuItem.Enabled = False
+        エラー履歴表示ToolStripMenuItem.Enabled = False
+        サイズ検出機能ToolStripMenuItem.Enabled = False
+        ティーチング設定ToolStripMenuItem.Enabled = False
+        連続運転ToolStripMenuItem.Enabled = False
+        原点復帰ToolStripMenuItem.Enabled = False
+        スタートToolStripMenuItem.Enabled = False
+        サーボToolStripMenuItem.Enabled = False
+        サーボOFFToolStripMenuItem.Enabled = False
+        動作切替ToolStripMenuItem.Enabled = False
+        カウンタクリアToolStripMenuItem.Enabled = False
+        ブレーキToolStripMenuItem.Enabled = False
+        W_PNT.Enabled = False
+        W_PRM.Enabled = False
+        W_ZON.Enabled = False
+        PNT.Enabled = False
+        PRM.Enabled = False
+        ZON.Enabled = False
+        I_PNT.Enabled = False
+        I_PRM.Enabled = False
+        I_ZON.Enabled = False
+        I_ERR.Enabled = False
+        I_ORG.Enabled = False
+        R_ERR.Enabled = False
+        VERIFICATION.Enabled = False
+        NS_CHANGE.Enabled = False
+        ORG.Enabled = False
+        MOVP.Enabled = False
+        SERVO.Enabled = False
+        BRK.Enabled = False
+        ZONE_ORG.Enabled = False
+        ZONE_SERVO.Enabled = False
+        ZONE_BRK.Enabled = False
+        ZONE_MOVE_CHANGE.Enabled = False
+        ZONE_COUNTER_CLEAR.Enabled = False
+        ZONE_ALARM_CLEAR.Enabled = False
+        SetSize_Button.Enabled = False
+        SetKasou_Button.Enabled = False
+        R_ERR_Button.Enabled = False
+        COMMAND_Button.Enabled = False
+        SizeDetectForm.ReturnButton.Enabled = False
+        SizeDetectForm.SIZE_YuukouMukouButton.Enabled = False
+        SizeDetectForm.SIZE_Mukou.Enabled = False
+        SizeDetectForm.SIZE_Yuukou.Enabled = False
+        SizeDetectForm.SIZE_Saidai.Enabled = False
+        SizeDetectForm.SIZE_Saisyou.Enabled = False
+        SizeDetectForm.SIZE_Set.Enabled = False
+        GRID_ALL_ENABLE(False)
+        TeachingForm.Teach_Input.Enabled = False
+        TeachingForm.Direct_Input.Enabled = False
+        Timer2.Enabled = False
+    End Sub
+
+    ''' <summary>
     ''' Re-enables every menu item, toolbar button, button and grid after an operation, including
     ''' items the current type hides. Enabling a hidden item does not show it. It then shows the one
     ''' grid that matches the code range, PulseType and the checked radio button.

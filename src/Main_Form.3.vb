@@ -244,7 +244,7 @@ Partial Public Class Main_Form
                         If データ.Verification_DispPrm(i) <> "**" Then
                             j = データ.Verification_DispPrm(i).IndexOf(vbCrLf)
                             If j <> -1 Then
-                                データ.Verification_DispPrm(i) = Left(データ.Verification_DispPrm(i), j)
+                                データ.Verification_DispPrm(i) = Microsoft.VisualBasic.Left(データ.Verification_DispPrm(i), j)
                             End If
                             If データ.Verification_DispPrm(i) <> データ.Verification_ReadPrm(i) Then
                                 If PRM_NG = False Then

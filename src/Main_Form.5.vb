@@ -783,7 +783,7 @@ Main_Form_Timer1_Tick_kazu_next:
                                             データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) _
                                                                                                                                     & Format(Single.Parse(DataGrid_HandZON.Item(2, Main_Form_Timer1_Tick_kazu_Z).Value), "0.00") & ","
                                         End If
-                                        データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = Left(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z), Len(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z)) - 1)
+                                        データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = Microsoft.VisualBasic.Left(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z), Len(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z)) - 1)
                                     End If
                                 Next
 
@@ -826,7 +826,7 @@ Main_Form_Timer1_Tick_kazu_next:
                                         If DataGrid_HandPNT.Item(4, Main_Form_Timer1_Tick_kazu_P).Value <> "" Then
                                             データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) & DataGrid_HandPNT.Item(4, Main_Form_Timer1_Tick_kazu_P).Value & ","
                                         End If
-                                        データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = Left(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P), Len(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P)) - 1)
+                                        データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = Microsoft.VisualBasic.Left(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P), Len(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P)) - 1)
                                     End If
 
                                 Next
@@ -875,7 +875,7 @@ Main_Form_Timer1_Tick_kazu_next:
                                             データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) _
                                                                                                                                     & Format(Single.Parse(DataGrid_RotaryZON.Item(2, Main_Form_Timer1_Tick_kazu_Z).Value), "0.00") & ","
                                         End If
-                                        データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = Left(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z), Len(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z)) - 1)
+                                        データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z) = Microsoft.VisualBasic.Left(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z), Len(データ.Verification_DispZon(Main_Form_Timer1_Tick_kazu_Z)) - 1)
                                     End If
                                 Next
 
@@ -906,7 +906,7 @@ Main_Form_Timer1_Tick_kazu_next:
                                         If DataGrid_RotaryPNT.Item(3, Main_Form_Timer1_Tick_kazu_P).Value <> "" Then
                                             データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) & DataGrid_RotaryPNT.Item(3, Main_Form_Timer1_Tick_kazu_P).Value & ","
                                         End If
-                                        データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = Left(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P), Len(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P)) - 1)
+                                        データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P) = Microsoft.VisualBasic.Left(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P), Len(データ.Verification_DispPnt(Main_Form_Timer1_Tick_kazu_P)) - 1)
                                     End If
                                 Next
 

@@ -9,6 +9,8 @@ Partial Public Class Main_Form
 
     Dim kaihei_stop As Boolean          '回転方向の入力中指令   
     Dim STOP_STANDBY As Boolean
+    Dim ORG_data As Integer                 '原点確立 (@?ORG)
+    Dim PRM35_data As Integer               '仮想原点 (@?PRM 35)
 
 
     Dim NotTransmit As Boolean              '送具申不可発生フラグ
@@ -622,6 +624,62 @@ Err_line:
 
     End Sub
 
+
+    ''' <summary>
+    ''' Sends command through COM設定.SerialPort1, with CR LF added when flag is True. NotTransmit is
+    ''' True when the port is closed or the write fails.
+    ''' </summary>
+    Private Sub command_sousin(ByVal command As String, ByVal flag As Boolean)
+        Dim muCnt01 As Integer              'ワーク
+        NotTransmit = False
+        If flag = True Then command = command & vbCrLf
+        For muCnt01 = 0 To Len(command) - 1
+            データ.SendData(muCnt01) = Asc(Mid(command, muCnt01 + 1, 1))
+        Next muCnt01
+        Try
+            COM設定.SerialPort1.Write(データ.SendData, 0, Len(command))
+        Catch ex As Exception
+            NotTransmit = True
+        End Try
+        Array.Clear(データ.SendData, 0, データ.SendData.Length)    '送信データクリア
+        My.Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Waits up to Matikaisuu counts of 10 ms for a reply, then reads it until the line stays
+    ''' quiet into データ.RendData from index 0, always followed by a 0 byte. outou is True only if
+    ''' bytes came; a required reply (jusinumu) that does not come sets tuusin_error.
+    ''' </summary>
+    Private Sub command_jusin(ByVal Matikaisuu As Integer, ByVal jusinumu As Boolean)
+        Dim rendNumber As Integer = 0       '受信数
+        Dim Quiet As Integer = 0            '無受信回数
+        Dim RType As Integer
+        outou = False
+        Array.Clear(データ.RendData, 0, データ.RendData.Length)    '受信データクリア
+        Try
+            While (rendNumber = 0 And Matikaisuu > 0) Or (rendNumber > 0 And Quiet < 3)
+                My.Application.DoEvents()
+                If rendNumber = 0 And STOP_STANDBY = True Then
+                    STOP_SOUSIN()
+                    Matikaisuu = Math.Min(Matikaisuu, TransmitTimer_Short)
+                End If
+                If COM設定.SerialPort1.BytesToRead > 0 Then
+                    While COM設定.SerialPort1.BytesToRead > 0
+                        RType = COM設定.SerialPort1.ReadByte()
+                        If rendNumber < データ.RendDataNumber Then データ.RendData(rendNumber) = RType : rendNumber = rendNumber + 1
+                    End While
+                    Quiet = 0
+                Else
+                    Threading.Thread.Sleep(10)
+                    Matikaisuu = Matikaisuu - 1
+                    Quiet = Quiet + 1
+                End If
+            End While
+        Catch ex As Exception
+        End Try
+        outou = (rendNumber > 0)
+        If outou = False And jusinumu = True Then Message.tuusin_error = True
+    End Sub
 
     Private Sub STOP_SOUSIN()
         STOP_STANDBY = False

@@ -920,4 +920,13 @@ Module メッセージ
 
     End Sub
 
+    Public ERR_MSG As String
+
+    ''' <summary>
+    ''' Shows ERR_MSG as an error, the way the grid range checks show theirs.
+    ''' </summary>
+    Public Sub Message_Form()
+        MsgBox(ERR_MSG, MsgBoxStyle.Critical, "error")
+    End Sub
+
 End Module

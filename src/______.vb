@@ -14,7 +14,7 @@ Module グリッド変更
     ''' column 1 keeps what it held while the other columns are refreshed. Rotary pulse calls and
     ''' all point calls also store the model's numeric limits for input checks.
     ''' </summary>
-    Public Sub Parameter_Grid_Moji_Input(ByVal Robo_No As Integer, ByVal syokika As Boolean)
+    Public Function Parameter_Grid_Moji_Input(ByVal Robo_No As Integer, ByVal syokika As Boolean) As Boolean
         'パルス通信用のパラメータの文字の入力
         Dim ParameterDefaultData_1(5, 50) As String
         ' Any runtime error here jumps to EEE, which leaves with no message and no rethrow. Cells
@@ -1147,12 +1147,12 @@ Module グリッド変更
         End If
 
         ' Keeps the normal path from running into the error label.
-        Exit Sub
+        Exit Function
 
 ' Reached only through On Error; it ends the routine with the grids as they stood at the failing
-' statement.
+' statement and returns True.
 EEE:
-
-    End Sub
+        Parameter_Grid_Moji_Input = True
+    End Function
 
 End Module
