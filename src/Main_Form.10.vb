@@ -84,14 +84,15 @@ Partial Public Class Main_Form
                         DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Value = ""
                         Exit Sub
                 End Select
-            ' Bounds are whole numbers from 1 to Buf_LmtValueTRQ_L. For example, menu 54 allows 1
-            ' to 70 with "A", "I" or "U", and 1 to 35 with "O" or "C".
+            ' Bounds are whole numbers from 1 to Buf_LmtValueTRQ_L. The table is keyed 30 below the
+            ' model code: hand 84 (54 here) allows 1 to 70 with "A", "I" or "U", and 1 to 35 with
+            ' "O" or "C"; NS slider 30 to 33 is 0 to 3 here.
             Case DataGrid_HandPNT.Columns.Item("POS").Index
                 Select Case DataGrid_HandPNT.Item("PRM_Q1", e.RowIndex).Value
                     Case "A", "I", "U"
                         ' A menu not listed here leaves both bounds at their initial value of
                         ' zero.
-                        Select Case INIT_PRM_Menu
+                        Select Case INIT_PRM_Menu - 30
 
                             Case 54
                                 Buf_LmtValueTRQ_L = 70
@@ -132,7 +133,7 @@ Partial Public Class Main_Form
                         End Select
 
                     Case "O", "C"
-                        Select Case INIT_PRM_Menu
+                        Select Case INIT_PRM_Menu - 30
 
                             Case 54
                                 Buf_LmtValueTRQ_L = 35

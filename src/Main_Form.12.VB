@@ -3,7 +3,7 @@ Option Explicit On
 Partial Public Class Main_Form
     Inherits System.Windows.Forms.Form
 
-    Private Sub DataGrid_HandPulsePRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGrid_HandPulsePRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid_HandPulsePRM.CellLeave
         On Error GoTo err_Renamed
         Late_POS_AND_READ_DIO()
         If e.ColumnIndex = 1 Then
@@ -108,7 +108,7 @@ err_Renamed:
         Me.DataGrid_HandPulsePRM(1, e.RowIndex).Value = Me.DataGrid_HandPulsePRM(4, e.RowIndex).Value
     End Sub
 
-    Private Sub DataGrid_RotaryPNT_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryPNT_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid_RotaryPNT.CellLeave
         On Error GoTo err_Renamed
         Dim A As Single, B As Single
         Me.DataGrid_RotaryPNT.EndEdit()
@@ -218,7 +218,7 @@ err_Renamed:
 
     End Sub
 
-    Private Sub DataGrid_RotaryZON_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryZON_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid_RotaryZON.CellLeave
         On Error GoTo err_Renamed
         Dim A As Single, B As Single
         Me.DataGrid_RotaryZON.EndEdit()

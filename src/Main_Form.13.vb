@@ -13,7 +13,7 @@ Partial Public Class Main_Form
     ''' the stored value, and an invalid entry is replaced by it. Rows 1 to 13 are range-checked;
     ''' other rows are only cut to whole numbers.
     ''' </summary>
-    Private Sub DataGrid_RotaryPointPRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryPointPRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid_RotaryPointPRM.CellLeave
         ' Text that cannot be converted to a number raises an error and lands at the handler
         ' below. That handler shows the message and restores column 4.
         On Error GoTo ERROR_チェック
@@ -105,7 +105,7 @@ ERROR_チェック:
     ''' Same rules as the rotary point grid, but with rows 1 to 10. Rows 0 and above 10 are only cut
     ''' to whole numbers.
     ''' </summary>
-    Private Sub DataGrid_RotaryPulsePRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryPulsePRM_CellLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid_RotaryPulsePRM.CellLeave
         On Error GoTo ERROR_チェック
         Late_POS_AND_READ_DIO()
         If e.ColumnIndex = 1 Then
@@ -258,7 +258,7 @@ ERROR_チェック:
     ''' <summary>
     ''' Rotary point grid: rows whose column 1 holds "B" are not taught.
     ''' </summary>
-    Private Sub DataGrid_RotaryPNT_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGrid_RotaryPNT_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGrid_RotaryPNT.CellMouseDown
 
         If e.RowIndex >= 0 And e.RowIndex <= データ.PNTNum - 1 Then
             Select Case e.ColumnIndex
@@ -284,7 +284,7 @@ ERROR_チェック:
             End Select
         End If
     End Sub
-    Private Sub DataGrid_RotaryZON_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGrid_RotaryZON_CellMouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGrid_RotaryZON.CellMouseDown
 
         ' Skips the header row (-1) and any row past the zone count.
         If e.RowIndex >= 0 And e.RowIndex <= データ.ZONNum - 1 Then

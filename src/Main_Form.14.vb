@@ -132,10 +132,9 @@ Partial Public Class Main_Form
     End Sub
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only when attached with AddHandler. Only columns 1
-    ''' to 3 are coloured here, not 4.
+    ''' Only columns 1 to 3 are coloured here, not 4.
     ''' </summary>
-    Private Sub DataGrid_RotaryPNT_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryPNT_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGrid_RotaryPNT.CellValueChanged
         If Visible Then
             Select Case e.ColumnIndex
                 Case 1, 2, 3
@@ -151,10 +150,7 @@ Partial Public Class Main_Form
         End If
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, so this runs only when attached with AddHandler.
-    ''' </summary>
-    Private Sub DataGrid_RotaryZON_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub DataGrid_RotaryZON_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGrid_RotaryZON.CellValueChanged
         If Visible Then
             Select Case e.ColumnIndex
                 Case 1, 2

@@ -508,7 +508,7 @@ Partial Public Class Main_Form
                 If データ.PointPulseCheck = False Then
                     ' A mismatch means the zone screen is shown while the controller reports 0, or
                     ' the point screen while it reports 1. SelectDifferentTypeKind gets True for a
-                    ' reported 0, and a Change answer queues command 53.
+                    ' reported 0, and a Start answer queues command 53.
                     If (ZON_hyouji.Visible = True And Int(Ver_Data) = 0) Or _
                             (PNT_hyouji.Visible = True And Int(Ver_Data) = 1) Then
                         Me.Enabled = False
@@ -522,7 +522,7 @@ Partial Public Class Main_Form
                             k = SelectDifferentTypeKind(False)
                         End If
 
-                        If k = DifferentTypeData.Change Then
+                        If k = DifferentTypeData.Start Then
                             Button_Command = 53
                         End If
 

@@ -3,13 +3,13 @@ Partial Public Class Main_Form
 
     Private outou As Boolean
     Private Button_Command As Integer
-    Private PRMData() As Integer
-    Private PNTDataMode() As String
-    Private PNTDataIti() As String
-    Private PNTDataSokudo() As String
-    Private PNTDataTikara() As String
-    Private ZONData1() As String
-    Private ZONData2() As String
+    Private PRMData(データ.PRMNum) As Integer
+    Private PNTDataMode(データ.PNTNum) As String
+    Private PNTDataIti(データ.PNTNum) As String
+    Private PNTDataSokudo(データ.PNTNum) As String
+    Private PNTDataTikara(データ.PNTNum) As String
+    Private ZONData1(データ.ZONNum) As String
+    Private ZONData2(データ.ZONNum) As String
 
     Private Sub jusin_kaisuu_hyoujinashi_Saisyo()
 
@@ -256,6 +256,14 @@ Retry0:
             Button_Command = 52
 
         End If
+
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        ' One tick ends the wait after a reply: jusin_kaisuu_hyouji turns Timer1 on and waits
+        ' until it is off again.
+        Timer1.Enabled = False
 
     End Sub
 

@@ -1159,7 +1159,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     End If
 
                     If データ.PointPulseCheck = True Then
-                        メッセージ.TypeDifferentReadWritePntMessage()
+                        メッセージ.TypetDifferentReadWritePrmMessage()
                         GoTo Main_Form_Timer1_Tick_Resume_Next0
                     End If
 
@@ -1177,7 +1177,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     If ReadWrite_Check() = False Then GoTo Main_Form_Timer1_Tick_Resume_Next0
 
                     If データ.DifferentCheck = True Then
-                        メッセージ.InitDifferentReadWritePntMessage()
+                        メッセージ.InittDifferentReadWritePrmMessage()
                         GoTo Main_Form_Timer1_Tick_Resume_Next0
                     End If
 
@@ -2281,7 +2281,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         ' are not sent.
                         If NotTransmit = True Or outou = False Then
                             LoopCheckCount_Judge = WaitCheck
-                            Exit Sub
+                            GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
                         ' Another command took over during the last receive, so the rest of the
@@ -2293,7 +2293,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         If NotTransmit = True Or outou = False Then
                             LoopCheckCount_Judge = WaitCheck
-                            Exit Sub
+                            GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
                         If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
@@ -2303,7 +2303,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         If NotTransmit = True Or outou = False Then
                             LoopCheckCount_Judge = WaitCheck
-                            Exit Sub
+                            GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
                         If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
@@ -2313,7 +2313,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         If NotTransmit = True Or outou = False Then
                             LoopCheckCount_Judge = WaitCheck
-                            Exit Sub
+                            GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
                         ' Same type range as "Case 50 To 66". The brake state is only polled for
@@ -2326,7 +2326,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                             If NotTransmit = True Or outou = False Then
                                 LoopCheckCount_Judge = WaitCheck
-                                Exit Sub
+                                GoTo Main_Form_Timer1_Tick_Resume_Next52
                             End If
                         End If
 
@@ -2337,7 +2337,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         If NotTransmit = True Or outou = False Then
                             LoopCheckCount_Judge = WaitCheck
-                            Exit Sub
+                            GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
                         If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
@@ -2355,7 +2355,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                             If NotTransmit = True Or outou = False Then
                                 LoopCheckCount_Judge = WaitCheck
-                                Exit Sub
+                                GoTo Main_Form_Timer1_Tick_Resume_Next52
                             End If
 
                         End If
@@ -2549,6 +2549,9 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
             End Select
 
+' A command answered No, or whose communication check failed, jumps here and ends like any
+' other pass: it is parked at 56 unless it queued another command, such as 53.
+Main_Form_Timer1_Tick_Resume_Next0:
             System.Windows.Forms.Application.DoEvents()
 
             ' last_syori is skipped for the monitor command 52 and while the teaching jog button
@@ -2571,11 +2574,6 @@ Main_Form_Timer1_Tick_kazu_next_1:
 Main_Form_Timer1_Tick_Resume_Next52:
             Stop_Command = False
             Bar_End()
-
-' This label sits inside the Do loop. A jump here skips the park at 56, Stop_Command reset and
-' Bar_End, so the same Button_Command is dispatched again on the next pass unless it was changed
-' in the meantime.
-Main_Form_Timer1_Tick_Resume_Next0:
             'timer1で処理の場合は次々に処理を回す
         Loop
 

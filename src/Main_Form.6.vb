@@ -33,6 +33,9 @@ Partial Public Class Main_Form
             Button_Command = 56
         End If
         M_LOOP_1()
+        ' The loop also ends after an error or a refused command. It is started again while the
+        ' port stays open, unless the free command form has taken the port over.
+        If COM設定.SerialPort1.IsOpen = True And FreeCommandForm.Visible = False Then Timer3.Enabled = True
     End Sub
 
     Private Sub New_Data_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles New_Data.Click, 新規作成ToolStripMenuItem.Click
@@ -308,32 +311,32 @@ Partial Public Class Main_Form
         Button_Command = 15
     End Sub
 
-    Private Sub EWHRT1AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT1AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT1AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 50
         Button_Command = 15
     End Sub
 
-    Private Sub EWHRT3AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT3AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT3AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 61
         Button_Command = 15
     End Sub
-    Private Sub EWHRT5AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT5AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT5AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 62
         Button_Command = 15
     End Sub
-    Private Sub EWHRT10AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT10AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT10AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 63
         Button_Command = 15
     End Sub
-    Private Sub EWHRT20AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT20AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT20AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 64
         Button_Command = 15
     End Sub
-    Private Sub EWHRT40AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT40AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT40AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 65
         Button_Command = 15
     End Sub
-    Private Sub EWHRT60AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EWHRT60AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT60AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 66
         Button_Command = 15
     End Sub
@@ -402,7 +405,7 @@ Partial Public Class Main_Form
 
     End Sub
 
-    Private Sub R_ERR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R_ERR.Click, エラー履歴表示ToolStripMenuItem.Click
+    Private Sub R_ERR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R_ERR.Click, エラー履歴表示ToolStripMenuItem.Click, R_ERR_Button.Click
         Button_Command = 3
 
     End Sub
@@ -457,12 +460,12 @@ Partial Public Class Main_Form
         End If
     End Sub
 
-    Private Sub ORG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ORG.Click, ZONE_ORG.Click
+    Private Sub ORG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ORG.Click, ZONE_ORG.Click, 原点復帰ToolStripMenuItem.Click
         Button_Command = 0
 
     End Sub
 
-    Private Sub MOVP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MOVP.Click
+    Private Sub MOVP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MOVP.Click, スタートToolStripMenuItem.Click
         Button_Command = 1
 
     End Sub
@@ -472,17 +475,17 @@ Partial Public Class Main_Form
 
     End Sub
 
-    Private Sub ZONE_SERVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_SERVO.Click
+    Private Sub ZONE_SERVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_SERVO.Click, サーボToolStripMenuItem.Click
         Button_Command = 19
 
     End Sub
 
-    Private Sub ZONE_MOVE_CHANGE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_MOVE_CHANGE.Click
+    Private Sub ZONE_MOVE_CHANGE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_MOVE_CHANGE.Click, 動作切替ToolStripMenuItem.Click
         Button_Command = 24
 
     End Sub
 
-    Private Sub ZONE_COUNTER_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_COUNTER_CLEAR.Click
+    Private Sub ZONE_COUNTER_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_COUNTER_CLEAR.Click, カウンタクリアToolStripMenuItem.Click
         Button_Command = 22
 
     End Sub

@@ -18,6 +18,7 @@ Partial Public Class Main_Form
     Dim LoopCheckCount_Now As Integer       '現在のループ回数
 
     Public BeforePRM0 As Integer            'フォーム変更前のテキスト(PRM0_TextのCombo値)
+    Dim PRM0_Text_Handled As String         'TextChangedで処理済みのテキスト
 
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
     Friend WithEvents ストップToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -265,7 +266,7 @@ Cncl_Err_line:
     ''' Both stop buttons share this handler. It only marks the stop as pending and disables the
     ''' button and menu item. STOP_SOUSIN sends the stop and re-enables them.
     ''' </summary>
-    Public Sub STOP_C_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STOP_C.Click, ZONE_STOP.Click
+    Public Sub STOP_C_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STOP_C.Click, ZONE_STOP.Click, ストップToolStripMenuItem.Click
         STOP_C.Enabled = False
         ストップToolStripMenuItem.Enabled = False
         STOP_STANDBY = True
@@ -313,6 +314,10 @@ Err_line:
 
     Private Sub PRM0_Text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRM0_Text.TextChanged
 
+        ' Mono's ToolStripComboBox raises TextChanged once more with the text from before the
+        ' change, which Windows never does; that text was handled already.
+        If PRM0_Text.Text = PRM0_Text_Handled Then Exit Sub
+        PRM0_Text_Handled = PRM0_Text.Text
 
         On Error GoTo err_line
 
@@ -494,7 +499,7 @@ Err_line:
     Private Sub Teach_Pos_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Call suuji_KeyPress(sender, e, True, True)
     End Sub
-    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
         ' Starting from 0, steps of 4 reach exactly 100 after 25 ticks, and the next tick wraps
         ' back to 0.
         Select Case ProgressBar1.Value
@@ -541,7 +546,7 @@ Err_line:
 
 
     End Sub
-    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Print_PrintPage_Set(sender, e, page)
 
@@ -580,7 +585,7 @@ Err_line:
 
 
     End Sub
-    Private Sub DataGrid_RotaryPNT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub DataGrid_RotaryPNT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DataGrid_RotaryPNT.KeyPress
         Dim Col As Integer
         Dim Roww As Integer
 
@@ -609,7 +614,7 @@ Err_line:
 
 
     End Sub
-    Private Sub DataGrid_RotaryZON_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub DataGrid_RotaryZON_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles DataGrid_RotaryZON.KeyPress
         Dim Col As Integer
         Dim Roww As Integer
 
@@ -735,7 +740,7 @@ Err_line:
     End Sub
 
 
-    Private Sub サイズ検出機能ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub サイズ検出機能ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles サイズ検出機能ToolStripMenuItem.Click, SetSize_Button.Click
         SizeDetectForm.Visible = True
         ' One monitor tick runs before the main form is hidden.
         Call Me.GridMonitorTimer_Tick(sender, e)
@@ -743,7 +748,7 @@ Err_line:
 
     End Sub
 
-    Private Sub ティーチング設定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ティーチング設定ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ティーチング設定ToolStripMenuItem.Click, SetKasou_Button.Click
         ' Kasou is preselected, and teach input is unavailable when PulseType is set.
         If PulseType Then TeachingForm.Teach_Input.Enabled = False
         TeachingForm.Kasou.Checked = True

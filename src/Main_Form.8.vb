@@ -94,7 +94,7 @@ Partial Public Class Main_Form
 #End Region
 
 
-    Private Sub GridMonitorTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GridMonitorTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridMonitorTimer.Tick
         ' Any runtime error, such as no current cell, a model prefix that is not numeric or a
         ' stroke cell that cannot be converted, jumps here and ends the tick silently. Labels
         ' already written earlier in the same tick keep their new text.

@@ -1,13 +1,13 @@
 Public Class SizeDetectForm
-    Private Sub SIZE_Saidai_Iti_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub SIZE_Saidai_Iti_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SIZE_Saidai_Iti.KeyPress
         Main_Form.suuji_KeyPress(sender, e, True, True)
     End Sub
 
-    Private Sub SIZE_Saisyou_Iti_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub SIZE_Saisyou_Iti_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SIZE_Saisyou_Iti.KeyPress
         Main_Form.suuji_KeyPress(sender, e, True, True)
     End Sub
 
-    Private Sub SIZE_Sokudo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub SIZE_Sokudo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SIZE_Sokudo.KeyPress
         Main_Form.suuji_KeyPress(sender, e, False, False)
     End Sub
 
