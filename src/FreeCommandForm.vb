@@ -148,7 +148,7 @@ Public Class FreeCommandForm
             For muCnt01 = 0 To データ.RendDataNumber - 1    '受信データクリア
                 データ.RendData(muCnt01) = 0
                 Application.DoEvents()
-                If SendTiming = True Then Exit Sub                              '送信中だったら終わる
+                If SendTiming = True Then GoTo LogicExit                         '送信中だったら終わる
             Next muCnt01
             ' This takes a snapshot of the byte count. Bytes that arrive later are read on the
             ' next pass of the While loop.
@@ -162,7 +162,7 @@ Public Class FreeCommandForm
                         COM設定.SerialPort1.Read(データ.RendData, i, 1) '読み込み
                         Application.DoEvents()
                         PointParameterZoneReceiveText.Text = PointParameterZoneReceiveText.Text & Chr(データ.RendData(i))
-                        If SendTiming = True Then Exit Sub
+                        If SendTiming = True Then GoTo LogicExit
                     End If
                 Next i
             Else
@@ -171,7 +171,7 @@ Public Class FreeCommandForm
                         COM設定.SerialPort1.Read(データ.RendData, i, 1) '読み込み
                         Application.DoEvents()
                         CommunucationText.Text = CommunucationText.Text & Chr(データ.RendData(i))
-                        If SendTiming = True Then Exit Sub
+                        If SendTiming = True Then GoTo LogicExit
                     End If
                     If データ.RendData(i) = 10 Then
                         LineCount = CommunucationText.Lines.Length

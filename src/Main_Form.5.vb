@@ -226,11 +226,9 @@ Partial Public Class Main_Form
                         メッセージ.tuusin_NG_Data_sousin(Button_Command, 0)
                     Else
                         command_sousin("@?BRK", True)
-                        ' The reply message gets the BREAK reply code, 14, instead of
-                        ' Button_Command.
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_BREAK, True)
                         Bar_End()
-                        メッセージ.tuusin_Data_jusin(Main_Form_Timer1_Tick_BREAK)
+                        メッセージ.tuusin_Data_jusin(Button_Command)
                         last_syori()
                     End If
 
@@ -247,7 +245,7 @@ Partial Public Class Main_Form
                     End If
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     ' PRSType picks @PRESS 0 or 1. If that gives no error, the state is read back
-                    ' with @?PRS, and the reply message gets the PRESS code, 12.
+                    ' with @?PRS.
                     If データ.PRSType Then
                         command_sousin("@PRESS 0", True)
                     Else
@@ -261,7 +259,7 @@ Partial Public Class Main_Form
                         command_sousin("@?PRS", True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_PRESS, True)
                         Bar_End()
-                        メッセージ.tuusin_Data_jusin(Main_Form_Timer1_Tick_PRESS)
+                        メッセージ.tuusin_Data_jusin(Button_Command)
                         last_syori()
                     End If
 
@@ -1689,9 +1687,9 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     '最高速測定
 
                     If Button_Command = 30 Then
-                        ' "closed side" and "+ side" send C, and every other direction text sends
+                        ' "Close side" and "+ side" send C, and every other direction text sends
                         ' O.
-                        If SizeDetectForm.SIZE_Houkou.Text = "closed side" Or SizeDetectForm.SIZE_Houkou.Text = "+ side" Then
+                        If SizeDetectForm.SIZE_Houkou.Text = "Close side" Or SizeDetectForm.SIZE_Houkou.Text = "+ side" Then
                             ' For example, acceleration 50 and force 30 toward the closed side
                             ' send "@GMAX C,50,30". The text is sent as typed.
                             command_sousin("@GMAX C," & SizeDetectForm.SIZE_Sokudo.Text & "," & SizeDetectForm.SIZE_Hajiryoku.Text, True)
@@ -1699,7 +1697,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             command_sousin("@GMAX O," & SizeDetectForm.SIZE_Sokudo.Text & "," & SizeDetectForm.SIZE_Hajiryoku.Text, True)
                         End If
                     Else
-                        If SizeDetectForm.SIZE_Houkou.Text = "closed side" Or SizeDetectForm.SIZE_Houkou.Text = "+ side" Then
+                        If SizeDetectForm.SIZE_Houkou.Text = "Close side" Or SizeDetectForm.SIZE_Houkou.Text = "+ side" Then
                             command_sousin("@GMIN C," & SizeDetectForm.SIZE_Sokudo.Text & "," & SizeDetectForm.SIZE_Hajiryoku.Text, True)
                         Else
                             command_sousin("@GMIN O," & SizeDetectForm.SIZE_Sokudo.Text & "," & SizeDetectForm.SIZE_Hajiryoku.Text, True)
@@ -2246,8 +2244,14 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                ' Does nothing, and at the bottom is parked at 56 like any finished command.
+                ' Direct teaching turned the servo off; it is turned on again the way case 19
+                ' does, and the state is read back.
                 Case 49
+                    jusin_kaisuu_hyoujinashi_Saisyo()
+                    command_sousin("@SRVO 1", True)
+                    jusin_kaisuu_hyouji(5, "", True)
+                    command_sousin("@?SRVO", True)
+                    jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_SERVO, True)
                 Case 50
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@?POS", True)
