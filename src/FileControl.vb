@@ -458,7 +458,7 @@ Data_Read_End:
                 End If '
             Case Else '種類データ読込
                 ' PRM0's value, the item after the "PRM0=" label, picks the grid family before any
-                ' table is read. It is set here even when the type check below rejects the file.
+                ' table is read. A file the type check below rejects puts the previous code back.
                 INIT_PRM_Menu = Int(Data_Read(pno2_2 + 1))
                 ' This is reached only when the first item is neither exactly "EWH" nor "EWR". Any
                 ' other first item that contains "EW" is read as the current layout.
@@ -527,6 +527,7 @@ Data_Read_End:
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_HandPulsePRM.Item(1, 0).Value)
                             End If
                         Else
+                            INIT_PRM_Menu = Main_Form.BeforePRM0
                             MsgBox("The data is a pulse stream type that is different from the support software's controller type.", MsgBoxStyle.Critical, "open")
                             Exit Sub
                         End If
@@ -586,6 +587,7 @@ Data_Read_End:
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)
                             End If
                         Else
+                            INIT_PRM_Menu = Main_Form.BeforePRM0
                             MsgBox("The data is a point type that is different from the support software's controller type.", MsgBoxStyle.Critical, "open")
                             Exit Sub
                         End If

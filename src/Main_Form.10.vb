@@ -68,7 +68,7 @@ Partial Public Class Main_Form
                         ' Formatting happens before the range check, so the check and the grid
                         ' both use the formatted value.
                         DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Value = _
-                            Format(DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Value, "##0.00")
+                            Format(CSng(DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Value), "##0.00")
                         ' Bounds are -ReceiveStrokeData/100 to +ReceiveStrokeData/100. Every call
                         ' here passes (lower, upper, value).
                         If PRM_PNT_ZON_JADGE(-1 * (Math.Abs(ReceiveStrokeData / 100)), Math.Abs(ReceiveStrokeData / 100), _
@@ -219,9 +219,10 @@ ERR_and_NoJudge:
         Select Case e.ColumnIndex
             Case DataGrid_HandZON.Columns.Item("POS").Index
                 ' POS and Brake_Stroke use the same limit table, so a change to one table leaves
-                ' the other column unchanged. For example, menu 58 allows -11.00 to 11.00, and an
-                ' unlisted menu allows -20.00 to 20.00.
-                Select Case INIT_PRM_Menu
+                ' the other column unchanged. Like the point grid's POS table it is keyed 30 below
+                ' the model code: hand 88 (58 here) allows -11.00 to 11.00, and an unlisted model
+                ' allows -20.00 to 20.00.
+                Select Case INIT_PRM_Menu - 30
                     Case 54
                         Buf_LmtValueTRQ_R = 7
                         Buf_LmtValueTRQ_L = -7
@@ -249,7 +250,7 @@ ERR_and_NoJudge:
                 End Select
                 ' Formats to two decimals before checking, the same order as the point grid.
                 DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value = _
-                    Format(DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value, "##0.00")
+                    Format(CSng(DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value), "##0.00")
                 ' Passes (lower, upper, value), the same order as the point grid calls.
                 If PRM_PNT_ZON_JADGE(Buf_LmtValueTRQ_L, Buf_LmtValueTRQ_R, DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value) = False Then
                     ERR_MSG = "POS Abnormal Value"
@@ -258,7 +259,7 @@ ERR_and_NoJudge:
                     Exit Sub
                 End If
             Case DataGrid_HandZON.Columns.Item("Brake_Stroke").Index
-                Select Case INIT_PRM_Menu
+                Select Case INIT_PRM_Menu - 30
                     Case 54
                         Buf_LmtValueTRQ_R = 7
                         Buf_LmtValueTRQ_L = -7
@@ -286,7 +287,7 @@ ERR_and_NoJudge:
 
                 End Select
                 DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value = _
-                    Format(DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value, "##0.00")
+                    Format(CSng(DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value), "##0.00")
                 If PRM_PNT_ZON_JADGE(Buf_LmtValueTRQ_L, Buf_LmtValueTRQ_R, DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Value) = False Then
                     ERR_MSG = "Brake Stroke Abnormal Value"
                     Call Message_Form()

@@ -548,6 +548,9 @@ Err_line:
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
+        ' Mono's print graphics take a unit as a point (1/72 inch), not 1/100 inch as Windows
+        ' does, so the tables would run off the page; they are scaled back.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72, 0.72)
         Print_PrintPage_Set(sender, e, page)
 
     End Sub

@@ -188,10 +188,9 @@ Partial Public Class Main_Form
     Private Sub InputKey_SeisuuOnly(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         Dim pKeyCode As Char
         pKeyCode = e.KeyChar
-        ' Digits, characters from "`" through "i", Backspace, ".", "%" and the apostrophe pass
-        ' through. Any other key is swallowed by setting Handled.
+        ' Digits, Backspace, ".", "%" and the apostrophe pass through. Any other key is swallowed
+        ' by setting Handled.
         If pKeyCode >= "0"c AndAlso pKeyCode <= "9"c Then
-        ElseIf pKeyCode >= "`"C AndAlso pKeyCode <= "i"c Then
         ElseIf pKeyCode = ChrW(8) Then ''Backspace
         ElseIf pKeyCode = ChrW(&H2E) Then '.
         ElseIf pKeyCode = ChrW(&H25) Then '%
@@ -213,7 +212,6 @@ Partial Public Class Main_Form
         Dim pKeyCode As Char
         pKeyCode = e.KeyChar
         If pKeyCode >= "0"c AndAlso pKeyCode <= "9"c Then
-        ElseIf pKeyCode >= "`"C AndAlso pKeyCode <= "i"c Then
         ElseIf pKeyCode = ChrW(8) Then 'Backspace
         ElseIf pKeyCode = ChrW(&H2E) Then '.
         ElseIf pKeyCode = ChrW(&H25) Then '%
@@ -236,7 +234,6 @@ Partial Public Class Main_Form
         ' Same as InputKey_SyousuuOnly, but "-" is also let through, for the signed distance
         ' boxes.
         If pKeyCode >= "0"c AndAlso pKeyCode <= "9"c Then
-        ElseIf pKeyCode >= "`"C AndAlso pKeyCode <= "i"c Then
         ElseIf pKeyCode = ChrW(8) Then
         ElseIf pKeyCode = ChrW(&H2E) Then '.
         ElseIf pKeyCode = ChrW(&H25) Then '%

@@ -391,17 +391,10 @@ Module メッセージ
     Public Sub Parameter_No_Change()
 
 
-        Dim temp As Integer
-        Dim ParameterChangeMax As Integer
-
         ' The family now loaded is read from the first two characters of the first list entry. For
         ' example, "84:EWHA12A" gives 84. The list must hold at least one item here, or Items(0)
         ' throws.
         BEFORE_INIT_PRM_Menu = Mid(Main_Form.PRM0_Text.Items(0), 1, 2)  ' Change parameters
-
-        ' The count is taken before any removal, so the loops below run once per original item and
-        ' empty the list.
-        ParameterChangeMax = Main_Form.PRM0_Text.Items.Count
 
         データ.PRM0TextChanged = False
 
@@ -416,11 +409,9 @@ Module メッセージ
                 Select Case データ.BEFORE_INIT_PRM_Menu  ' Change parameters
                     Case 84 To 90
                     Case Else
-                        ' Always removing index 0 empties the list whatever its length. For
-                        ' example, 7 items take 7 removals.
-                        For temp = 0 To ParameterChangeMax - 1
-                            Main_Form.PRM0_Text.Items.RemoveAt(0)
-                        Next
+                        ' Clear keeps the text. Removing the items one by one would, under Mono,
+                        ' move the selection and with it the text, raising TextChanged.
+                        Main_Form.PRM0_Text.Items.Clear()
                         データ.PRM0TextChanged = True
                 End Select
 
@@ -428,9 +419,7 @@ Module メッセージ
                 Select Case データ.BEFORE_INIT_PRM_Menu
                     Case 50 To 66
                     Case Else
-                        For temp = 0 To ParameterChangeMax - 1
-                            Main_Form.PRM0_Text.Items.RemoveAt(0)
-                        Next
+                        Main_Form.PRM0_Text.Items.Clear()
                         データ.PRM0TextChanged = True
                 End Select
 
@@ -438,9 +427,7 @@ Module メッセージ
                 Select Case データ.BEFORE_INIT_PRM_Menu  ' Change parameters
                     Case 30 To 33
                     Case Else
-                        For temp = 0 To ParameterChangeMax - 1
-                            Main_Form.PRM0_Text.Items.RemoveAt(0)
-                        Next
+                        Main_Form.PRM0_Text.Items.Clear()
                         データ.PRM0TextChanged = True
                 End Select
 

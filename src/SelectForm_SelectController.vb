@@ -27,6 +27,9 @@ Public Class SelectForm_SelectController
         Application.DoEvents()
         Main_Form.TopMost = False
         TYPE_SET.Tag = "nuke"
+        ' Setting the text the model box already has raises no TextChanged, which would clear the
+        ' "no_check" tag set by the COM window; it is cleared here instead.
+        If Main_Form.PRM0_Text.Text = SelectForm.Text Then Main_Form.PRM0_Text.Tag = ""
         Dim checkprm0 As Object
         ' The first two characters must be the model number, e.g. "64:EWHRT20A/-B" gives 64. Text
         ' that does not start with a number raises an error and goes to runs.

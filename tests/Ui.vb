@@ -95,7 +95,11 @@ Friend Module Ui
 
     ''' <summary>Answers open message boxes and file dialogs; runs inside their modal loops too.</summary>
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        Answered.RemoveWhere(Function(x) Not x.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            ' Clicks are posted, so that a box or dialog the click opens runs its modal loop
+            ' outside this tick; a form is answered once each time it is shown.
+            If Answered.Contains(f) Then Continue For
             Select Case f.GetType().Name
                 Case "MessageBoxForm"
                     Dim text = CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
@@ -108,16 +112,30 @@ Friend Module Ui
                     Dim pick = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = If(caption, "OK"))
                     If pick Is Nothing And caption Is Nothing Then pick = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
                     If pick Is Nothing Then pick = buttons.First()
-                    pick.PerformClick()
-                Case "FileDialogForm"
+                    Click(f, pick)
+                Case "DialogForm"
+                    ' Mono's common dialogs run in CommonDialog's DialogForm. Those without a file
+                    ' name box, such as Print, get OK; the file name box is the upper of the two
+                    ' plain combo boxes.
+                    If Not AllControls(f).Any(Function(c) c.Text = "File name:") Then
+                        Click(f, AllControls(f).OfType(Of Button)().First(Function(b) b.Text = "OK"))
+                        Continue For
+                    End If
                     Dim path = NextFile
                     NextFile = Nothing
-                    Dim box = AllControls(f).OfType(Of ComboBox)().First()
+                    Dim box = AllControls(f).OfType(Of ComboBox)().Where(Function(b) b.GetType() Is GetType(ComboBox)).OrderBy(Function(b) b.Top).First()
                     Dim accept = AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open" Or b.Text.Replace("&", "") = "Save" Or b.Text.Replace("&", "") = "Cancel" And path Is Nothing)
                     If path IsNot Nothing Then box.Text = path
-                    accept.PerformClick()
+                    Click(f, accept)
             End Select
         Next
+    End Sub
+
+    Private ReadOnly Answered As New HashSet(Of Form)
+
+    Private Sub Click(ByVal f As Form, ByVal b As Button)
+        Answered.Add(f)
+        f.BeginInvoke(New MethodInvoker(AddressOf b.PerformClick))
     End Sub
 
     Private Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
