@@ -1450,6 +1450,10 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         データ.DifferentCheck = False
 
                         データ.INIT_PRM_Menu = Main_Form_Timer1_Tick_Grid_PRM
+                        ' The model box and captions follow the new model, as after opening a
+                        ' file; SetBeforePRM0 keeps the box change from queueing another init.
+                        SetBeforePRM0()
+                        メッセージ.Parameter_No_Change()
                         Bar_End()
                         メッセージ.tuusin_Data_jusin(Button_Command)
                         last_syori()

@@ -417,7 +417,10 @@ Module メッセージ
                     Case 84 To 90
                     Case Else
                         ' Always removing index 0 empties the list whatever its length. For
-                        ' example, 7 items take 7 removals.
+                        ' example, 7 items take 7 removals. The selection is cleared first:
+                        ' Mono raises TextChanged with another item's text for each removal
+                        ' while an item is selected, which would be taken as a model choice.
+                        Main_Form.PRM0_Text.SelectedIndex = -1
                         For temp = 0 To ParameterChangeMax - 1
                             Main_Form.PRM0_Text.Items.RemoveAt(0)
                         Next
@@ -428,6 +431,7 @@ Module メッセージ
                 Select Case データ.BEFORE_INIT_PRM_Menu
                     Case 50 To 66
                     Case Else
+                        Main_Form.PRM0_Text.SelectedIndex = -1
                         For temp = 0 To ParameterChangeMax - 1
                             Main_Form.PRM0_Text.Items.RemoveAt(0)
                         Next
@@ -438,6 +442,7 @@ Module メッセージ
                 Select Case データ.BEFORE_INIT_PRM_Menu  ' Change parameters
                     Case 30 To 33
                     Case Else
+                        Main_Form.PRM0_Text.SelectedIndex = -1
                         For temp = 0 To ParameterChangeMax - 1
                             Main_Form.PRM0_Text.Items.RemoveAt(0)
                         Next

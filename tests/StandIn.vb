@@ -31,7 +31,7 @@ Friend Module StandIn
         Environment.CurrentDirectory = Folder
         ToComWindow()
         Ui.WaitFor(Function() Ui.Forms.COM設定.COM_BOX.Items.Contains("COM1"))
-        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit()
+        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit() Else AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Process.Start("kill", Pid).WaitForExit()
         Ui.Clear()
         Ui.Run(Sub()
                    Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
