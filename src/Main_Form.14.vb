@@ -236,11 +236,11 @@ Partial Public Class Main_Form
                     My.Application.DoEvents()
                 End While
                 データ.DifferentInitStetas = 2
-            ' Overwrites INIT_PRM_Menu; call SetBeforePRM0 first if the earlier value is still
-            ' needed.
+            ' The program takes the controller's model. SetBeforePRM0 keeps the model box change
+            ' from queueing a parameter initialisation, as after opening a file.
             Case 3
                 データ.INIT_PRM_Menu = receive_int_data
-
+                SetBeforePRM0()
 
                 メッセージ.Parameter_No_Change()
                 Enabled = True
