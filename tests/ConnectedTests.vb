@@ -11,10 +11,14 @@ Public Class ConnectedTests
     ''' racing a model menu compares the new model with the controller's), answers the boxes with
     ''' answers and waits for a message containing done.
     ''' </summary>
-    Private Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
+    Private Shared Sub Idle()
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Ui.Run(Sub() Ui.Forms.Main_Form.Timer2.Enabled = False)
         Ui.WaitFor(Function() CInt(Command.GetValue(Ui.Forms.Main_Form)) = 56)
+    End Sub
+
+    Private Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
+        Idle()
         Ui.Clear()
         Ui.Answer(answers)
         Ui.Post(Sub() item(Ui.Forms.Main_Form).PerformClick())
@@ -22,6 +26,32 @@ Public Class ConnectedTests
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Return Ui.Snapshot()
     End Function
+
+    ''' <summary>Chooses a model and point/pulse type with the model change (CH_TYPE) while connected.</summary>
+    Private Shared Sub SelectModel(ByVal model As String, ByVal point As Boolean)
+        Idle()
+        Ui.Post(Sub() Ui.Forms.Main_Form.CH_TYPE.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+        Ui.Run(Sub()
+                   Dim sel = Ui.Forms.SelectForm_SelectController
+                   sel.SelectForm.Text = model
+                   sel.PointCheckButton.Checked = point
+                   sel.PalseCheckButton.Checked = Not point
+                   sel.TYPE_SET.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>The mismatch dialogs (default instances are per thread: read them on the UI thread).</summary>
+    Private Shared ReadOnly Property QI As EVVIZO.Question_Init_or_Change_Form
+        Get
+            Return Ui.Forms.Question_Init_or_Change_Form
+        End Get
+    End Property
+    Private Shared ReadOnly Property QT As EVVIZO.Question_Change_or_Start_Form
+        Get
+            Return Ui.Forms.Question_Change_or_Start_Form
+        End Get
+    End Property
 
     Private Shared Sub Cells(ByVal g As DataGridView, ByVal row As Integer, ParamArray values() As String)
         For i = 0 To values.Length - 1
@@ -146,5 +176,128 @@ Public Class ConnectedTests
         Cmd(Function(m) m.EWHRT20AToolStripMenuItem, "Initialization complete.")
         Ui.Run(Sub() Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
         Ui.Run(Sub() Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible))
+    End Sub
+    <Fact>
+    Public Sub MonitorShowsPositionAndIoWhileIdle()
+        StandIn.Connect(84, 0)
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.NOW_POS.Text = "0.00" And Ui.Forms.Main_Form.O_READY.BackColor = Drawing.Color.Magenta)
+        Ui.Run(Sub()
+                   Dim m = Ui.Forms.Main_Form
+                   Assert.Equal(Drawing.Color.Magenta, m.O_INPOS.BackColor)
+                   Assert.Equal(Drawing.Color.Silver, m.O_BUSY.BackColor)
+                   Assert.Equal(Drawing.Color.Silver, m.I_P0.BackColor)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelMismatchDialogBranches()
+        StandIn.Connect(84, 0)
+        SelectModel("30:EWM5S*A-20", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Run(Sub()
+                   Assert.True(QI.InitButton.Visible)
+                   QI.StayButton.PerformClick()
+               End Sub)
+        Cmd(Function(m) m.W_PNT, "Points cannot be transmitted because the actuator type is different.")
+        SelectModel("31:EWM5S*A-40", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Clear()
+        Ui.Run(Sub() QI.DifferentButton.PerformClick())
+        Ui.WaitFor(Function() Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)) = 84 And Ui.Forms.Main_Form.Enabled)
+        Idle()
+        Assert.Empty(Ui.Snapshot())
+        SelectModel("31:EWM5S*A-40", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Clear()
+        Ui.Run(Sub() QI.InitButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible)
+        Ui.Run(Sub()
+                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "32:EWM5H*A-20"
+                   Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
+               End Sub)
+        Ui.WaitMessage("Initialization complete.")
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Ui.Run(Sub() Assert.Equal("32", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
+        Ui.Run(Sub() Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
+    End Sub
+
+    <Fact>
+    Public Sub TypeMismatchDialogBranches()
+        StandIn.Connect(84, 0)
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.StayButton.PerformClick())
+        Cmd(Function(m) m.I_ZON, "Initialization cannot be done because the controller type is different.")
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.ChangeButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.PNT_hyouji.Visible And Ui.Forms.Main_Form.Enabled)
+        Cmd(Function(m) m.PNT, "Reception complete.")
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.StartButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.COM設定.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NsSliderModelChange()
+        StandIn.Connect(86, 0)
+        Idle()
+        Ui.Clear()
+        Ui.Post(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+        Ui.Run(Sub()
+                   Dim sel = Ui.Forms.SelectForm_SelectController
+                   Assert.True(sel.SliderRadioButton.Checked)
+                   sel.SelectForm.Text = "33:EWM5H*A-40"
+                   sel.TYPE_SET.PerformClick()
+               End Sub)
+        Ui.WaitMessage("Initialization complete.")
+        Assert.Contains("Do you want to switch the controller to the NS slider?", Ui.Snapshot())
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Ui.Run(Sub()
+                   Dim m = Ui.Forms.Main_Form
+                   Assert.Equal(33, Int(Val(m.PRM0_Text.Text)))
+                   Assert.Equal("33", CStr(m.DataGrid_HandPointPRM.Item(1, 0).Value))
+                   Assert.Equal("4000", CStr(m.DataGrid_HandPointPRM.Item(1, 1).Value))
+                   Assert.False(m.NS_CHANGE.Visible)
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+    End Sub
+
+    <Fact>
+    Public Sub ComPortChangeAndCloseWhileConnected()
+        StandIn.Connect(84, 0)
+        Idle()
+        Ui.Clear()
+        Ui.Answer("Cancel")
+        Ui.Post(Sub() Ui.Forms.Main_Form.Close())
+        Ui.WaitMessage("Do you want to save the data?")
+        Ui.Answer("Cancel")
+        Ui.Post(Sub() Ui.Forms.Main_Form.COM_SETTEI.PerformClick())
+        Ui.WaitFor(Function() Ui.Snapshot().Length = 2)
+        Cmd(Function(m) m.PNT, "Reception complete.")
+        StandIn.ToComWindow()
+        Ui.Run(Sub()
+                   Assert.False(Ui.Forms.COM設定.SerialPort1.IsOpen)
+                   Assert.False(Ui.Forms.Main_Form.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SilentControllerTimesOut()
+        StandIn.Connect(84, 0)
+        Idle()
+        Process.Start("kill", "-STOP " & StandIn.Pid).WaitForExit()
+        Try
+            Ui.Clear()
+            Ui.Post(Sub() Ui.Forms.Main_Form.PNT.PerformClick())
+            Ui.WaitMessage("Do you want to receive point data?")
+            Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+            Assert.Equal(1, Ui.Snapshot().Length)
+        Finally
+            Process.Start("kill", "-CONT " & StandIn.Pid).WaitForExit()
+        End Try
+        Cmd(Function(m) m.PNT, "Reception complete.")
     End Sub
 End Class

@@ -4,7 +4,7 @@
 ''' user does: COM port change (or the first COM window), COM1, Set.
 ''' </summary>
 Friend Module StandIn
-    Private Pid As String
+    Public Pid As String
     Public Folder As String
 
     ''' <summary>Shows the COM window: at the first start, or by the main window's COM change.</summary>
