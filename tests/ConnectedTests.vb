@@ -17,7 +17,7 @@ Public Class ConnectedTests
         Ui.WaitFor(Function() CInt(Command.GetValue(Ui.Forms.Main_Form)) = 56)
     End Sub
 
-    Private Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
+    Friend Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
         Idle()
         Ui.Clear()
         Ui.Answer(answers)
@@ -74,39 +74,44 @@ Public Class ConnectedTests
     End Sub
 
     <Fact>
-    Public Sub PointsSendReceiveVerify()
+    Public Sub PointsSendConnectReceiveVerifyInit()
         StandIn.Connect(84, 0)
-        Ui.Run(Sub()
-                   Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
-                   Cells(g, 0, "A", "5.00", "50", "")
-                   Cells(g, 1, "C", "", "30", "20")
-                   Cells(g, 2, "U", "-5.50", "40", "30")
-               End Sub)
+        Dim fill = Sub(a As String, b As String, c As String)
+                       Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
+                       Cells(g, 0, a, "5.00", "50", "")
+                       Cells(g, 1, b, "", "30", "20")
+                       Cells(g, 12, c, "-5.50", "40", "30")
+                   End Sub
+        Dim check = Sub()
+                        Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
+                        Assert.Equal("A,5.00,50,|C,,30,20|U,-5.50,40,30", Row(g, 0, 4) & "|" & Row(g, 1, 4) & "|" & Row(g, 12, 4))
+                    End Sub
+        Ui.Run(Sub() fill("A", "C", "U"))
         Cmd(Function(m) m.W_PNT, "Sending complete.")
-        Ui.Run(Sub()
-                   For r = 0 To 2
-                       Cells(Ui.Forms.Main_Form.DataGrid_HandPNT, r, "", "", "", "")
-                   Next
-               End Sub)
+        Ui.Run(Sub() fill("", "", ""))
+        StandIn.Reconnect()
+        Ui.Run(check)
+        Ui.Run(Sub() fill("", "", ""))
         Cmd(Function(m) m.PNT, "Reception complete.")
-        Ui.Run(Sub()
-                   Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
-                   Assert.Equal("A,5.00,50,", Row(g, 0, 4))
-                   Assert.Equal("C,,30,20", Row(g, 1, 4))
-                   Assert.Equal("U,-5.50,40,30", Row(g, 2, 4))
-               End Sub)
+        Ui.Run(check)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
-        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPNT.Item(3, 1).Value = "31")
-        Dim msgs = Cmd(Function(m) m.VERIFICATION, "Match is NG")
-        Assert.Contains(msgs, Function(t) t.Contains("Point data No.1 is incorrect"))
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPNT.Item(3, 12).Value = "41")
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Point data No.12 is incorrect"))
+        ' A position beyond the stroke (7 mm for this model) is refused on its row.
         Ui.Run(Sub() Cells(Ui.Forms.Main_Form.DataGrid_HandPNT, 3, "A", "10.00", "50", ""))
         Cmd(Function(m) m.W_PNT, "There is an error in the No.3 point data")
-        Cmd(Function(m) m.VERIFICATION, "Match is NG")
+        Cmd(Function(m) m.I_PNT, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal(",,,", Row(Ui.Forms.Main_Form.DataGrid_HandPNT, 0, 4)))
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub
 
     <Fact>
     Public Sub ParametersSendReceiveVerify()
         StandIn.Connect(85, 0)
+        ' No cancels the command: it is neither sent nor asked again.
+        Cmd(Function(m) m.W_PRM, "Do you want to send parameter data?", "No")
+        Idle()
+        Assert.Equal(1, Ui.Snapshot().Length)
         Ui.Run(Sub()
                    Dim g = Ui.Forms.Main_Form.DataGrid_HandPointPRM
                    g.Item(1, 1).Value = "15"
@@ -127,8 +132,7 @@ Public Class ConnectedTests
                End Sub)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
         Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 4).Value = "0")
-        Dim msgs = Cmd(Function(m) m.VERIFICATION, "Match is NG")
-        Assert.Contains(msgs, Function(t) t.Contains("Parameter data No.5 is incorrect"))
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Parameter data No.5 is incorrect"))
     End Sub
 
     <Fact>
@@ -153,30 +157,57 @@ Public Class ConnectedTests
                End Sub)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
         Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandZON.Item(2, 2).Value = "4.00")
-        Dim msgs = Cmd(Function(m) m.VERIFICATION, "Match is NG")
-        Assert.Contains(msgs, Function(t) t.Contains("Zone data No.2 is incorrect"))
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Zone data No.2 is incorrect"))
+        Cmd(Function(m) m.I_ZON, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal(",", Row(Ui.Forms.Main_Form.DataGrid_HandZON, 0, 2)))
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub
 
     <Fact>
-    Public Sub VersionErrorHistoryAndInits()
+    Public Sub VersionErrorHistoryAndOrigin()
         StandIn.Connect(84, 0)
-        Dim msgs = Cmd(Function(m) m.Ver, "Controller version")
-        Assert.Contains(msgs, Function(t) t.Contains("Ver.1.05"))
+        Assert.Contains(Cmd(Function(m) m.Ver, "Controller version"), Function(t) t.Contains("Ver.1.05"))
+        ' Moves to a point that is not set fail and are kept in the error history.
+        Cmd(Function(m) m.I_PNT, "Initialization complete.")
+        Cmd(Function(m) m.スタートToolStripMenuItem, "An error was generated.")
+        Cmd(Function(m) m.スタートToolStripMenuItem, "An error was generated.")
+        Cmd(Function(m) m.R_ERR, "Reception complete.")
+        Ui.Run(Sub() Assert.Contains("E0=03" & vbCrLf & "E1=03" & vbCrLf & "E2=00", Ui.Forms.Main_Form.Err_Rireki.Text))
+        Cmd(Function(m) m.I_ERR, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("", Ui.Forms.Main_Form.Err_Rireki.Text))
         Cmd(Function(m) m.R_ERR, "Reception complete.")
         Ui.Run(Sub() Assert.Contains("E0=00", Ui.Forms.Main_Form.Err_Rireki.Text))
-        Cmd(Function(m) m.I_ERR, "Initialization complete.")
         Cmd(Function(m) m.I_ORG, "Initialization complete.")
-        Cmd(Function(m) m.I_PNT, "Initialization complete.")
+    End Sub
+
+    <Fact>
+    Public Sub ParameterInitFromToolbarAndModelMenus()
+        StandIn.Connect(84, 0)
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value = "15")
+        Cmd(Function(m) m.W_PRM, "Sending complete.")
         Cmd(Function(m) m.I_PRM, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("20", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value)))
         Cmd(Function(m) m.EWHA24AToolStripMenuItem, "Initialization complete.")
         Ui.Run(Sub() Assert.Equal(85, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
+        ' Choosing a model in the model box initialises the controller to it.
+        Idle()
+        Ui.Clear()
+        Ui.Post(Sub() Ui.Forms.Main_Form.PRM0_Text.Text = "86:EWHA36A")
+        Ui.WaitMessage("Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("86", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
         Cmd(Function(m) m.EWM5H_20ToolStripMenuItem, "Initialization complete.")
-        Ui.Run(Sub() Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
-        Ui.Run(Sub() Assert.Equal("2000", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value)))
+        Ui.Run(Sub()
+                   Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
+                   Assert.Equal("2000", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value))
+               End Sub)
         Cmd(Function(m) m.EWHRT20AToolStripMenuItem, "Initialization complete.")
-        Ui.Run(Sub() Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
-        Ui.Run(Sub() Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible))
+        Ui.Run(Sub()
+                   Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
+                   Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible)
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub
+
     <Fact>
     Public Sub MonitorShowsPositionAndIoWhileIdle()
         StandIn.Connect(84, 0)
@@ -290,14 +321,27 @@ Public Class ConnectedTests
         Idle()
         Process.Start("kill", "-STOP " & StandIn.Pid).WaitForExit()
         Try
+            ' A command is dropped after its question when the version check gets no answer.
             Ui.Clear()
             Ui.Post(Sub() Ui.Forms.Main_Form.PNT.PerformClick())
             Ui.WaitMessage("Do you want to receive point data?")
             Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
             Assert.Equal(1, Ui.Snapshot().Length)
+            ' Connecting offers the controller choice again.
+            StandIn.ToComWindow()
+            Ui.Run(Sub()
+                       Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
+                       Ui.Forms.COM設定.COM_SET.PerformClick()
+                   End Sub)
+            Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.GroupBox1.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
         Finally
             Process.Start("kill", "-CONT " & StandIn.Pid).WaitForExit()
         End Try
+        Ui.Run(Sub()
+                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "84:EWHA12A"
+                   Ui.Forms.SelectForm_SelectController.PointCheckButton.Checked = True
+                   Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
+               End Sub)
         Cmd(Function(m) m.PNT, "Reception complete.")
     End Sub
 End Class

@@ -30,8 +30,18 @@ Friend Module StandIn
         Pid = line.Split(" "c)(1).Substring(4).Trim()
         Environment.CurrentDirectory = Folder
         ToComWindow()
-        Ui.WaitFor(Function() Ui.Forms.COM設定.COM_BOX.Items.Contains("COM1"))
         If old IsNot Nothing Then Process.Start("kill", old).WaitForExit() Else AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Process.Start("kill", Pid).WaitForExit()
+        SetCom1()
+    End Sub
+
+    ''' <summary>Connects again to the running stand-in through the COM window.</summary>
+    Public Sub Reconnect()
+        ToComWindow()
+        SetCom1()
+    End Sub
+
+    Private Sub SetCom1()
+        Ui.WaitFor(Function() Ui.Forms.COM設定.COM_BOX.Items.Contains("COM1"))
         Ui.Clear()
         Ui.Run(Sub()
                    Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
