@@ -4,6 +4,65 @@
 <Collection("ui")>
 Public Class ConnectedTests
 
+    Private Shared ReadOnly Command As Reflection.FieldInfo = GetType(EVVIZO.Main_Form).GetField("Button_Command", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+    ''' <summary>
+    ''' Clicks a main window command once the command loop rests between monitor polls (a poll
+    ''' racing a model menu compares the new model with the controller's), answers the boxes with
+    ''' answers and waits for a message containing done.
+    ''' </summary>
+    Private Shared Sub Idle()
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Ui.Run(Sub() Ui.Forms.Main_Form.Timer2.Enabled = False)
+        Ui.WaitFor(Function() CInt(Command.GetValue(Ui.Forms.Main_Form)) = 56)
+    End Sub
+
+    Friend Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
+        Idle()
+        Ui.Clear()
+        Ui.Answer(answers)
+        Ui.Post(Sub() item(Ui.Forms.Main_Form).PerformClick())
+        Ui.WaitMessage(done)
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Return Ui.Snapshot()
+    End Function
+
+    ''' <summary>Chooses a model and point/pulse type with the model change (CH_TYPE) while connected.</summary>
+    Private Shared Sub SelectModel(ByVal model As String, ByVal point As Boolean)
+        Idle()
+        Ui.Post(Sub() Ui.Forms.Main_Form.CH_TYPE.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+        Ui.Run(Sub()
+                   Dim sel = Ui.Forms.SelectForm_SelectController
+                   sel.SelectForm.Text = model
+                   sel.PointCheckButton.Checked = point
+                   sel.PalseCheckButton.Checked = Not point
+                   sel.TYPE_SET.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>The mismatch dialogs (default instances are per thread: read them on the UI thread).</summary>
+    Private Shared ReadOnly Property QI As EVVIZO.Question_Init_or_Change_Form
+        Get
+            Return Ui.Forms.Question_Init_or_Change_Form
+        End Get
+    End Property
+    Private Shared ReadOnly Property QT As EVVIZO.Question_Change_or_Start_Form
+        Get
+            Return Ui.Forms.Question_Change_or_Start_Form
+        End Get
+    End Property
+
+    Private Shared Sub Cells(ByVal g As DataGridView, ByVal row As Integer, ParamArray values() As String)
+        For i = 0 To values.Length - 1
+            g.Item(i + 1, row).Value = values(i)
+        Next
+    End Sub
+
+    Private Shared Function Row(ByVal g As DataGridView, ByVal r As Integer, ByVal n As Integer) As String
+        Return String.Join(",", Enumerable.Range(1, n).Select(Function(c) CStr(g.Item(c, r).Value)))
+    End Function
+
     <Fact>
     Public Sub ConnectOpensMainWindowOnControllersModelAndType()
         StandIn.Connect(87, 1)
@@ -12,5 +71,277 @@ Public Class ConnectedTests
                    Assert.Equal(87, Int(Val(m.PRM0_Text.Text)))
                    Assert.True(m.DataGrid_HandZON.Visible Or m.ZON_hyouji.Visible)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PointsSendConnectReceiveVerifyInit()
+        StandIn.Connect(84, 0)
+        Dim fill = Sub(a As String, b As String, c As String)
+                       Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
+                       Cells(g, 0, a, "5.00", "50", "")
+                       Cells(g, 1, b, "", "30", "20")
+                       Cells(g, 12, c, "-5.50", "40", "30")
+                   End Sub
+        Dim check = Sub()
+                        Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
+                        Assert.Equal("A,5.00,50,|C,,30,20|U,-5.50,40,30", Row(g, 0, 4) & "|" & Row(g, 1, 4) & "|" & Row(g, 12, 4))
+                    End Sub
+        Ui.Run(Sub() fill("A", "C", "U"))
+        Cmd(Function(m) m.W_PNT, "Sending complete.")
+        Ui.Run(Sub() fill("", "", ""))
+        StandIn.Reconnect()
+        Ui.Run(check)
+        Ui.Run(Sub() fill("", "", ""))
+        Cmd(Function(m) m.PNT, "Reception complete.")
+        Ui.Run(check)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPNT.Item(3, 12).Value = "41")
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Point data No.12 is incorrect"))
+        ' A position beyond the stroke (7 mm for this model) is refused on its row.
+        Ui.Run(Sub() Cells(Ui.Forms.Main_Form.DataGrid_HandPNT, 3, "A", "10.00", "50", ""))
+        Cmd(Function(m) m.W_PNT, "There is an error in the No.3 point data")
+        Cmd(Function(m) m.I_PNT, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal(",,,", Row(Ui.Forms.Main_Form.DataGrid_HandPNT, 0, 4)))
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+    End Sub
+
+    <Fact>
+    Public Sub ParametersSendReceiveVerify()
+        StandIn.Connect(85, 0)
+        ' No cancels the command: it is neither sent nor asked again.
+        Cmd(Function(m) m.W_PRM, "Do you want to send parameter data?", "No")
+        Idle()
+        Assert.Equal(1, Ui.Snapshot().Length)
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandPointPRM
+                   g.Item(1, 1).Value = "15"
+                   g.Item(1, 4).Value = "1"
+                   g.Item(1, 11).Value = "12"
+               End Sub)
+        Cmd(Function(m) m.W_PRM, "Sending complete.")
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandPointPRM
+                   g.Item(1, 1).Value = "" : g.Item(1, 4).Value = "" : g.Item(1, 11).Value = ""
+               End Sub)
+        Cmd(Function(m) m.PRM, "Reception complete.")
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandPointPRM
+                   Assert.Equal("15", CStr(g.Item(1, 1).Value))
+                   Assert.Equal("1", CStr(g.Item(1, 4).Value))
+                   Assert.Equal("12", CStr(g.Item(1, 11).Value))
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 4).Value = "0")
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Parameter data No.5 is incorrect"))
+    End Sub
+
+    <Fact>
+    Public Sub ZonesSendReceiveVerify()
+        StandIn.Connect(84, 1)
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandZON
+                   Cells(g, 0, "1.00", "2.50")
+                   Cells(g, 2, "-3.00", "4.25")
+               End Sub)
+        Cmd(Function(m) m.W_ZON, "Sending complete.")
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandZON
+                   Cells(g, 0, "", "") : Cells(g, 2, "", "")
+               End Sub)
+        Cmd(Function(m) m.ZON, "Reception complete.")
+        Ui.Run(Sub()
+                   Dim g = Ui.Forms.Main_Form.DataGrid_HandZON
+                   Assert.Equal("1.00,2.50", Row(g, 0, 2))
+                   Assert.Equal(",", Row(g, 1, 2))
+                   Assert.Equal("-3.00,4.25", Row(g, 2, 2))
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandZON.Item(2, 2).Value = "4.00")
+        Assert.Contains(Cmd(Function(m) m.VERIFICATION, "Match is NG"), Function(t) t.Contains("Zone data No.2 is incorrect"))
+        Cmd(Function(m) m.I_ZON, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal(",", Row(Ui.Forms.Main_Form.DataGrid_HandZON, 0, 2)))
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+    End Sub
+
+    <Fact>
+    Public Sub VersionErrorHistoryAndOrigin()
+        StandIn.Connect(84, 0)
+        Assert.Contains(Cmd(Function(m) m.Ver, "Controller version"), Function(t) t.Contains("Ver.1.05"))
+        ' Moves to a point that is not set fail and are kept in the error history.
+        Cmd(Function(m) m.I_PNT, "Initialization complete.")
+        Cmd(Function(m) m.スタートToolStripMenuItem, "An error was generated.")
+        Cmd(Function(m) m.スタートToolStripMenuItem, "An error was generated.")
+        Cmd(Function(m) m.R_ERR, "Reception complete.")
+        Ui.Run(Sub() Assert.Contains("E0=03" & vbCrLf & "E1=03" & vbCrLf & "E2=00", Ui.Forms.Main_Form.Err_Rireki.Text))
+        Cmd(Function(m) m.I_ERR, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("", Ui.Forms.Main_Form.Err_Rireki.Text))
+        Cmd(Function(m) m.R_ERR, "Reception complete.")
+        Ui.Run(Sub() Assert.Contains("E0=00", Ui.Forms.Main_Form.Err_Rireki.Text))
+        Cmd(Function(m) m.I_ORG, "Initialization complete.")
+    End Sub
+
+    <Fact>
+    Public Sub ParameterInitFromToolbarAndModelMenus()
+        StandIn.Connect(84, 0)
+        Ui.Run(Sub() Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value = "15")
+        Cmd(Function(m) m.W_PRM, "Sending complete.")
+        Cmd(Function(m) m.I_PRM, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("20", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value)))
+        Cmd(Function(m) m.EWHA24AToolStripMenuItem, "Initialization complete.")
+        Ui.Run(Sub() Assert.Equal(85, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
+        ' Choosing a model in the model box initialises the controller to it.
+        Idle()
+        Ui.Clear()
+        Ui.Post(Sub() Ui.Forms.Main_Form.PRM0_Text.Text = "86:EWHA36A")
+        Ui.WaitMessage("Initialization complete.")
+        Ui.Run(Sub() Assert.Equal("86", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
+        Cmd(Function(m) m.EWM5H_20ToolStripMenuItem, "Initialization complete.")
+        Ui.Run(Sub()
+                   Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
+                   Assert.Equal("2000", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value))
+               End Sub)
+        Cmd(Function(m) m.EWHRT20AToolStripMenuItem, "Initialization complete.")
+        Ui.Run(Sub()
+                   Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
+                   Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible)
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+    End Sub
+
+    <Fact>
+    Public Sub MonitorShowsPositionAndIoWhileIdle()
+        StandIn.Connect(84, 0)
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.NOW_POS.Text = "0.00" And Ui.Forms.Main_Form.O_READY.BackColor = Drawing.Color.Magenta)
+        Ui.Run(Sub()
+                   Dim m = Ui.Forms.Main_Form
+                   Assert.Equal(Drawing.Color.Magenta, m.O_INPOS.BackColor)
+                   Assert.Equal(Drawing.Color.Silver, m.O_BUSY.BackColor)
+                   Assert.Equal(Drawing.Color.Silver, m.I_P0.BackColor)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModelMismatchDialogBranches()
+        StandIn.Connect(84, 0)
+        SelectModel("30:EWM5S*A-20", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Run(Sub()
+                   Assert.True(QI.InitButton.Visible)
+                   QI.StayButton.PerformClick()
+               End Sub)
+        Cmd(Function(m) m.W_PNT, "Points cannot be transmitted because the actuator type is different.")
+        SelectModel("31:EWM5S*A-40", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Clear()
+        Ui.Run(Sub() QI.DifferentButton.PerformClick())
+        Ui.WaitFor(Function() Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)) = 84 And Ui.Forms.Main_Form.Enabled)
+        Idle()
+        Assert.Empty(Ui.Snapshot())
+        SelectModel("31:EWM5S*A-40", True)
+        Ui.WaitFor(Function() QI.Visible)
+        Ui.Clear()
+        Ui.Run(Sub() QI.InitButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible)
+        Ui.Run(Sub()
+                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "32:EWM5H*A-20"
+                   Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
+               End Sub)
+        Ui.WaitMessage("Initialization complete.")
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Ui.Run(Sub() Assert.Equal("32", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
+        Ui.Run(Sub() Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
+    End Sub
+
+    <Fact>
+    Public Sub TypeMismatchDialogBranches()
+        StandIn.Connect(84, 0)
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.StayButton.PerformClick())
+        Cmd(Function(m) m.I_ZON, "Initialization cannot be done because the controller type is different.")
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.ChangeButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.PNT_hyouji.Visible And Ui.Forms.Main_Form.Enabled)
+        Cmd(Function(m) m.PNT, "Reception complete.")
+        SelectModel("84:EWHA12A", False)
+        Ui.WaitFor(Function() QT.Visible)
+        Ui.Run(Sub() QT.StartButton.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.COM設定.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NsSliderModelChange()
+        StandIn.Connect(86, 0)
+        Idle()
+        Ui.Clear()
+        Ui.Post(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick())
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+        Ui.Run(Sub()
+                   Dim sel = Ui.Forms.SelectForm_SelectController
+                   Assert.True(sel.SliderRadioButton.Checked)
+                   sel.SelectForm.Text = "33:EWM5H*A-40"
+                   sel.TYPE_SET.PerformClick()
+               End Sub)
+        Ui.WaitMessage("Initialization complete.")
+        Assert.Contains("Do you want to switch the controller to the NS slider?", Ui.Snapshot())
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+        Ui.Run(Sub()
+                   Dim m = Ui.Forms.Main_Form
+                   Assert.Equal(33, Int(Val(m.PRM0_Text.Text)))
+                   Assert.Equal("33", CStr(m.DataGrid_HandPointPRM.Item(1, 0).Value))
+                   Assert.Equal("4000", CStr(m.DataGrid_HandPointPRM.Item(1, 1).Value))
+                   Assert.False(m.NS_CHANGE.Visible)
+               End Sub)
+        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
+    End Sub
+
+    <Fact>
+    Public Sub ComPortChangeAndCloseWhileConnected()
+        StandIn.Connect(84, 0)
+        Idle()
+        Ui.Clear()
+        Ui.Answer("Cancel")
+        Ui.Post(Sub() Ui.Forms.Main_Form.Close())
+        Ui.WaitMessage("Do you want to save the data?")
+        Ui.Answer("Cancel")
+        Ui.Post(Sub() Ui.Forms.Main_Form.COM_SETTEI.PerformClick())
+        Ui.WaitFor(Function() Ui.Snapshot().Length = 2)
+        Cmd(Function(m) m.PNT, "Reception complete.")
+        StandIn.ToComWindow()
+        Ui.Run(Sub()
+                   Assert.False(Ui.Forms.COM設定.SerialPort1.IsOpen)
+                   Assert.False(Ui.Forms.Main_Form.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SilentControllerTimesOut()
+        StandIn.Connect(84, 0)
+        Idle()
+        Process.Start("kill", "-STOP " & StandIn.Pid).WaitForExit()
+        Try
+            ' A command is dropped after its question when the version check gets no answer.
+            Ui.Clear()
+            Ui.Post(Sub() Ui.Forms.Main_Form.PNT.PerformClick())
+            Ui.WaitMessage("Do you want to receive point data?")
+            Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
+            Assert.Equal(1, Ui.Snapshot().Length)
+            ' Connecting offers the controller choice again.
+            StandIn.ToComWindow()
+            Ui.Run(Sub()
+                       Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
+                       Ui.Forms.COM設定.COM_SET.PerformClick()
+                   End Sub)
+            Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.GroupBox1.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+        Finally
+            Process.Start("kill", "-CONT " & StandIn.Pid).WaitForExit()
+        End Try
+        Ui.Run(Sub()
+                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "84:EWHA12A"
+                   Ui.Forms.SelectForm_SelectController.PointCheckButton.Checked = True
+                   Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
+               End Sub)
+        Cmd(Function(m) m.PNT, "Reception complete.")
     End Sub
 End Class

@@ -4,7 +4,7 @@
 ''' user does: COM port change (or the first COM window), COM1, Set.
 ''' </summary>
 Friend Module StandIn
-    Private Pid As String
+    Public Pid As String
     Public Folder As String
 
     ''' <summary>Shows the COM window: at the first start, or by the main window's COM change.</summary>
@@ -30,8 +30,18 @@ Friend Module StandIn
         Pid = line.Split(" "c)(1).Substring(4).Trim()
         Environment.CurrentDirectory = Folder
         ToComWindow()
+        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit() Else AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Process.Start("kill", Pid).WaitForExit()
+        SetCom1()
+    End Sub
+
+    ''' <summary>Connects again to the running stand-in through the COM window.</summary>
+    Public Sub Reconnect()
+        ToComWindow()
+        SetCom1()
+    End Sub
+
+    Private Sub SetCom1()
         Ui.WaitFor(Function() Ui.Forms.COM設定.COM_BOX.Items.Contains("COM1"))
-        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit()
         Ui.Clear()
         Ui.Run(Sub()
                    Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
