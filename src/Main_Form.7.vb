@@ -317,6 +317,9 @@ Err_line:
         ' Mono's ToolStripComboBox raises TextChanged once more with the text from before the
         ' change, which Windows never does; that text was handled already.
         If PRM0_Text.Text = PRM0_Text_Handled Then Exit Sub
+        ' Parameter_No_Change clears the selection before it refills the list, and the model is
+        ' set again right after.
+        If PRM0_Text.Text = "" Then Exit Sub
         PRM0_Text_Handled = PRM0_Text.Text
 
         On Error GoTo err_line

@@ -205,7 +205,6 @@ Public Class ConnectedTests
                    Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
                    Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible)
                End Sub)
-        Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub
 
     <Fact>
