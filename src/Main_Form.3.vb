@@ -411,6 +411,10 @@ Partial Public Class Main_Form
                 ' with no dialog. A change between 84–90 and 30–33 opens the dialog with Init
                 ' allowed, and any other change hides Init. A stored model outside the three
                 ' groups opens no dialog.
+                ' A model chosen from the menus or the model box while this reply was awaited is
+                ' initialised next (command 15); until then the controller has the old model, so
+                ' it is neither compared nor taken.
+                If Button_Command = 15 Then Exit Select
                 If データ.DifferentCheck = False Then
                     Select Case データ.INIT_PRM_Menu
                         Case 84 To 90
