@@ -54,6 +54,10 @@ socat PTY,link="$DIR/COM1",raw,echo=0 EXEC:"mono $EXE $MODEL $TYPE $VERBOSE" </d
 PID=$!
 for _ in $(seq 50); do [ -e "$DIR/COM1" ] && break; sleep 0.1; done
 [ -e "$DIR/COM1" ] || { echo "start.sh: socat did not create $DIR/COM1" >&2; kill $PID 2>/dev/null; exit 1; }
+# Wait until the stand-in answers, so that the program's first command is not lost to its start-up.
+for _ in $(seq 20); do
+    timeout 2 bash -c "exec 3<>'$DIR/COM1'; printf '@?VER\r\n' >&3; read -r -t 1 _ <&3 && read -r -t 1 _ <&3" 2>/dev/null && break
+done
 
 if [ -n "$ONLY" ]; then
     echo "DIR=$DIR PID=$PID"

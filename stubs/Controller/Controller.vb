@@ -36,6 +36,13 @@ Module Controller
         Defaults(model) : Prm(13) = typ : Servo = 1
         For i = 0 To 63 : PMode(i) = "" : Next
         For i = 0 To 3 : ZA(i) = "" : ZB(i) = "" : Next
+        ' Warm-up: the queries run once unheard, so that the first real ones answer within the
+        ' program's short wait and are not slowed by compiling.
+        Outp = Stream.Null : Verbose = False
+        For Each q In {"@?VER", "@?POS", "@?PRM 0", "@?SRVO", "@READ PRM", "@READ PNT", "@READ ZON", "@READ DIO", "@READ ERR"}
+            Handle(q)
+        Next
+        Verbose = Array.IndexOf(args, "-v") >= 0
         Dim inp As Stream = Console.OpenStandardInput()
         Outp = Console.OpenStandardOutput()
         Dim buf(255) As Byte, line As New StringBuilder
