@@ -4,7 +4,7 @@
 <Collection("ui")>
 Public Class ConnectedTests
 
-    Private Shared ReadOnly Command As Reflection.FieldInfo = GetType(EVVIZO.Main_Form).GetField("Button_Command", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+    Friend Shared ReadOnly Command As Reflection.FieldInfo = GetType(EVVIZO.Main_Form).GetField("Button_Command", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
     ''' <summary>
     ''' Clicks a main window command once the command loop rests between monitor polls (a poll
@@ -27,11 +27,14 @@ Public Class ConnectedTests
         Return Ui.Snapshot()
     End Function
 
-    ''' <summary>Chooses a model and point/pulse type with the model change (CH_TYPE) while connected.</summary>
-    Private Shared Sub SelectModel(ByVal model As String, ByVal point As Boolean)
-        Idle()
-        Ui.Post(Sub() Ui.Forms.Main_Form.CH_TYPE.PerformClick())
-        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
+    ''' <summary>
+    ''' Opens the controller choice with open and picks model and point/pulse type there once the
+    ''' command loop waits for the choice (it clears TYPE_SET.Tag right before it waits).
+    ''' </summary>
+    Private Shared Sub ChooseModel(ByVal open As Action, ByVal model As String, ByVal point As Boolean)
+        Ui.Run(Sub() Ui.Forms.SelectForm_SelectController.TYPE_SET.Tag = "not waiting")
+        Ui.Post(open)
+        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And CStr(Ui.Forms.SelectForm_SelectController.TYPE_SET.Tag) = "")
         Ui.Run(Sub()
                    Dim sel = Ui.Forms.SelectForm_SelectController
                    sel.SelectForm.Text = model
@@ -39,6 +42,12 @@ Public Class ConnectedTests
                    sel.PalseCheckButton.Checked = Not point
                    sel.TYPE_SET.PerformClick()
                End Sub)
+    End Sub
+
+    ''' <summary>Chooses a model and point/pulse type with the model change (CH_TYPE) while connected.</summary>
+    Private Shared Sub SelectModel(ByVal model As String, ByVal point As Boolean)
+        Idle()
+        ChooseModel(Sub() Ui.Forms.Main_Form.CH_TYPE.PerformClick(), model, point)
     End Sub
 
     ''' <summary>The mismatch dialogs (default instances are per thread: read them on the UI thread).</summary>
@@ -195,7 +204,24 @@ Public Class ConnectedTests
         Ui.Post(Sub() Ui.Forms.Main_Form.PRM0_Text.Text = "86:EWHA36A")
         Ui.WaitMessage("Initialization complete.")
         Ui.Run(Sub() Assert.Equal("86", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
-        Cmd(Function(m) m.EWM5H_20ToolStripMenuItem, "Initialization complete.")
+        ' A model menu clicked while a monitor poll awaits the controller's model still
+        ' initialises the chosen model, with no mismatch dialog.
+        Dim clicked = False
+        Dim click As EventHandler = Sub()
+                                        Dim m = Ui.Forms.Main_Form
+                                        If Not clicked And CInt(Command.GetValue(m)) = 52 And m.受信データ.Text.Contains("86" & vbCrLf & "OK") Then
+                                            clicked = True
+                                            m.EWM5H_20ToolStripMenuItem.PerformClick()
+                                        End If
+                                    End Sub
+        Ui.Clear()
+        Ui.Run(Sub() AddHandler Ui.Forms.Main_Form.受信データ.TextChanged, click)
+        Try
+            Ui.WaitMessage("Initialization complete.")
+        Finally
+            Ui.Run(Sub() RemoveHandler Ui.Forms.Main_Form.受信データ.TextChanged, click)
+        End Try
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Ui.Run(Sub()
                    Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
                    Assert.Equal("2000", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value))
@@ -240,12 +266,7 @@ Public Class ConnectedTests
         SelectModel("31:EWM5S*A-40", True)
         Ui.WaitFor(Function() QI.Visible)
         Ui.Clear()
-        Ui.Run(Sub() QI.InitButton.PerformClick())
-        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible)
-        Ui.Run(Sub()
-                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "32:EWM5H*A-20"
-                   Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
-               End Sub)
+        ChooseModel(Sub() QI.InitButton.PerformClick(), "32:EWM5H*A-20", True)
         Ui.WaitMessage("Initialization complete.")
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Ui.Run(Sub() Assert.Equal("32", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
@@ -275,14 +296,7 @@ Public Class ConnectedTests
         StandIn.Connect(86, 0)
         Idle()
         Ui.Clear()
-        Ui.Post(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick())
-        Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And Ui.Forms.SelectForm_SelectController.TYPE_SET.Visible)
-        Ui.Run(Sub()
-                   Dim sel = Ui.Forms.SelectForm_SelectController
-                   Assert.True(sel.SliderRadioButton.Checked)
-                   sel.SelectForm.Text = "33:EWM5H*A-40"
-                   sel.TYPE_SET.PerformClick()
-               End Sub)
+        ChooseModel(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick(), "33:EWM5H*A-40", True)
         Ui.WaitMessage("Initialization complete.")
         Assert.Contains("Do you want to switch the controller to the NS slider?", Ui.Snapshot())
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
@@ -292,6 +306,7 @@ Public Class ConnectedTests
                    Assert.Equal("33", CStr(m.DataGrid_HandPointPRM.Item(1, 0).Value))
                    Assert.Equal("4000", CStr(m.DataGrid_HandPointPRM.Item(1, 1).Value))
                    Assert.False(m.NS_CHANGE.Visible)
+                   Assert.True(Ui.Forms.SelectForm_SelectController.SliderRadioButton.Checked)
                End Sub)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub

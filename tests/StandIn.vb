@@ -21,7 +21,7 @@ Friend Module StandIn
     End Sub
 
     Public Sub Connect(ByVal model As Integer, ByVal type As Integer)
-        Dim root = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
+        Dim root = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location), "../../../.."))
         Dim p = Process.Start(New ProcessStartInfo("bash", $"{root}/stubs/start.sh --only {model} {type}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim line = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
@@ -30,7 +30,7 @@ Friend Module StandIn
         Pid = line.Split(" "c)(1).Substring(4).Trim()
         Environment.CurrentDirectory = Folder
         ToComWindow()
-        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit() Else AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Process.Start("kill", Pid).WaitForExit()
+        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit() Else AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Process.Start("kill", Pid).WaitForExit()
         SetCom1()
     End Sub
 

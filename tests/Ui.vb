@@ -79,17 +79,24 @@ Friend Module Ui
         SyncLock Lock
             If UiThread IsNot Nothing Then Return
             Dim ready As New ManualResetEvent(False)
+            Dim failure As Exception = Nothing
             UiThread = New Thread(Sub()
-                                      Anchor = New Form With {.ShowInTaskbar = False, .Opacity = 0}
-                                      Dim h = Anchor.Handle
-                                      Answerer = New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                                      Try
+                                          Anchor = New Form With {.ShowInTaskbar = False, .Opacity = 0}
+                                          Dim h = Anchor.Handle
+                                          Answerer = New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+                                      Catch ex As Exception
+                                          failure = ex
+                                      End Try
                                       ready.Set()
-                                      Application.Run()
+                                      If failure Is Nothing Then Application.Run()
                                   End Sub)
             UiThread.SetApartmentState(ApartmentState.STA)
             UiThread.IsBackground = True
             UiThread.Start()
             ready.WaitOne()
+            ' A UI thread that cannot start (no display) fails the test instead of hanging it.
+            If failure IsNot Nothing Then Throw New Exception("the UI thread did not start", failure)
         End SyncLock
     End Sub
 
