@@ -27,17 +27,34 @@ Public Class ConnectedTests
         Return Ui.Snapshot()
     End Function
 
+    ''' <summary>Picks a model by its code in the controller choice, as a user does: family, then model.</summary>
+    Private Shared Sub Pick(ByVal sel As EVVIZO.SelectForm_SelectController, ByVal model As Integer)
+        If model >= 84 Then
+            sel.HandRadioButton.Checked = True
+        ElseIf model >= 50 Then
+            sel.RotaryRadioButton.Checked = True
+        Else
+            sel.SliderRadioButton.Checked = True
+        End If
+        sel.SelectForm.Text = sel.SelectForm.Items.Cast(Of String)().First(Function(t) t.StartsWith(model & ":"))
+    End Sub
+
+    ''' <summary>A model of the parameter initialisation menu: family 0 hand, 1 NS slider, 2 rotary.</summary>
+    Private Shared Function ModelMenu(ByVal m As EVVIZO.Main_Form, ByVal family As Integer, ByVal index As Integer) As ToolStripItem
+        Return CType(m.初期化パラメータToolStripMenuItem.DropDownItems(family), ToolStripMenuItem).DropDownItems(index)
+    End Function
+
     ''' <summary>
     ''' Opens the controller choice with open and picks model and point/pulse type there once the
     ''' command loop waits for the choice (it clears TYPE_SET.Tag right before it waits).
     ''' </summary>
-    Private Shared Sub ChooseModel(ByVal open As Action, ByVal model As String, ByVal point As Boolean)
+    Private Shared Sub ChooseModel(ByVal open As Action, ByVal model As Integer, ByVal point As Boolean)
         Ui.Run(Sub() Ui.Forms.SelectForm_SelectController.TYPE_SET.Tag = "not waiting")
         Ui.Post(open)
         Ui.WaitFor(Function() Ui.Forms.SelectForm_SelectController.Visible And CStr(Ui.Forms.SelectForm_SelectController.TYPE_SET.Tag) = "")
         Ui.Run(Sub()
                    Dim sel = Ui.Forms.SelectForm_SelectController
-                   sel.SelectForm.Text = model
+                   Pick(sel, model)
                    sel.PointCheckButton.Checked = point
                    sel.PalseCheckButton.Checked = Not point
                    sel.TYPE_SET.PerformClick()
@@ -45,7 +62,7 @@ Public Class ConnectedTests
     End Sub
 
     ''' <summary>Chooses a model and point/pulse type with the model change (CH_TYPE) while connected.</summary>
-    Private Shared Sub SelectModel(ByVal model As String, ByVal point As Boolean)
+    Private Shared Sub SelectModel(ByVal model As Integer, ByVal point As Boolean)
         Idle()
         ChooseModel(Sub() Ui.Forms.Main_Form.CH_TYPE.PerformClick(), model, point)
     End Sub
@@ -196,12 +213,12 @@ Public Class ConnectedTests
         Cmd(Function(m) m.W_PRM, "Sending complete.")
         Cmd(Function(m) m.I_PRM, "Initialization complete.")
         Ui.Run(Sub() Assert.Equal("20", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value)))
-        Cmd(Function(m) m.EWHA24AToolStripMenuItem, "Initialization complete.")
+        Cmd(Function(m) ModelMenu(m, 0, 1), "Initialization complete.")
         Ui.Run(Sub() Assert.Equal(85, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text))))
         ' Choosing a model in the model box initialises the controller to it.
         Idle()
         Ui.Clear()
-        Ui.Post(Sub() Ui.Forms.Main_Form.PRM0_Text.Text = "86:EWHA36A")
+        Ui.Post(Sub() Ui.Forms.Main_Form.PRM0_Text.Text = CStr(Ui.Forms.Main_Form.PRM0_Text.Items(2)))
         Ui.WaitMessage("Initialization complete.")
         Ui.Run(Sub() Assert.Equal("86", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
         ' A model menu clicked while a monitor poll awaits the controller's model still
@@ -211,7 +228,7 @@ Public Class ConnectedTests
                                         Dim m = Ui.Forms.Main_Form
                                         If Not clicked And CInt(Command.GetValue(m)) = 52 And m.受信データ.Text.Contains("86" & vbCrLf & "OK") Then
                                             clicked = True
-                                            m.EWM5H_20ToolStripMenuItem.PerformClick()
+                                            ModelMenu(m, 1, 2).PerformClick()
                                         End If
                                     End Sub
         Ui.Clear()
@@ -226,7 +243,7 @@ Public Class ConnectedTests
                    Assert.Equal(32, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
                    Assert.Equal("2000", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 1).Value))
                End Sub)
-        Cmd(Function(m) m.EWHRT20AToolStripMenuItem, "Initialization complete.")
+        Cmd(Function(m) ModelMenu(m, 2, 4), "Initialization complete.")
         Ui.Run(Sub()
                    Assert.Equal(64, Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)))
                    Assert.True(Ui.Forms.Main_Form.DataGrid_RotaryPointPRM.Visible)
@@ -249,24 +266,24 @@ Public Class ConnectedTests
     <Fact>
     Public Sub ModelMismatchDialogBranches()
         StandIn.Connect(84, 0)
-        SelectModel("30:EWM5S*A-20", True)
+        SelectModel(30, True)
         Ui.WaitFor(Function() QI.Visible)
         Ui.Run(Sub()
                    Assert.True(QI.InitButton.Visible)
                    QI.StayButton.PerformClick()
                End Sub)
         Cmd(Function(m) m.W_PNT, "Points cannot be transmitted because the actuator type is different.")
-        SelectModel("31:EWM5S*A-40", True)
+        SelectModel(31, True)
         Ui.WaitFor(Function() QI.Visible)
         Ui.Clear()
         Ui.Run(Sub() QI.DifferentButton.PerformClick())
         Ui.WaitFor(Function() Int(Val(Ui.Forms.Main_Form.PRM0_Text.Text)) = 84 And Ui.Forms.Main_Form.Enabled)
         Idle()
         Assert.Empty(Ui.Snapshot())
-        SelectModel("31:EWM5S*A-40", True)
+        SelectModel(31, True)
         Ui.WaitFor(Function() QI.Visible)
         Ui.Clear()
-        ChooseModel(Sub() QI.InitButton.PerformClick(), "32:EWM5H*A-20", True)
+        ChooseModel(Sub() QI.InitButton.PerformClick(), 32, True)
         Ui.WaitMessage("Initialization complete.")
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Ui.Run(Sub() Assert.Equal("32", CStr(Ui.Forms.Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)))
@@ -276,16 +293,16 @@ Public Class ConnectedTests
     <Fact>
     Public Sub TypeMismatchDialogBranches()
         StandIn.Connect(84, 0)
-        SelectModel("84:EWHA12A", False)
+        SelectModel(84, False)
         Ui.WaitFor(Function() QT.Visible)
         Ui.Run(Sub() QT.StayButton.PerformClick())
         Cmd(Function(m) m.I_ZON, "Initialization cannot be done because the controller type is different.")
-        SelectModel("84:EWHA12A", False)
+        SelectModel(84, False)
         Ui.WaitFor(Function() QT.Visible)
         Ui.Run(Sub() QT.ChangeButton.PerformClick())
         Ui.WaitFor(Function() Ui.Forms.Main_Form.PNT_hyouji.Visible And Ui.Forms.Main_Form.Enabled)
         Cmd(Function(m) m.PNT, "Reception complete.")
-        SelectModel("84:EWHA12A", False)
+        SelectModel(84, False)
         Ui.WaitFor(Function() QT.Visible)
         Ui.Run(Sub() QT.StartButton.PerformClick())
         Ui.WaitFor(Function() Ui.Forms.COM設定.Visible)
@@ -296,7 +313,7 @@ Public Class ConnectedTests
         StandIn.Connect(86, 0)
         Idle()
         Ui.Clear()
-        ChooseModel(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick(), "33:EWM5H*A-40", True)
+        ChooseModel(Sub() Ui.Forms.Main_Form.NS_CHANGE.PerformClick(), 33, True)
         Ui.WaitMessage("Initialization complete.")
         Assert.Contains("Do you want to switch the controller to the NS slider?", Ui.Snapshot())
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
@@ -353,7 +370,7 @@ Public Class ConnectedTests
             Process.Start("kill", "-CONT " & StandIn.Pid).WaitForExit()
         End Try
         Ui.Run(Sub()
-                   Ui.Forms.SelectForm_SelectController.SelectForm.Text = "84:EWHA12A"
+                   Pick(Ui.Forms.SelectForm_SelectController, 84)
                    Ui.Forms.SelectForm_SelectController.PointCheckButton.Checked = True
                    Ui.Forms.SelectForm_SelectController.TYPE_SET.PerformClick()
                End Sub)
