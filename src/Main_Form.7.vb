@@ -688,9 +688,10 @@ Err_line:
 
     Private Sub STOP_SOUSIN()
         STOP_STANDBY = False
-        ' The stop is sent as the control character 3.
+        ' The stop is sent as the control character 3. Its answer, the interrupted command's own
+        ' reply (STOP), is left to the receive wait that calls this, which reads it with that
+        ' command's reply code; a jog step (23) does not count STOP as an error.
         command_sousin(Chr(3), False)
-        jusin_kaisuu_hyouji(2, "", False)
 
         Stop_Command = True
         STOP_C.Enabled = True

@@ -16,7 +16,7 @@ Module Controller
     Dim ZA(3) As String, ZB(3) As String
     Dim ErrHist As New List(Of Integer)
     Dim Alarm, Org, Servo, Brake, Press As Integer
-    Dim Pos As Double, Holding, Moving, Cancel As Boolean
+    Dim Pos As Double, Holding, Moving As Boolean, MoveId As Integer
     Dim MoveKind As String = "", MovePnt As Integer
     Dim Block As String = ""
     Dim Outp As Stream, Lk As New Object, Verbose As Boolean
@@ -47,7 +47,7 @@ Module Controller
                     Case 3      ' Ctrl-C: stop a running move (its reply becomes STOP), else nothing
                         SyncLock Lk
                             Log("< ^C")
-                            If Moving Then Cancel = True
+                            If Moving Then StopMove()
                         End SyncLock
                     Case 26     ' Ctrl-Z: end of a @WRITE block
                         SyncLock Lk
@@ -147,7 +147,7 @@ Module Controller
             Case "@SRVO", "@BRK", "@PRESS"
                 If Not ok OrElse (v <> 0 And v <> 1) Then Reply("NG 2") : Return
                 If w = "@SRVO" Then
-                    Servo = v : If v = 0 And Moving Then Cancel = True
+                    Servo = v : If v = 0 And Moving Then StopMove()
                 ElseIf w = "@BRK" Then
                     Brake = v
                 Else
@@ -305,8 +305,8 @@ Module Controller
         End Select
         If Math.Abs(tgt) > L + 0.005 Then Fail(2) : Return
         If w <> "@X+" And w <> "@X-" Then secs = Math.Max(secs, 0.5 + Math.Min(1.0, Math.Abs(tgt - Pos) / L))
-        MoveKind = w : Moving = True : Cancel = False : Holding = False
-        Dim t As New Thread(Sub() RunMove(w, tgt, secs, hold))
+        MoveKind = w : Moving = True : Holding = False : MoveId += 1
+        Dim id = MoveId, t As New Thread(Sub() RunMove(w, tgt, secs, hold, id))
         t.IsBackground = True : t.Start()
     End Sub
 
@@ -316,7 +316,12 @@ Module Controller
         Reply("NG " & code)
     End Sub
 
-    Sub RunMove(ByVal w As String, ByVal tgt As Double, ByVal secs As Double, ByVal hold As Boolean)
+    ' A stopped move halts where it is and answers STOP at once; its thread then ends quietly.
+    Sub StopMove()
+        MoveId += 1 : Moving = False : MoveKind = "" : Reply("STOP")
+    End Sub
+
+    Sub RunMove(ByVal w As String, ByVal tgt As Double, ByVal secs As Double, ByVal hold As Boolean, ByVal id As Integer)
         Dim p0 As Double, steps = Math.Max(1, CInt(secs / 0.05))
         SyncLock Lk
             p0 = Pos
@@ -324,11 +329,12 @@ Module Controller
         For k = 1 To steps
             Thread.Sleep(50)
             SyncLock Lk
-                If Cancel Then Moving = False : MoveKind = "" : Reply("STOP") : Return
+                If id <> MoveId Then Return
                 Pos = Math.Round(p0 + (tgt - p0) * k / steps, 2)
             End SyncLock
         Next
         SyncLock Lk
+            If id <> MoveId Then Return
             Pos = tgt : Moving = False : MoveKind = "" : Holding = hold
             If w = "@ORG" Then Org = 1 : Alarm = 0
             If w = "@GMAX" Then Prm(31) = CInt(Math.Round(tgt * 100))
