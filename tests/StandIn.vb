@@ -4,7 +4,7 @@
 ''' user does: COM port change (or the first COM window), COM1, Set.
 ''' </summary>
 Friend Module StandIn
-    Private Pid As String
+    Public Pid As String
     Public Folder As String
 
     ''' <summary>Shows the COM window: at the first start, or by the main window's COM change.</summary>
@@ -22,16 +22,16 @@ Friend Module StandIn
 
     Public Sub Connect(ByVal model As Integer, ByVal type As Integer)
         Dim root = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
-        Dim p = Process.Start(New ProcessStartInfo("bash", $"{root}/stubs/start.sh --only {model} {type}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim p = Process.Start(New ProcessStartInfo("bash", $"{root}/stubs/start.sh -v --only {model} {type}") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim line = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
+        p.WaitForExit(10000)
         Dim old = Pid
         Folder = line.Split(" "c)(0).Substring(4)
         Pid = line.Split(" "c)(1).Substring(4).Trim()
         Environment.CurrentDirectory = Folder
         ToComWindow()
         Ui.WaitFor(Function() Ui.Forms.COM設定.COM_BOX.Items.Contains("COM1"))
-        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit()
+        If old IsNot Nothing Then Process.Start("kill", old).WaitForExit(10000)
         Ui.Clear()
         Ui.Run(Sub()
                    Ui.Forms.COM設定.COM_BOX.SelectedItem = "COM1"
@@ -40,3 +40,16 @@ Friend Module StandIn
         Ui.WaitFor(Function() Ui.Forms.Main_Form.Visible And Ui.Forms.Main_Form.PRM0_Text.Text <> "" And Ui.Forms.Main_Form.R_ERR.Enabled, 30)
     End Sub
 End Module
+
+''' <summary>Stops the last stand-in when the "ui" collection is done.</summary>
+<CollectionDefinition("ui")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of UiCollection.LastStandIn)
+
+    Public Class LastStandIn
+        Implements IDisposable
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If StandIn.Pid IsNot Nothing Then Process.Start("kill", StandIn.Pid).WaitForExit(10000)
+        End Sub
+    End Class
+End Class
