@@ -2223,6 +2223,9 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     ' ReturnButton.Tag "OK" is set only here, after the teaching result was
                     ' written.
                     TeachingForm.ReturnButton.Tag = "OK"
+                    ' Direct teaching turned the servo off; 49 turns it on again, as after the
+                    ' other ends of direct teaching.
+                    If TeachingForm.Direct_Input.Checked = True Then Button_Command = 49
                 Case 48
                     Bar_Start()
                     jusin_kaisuu_hyoujinashi_Saisyo()
