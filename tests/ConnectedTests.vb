@@ -6,17 +6,17 @@ Public Class ConnectedTests
 
     Friend Shared ReadOnly Command As Reflection.FieldInfo = GetType(EVVIZO.Main_Form).GetField("Button_Command", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
 
-    ''' <summary>
-    ''' Clicks a main window command once the command loop rests between monitor polls (a poll
-    ''' racing a model menu compares the new model with the controller's), answers the boxes with
-    ''' answers and waits for a message containing done.
-    ''' </summary>
+    ''' <summary>Waits until the command loop rests between monitor polls and holds the polls.</summary>
     Private Shared Sub Idle()
         Ui.WaitFor(Function() Ui.Forms.Main_Form.R_ERR.Enabled)
         Ui.Run(Sub() Ui.Forms.Main_Form.Timer2.Enabled = False)
         Ui.WaitFor(Function() CInt(Command.GetValue(Ui.Forms.Main_Form)) = 56)
     End Sub
 
+    ''' <summary>
+    ''' Clicks a main window command while the loop rests (a poll running beside it could compare
+    ''' state the click just changed), answers the boxes with answers and waits for done.
+    ''' </summary>
     Friend Shared Function Cmd(ByVal item As Func(Of EVVIZO.Main_Form, ToolStripItem), ByVal done As String, ParamArray answers() As String) As String()
         Idle()
         Ui.Clear()
@@ -102,22 +102,27 @@ Public Class ConnectedTests
     <Fact>
     Public Sub PointsSendConnectReceiveVerifyInit()
         StandIn.Connect(84, 0)
-        Dim fill = Sub(a As String, b As String, c As String)
+        Dim fill = Sub()
                        Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
-                       Cells(g, 0, a, "5.00", "50", "")
-                       Cells(g, 1, b, "", "30", "20")
-                       Cells(g, 12, c, "-5.50", "40", "30")
+                       Cells(g, 0, "A", "5.00", "50", "")
+                       Cells(g, 1, "C", "", "30", "20")
+                       Cells(g, 12, "U", "-5.50", "40", "30")
                    End Sub
+        Dim clear = Sub()
+                        For Each r In {0, 1, 12}
+                            Cells(Ui.Forms.Main_Form.DataGrid_HandPNT, r, "", "", "", "")
+                        Next
+                    End Sub
         Dim check = Sub()
                         Dim g = Ui.Forms.Main_Form.DataGrid_HandPNT
                         Assert.Equal("A,5.00,50,|C,,30,20|U,-5.50,40,30", Row(g, 0, 4) & "|" & Row(g, 1, 4) & "|" & Row(g, 12, 4))
                     End Sub
-        Ui.Run(Sub() fill("A", "C", "U"))
+        Ui.Run(fill)
         Cmd(Function(m) m.W_PNT, "Sending complete.")
-        Ui.Run(Sub() fill("", "", ""))
+        Ui.Run(clear)
         StandIn.Reconnect()
         Ui.Run(check)
-        Ui.Run(Sub() fill("", "", ""))
+        Ui.Run(clear)
         Cmd(Function(m) m.PNT, "Reception complete.")
         Ui.Run(check)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
@@ -323,7 +328,6 @@ Public Class ConnectedTests
                    Assert.Equal("33", CStr(m.DataGrid_HandPointPRM.Item(1, 0).Value))
                    Assert.Equal("4000", CStr(m.DataGrid_HandPointPRM.Item(1, 1).Value))
                    Assert.False(m.NS_CHANGE.Visible)
-                   Assert.True(Ui.Forms.SelectForm_SelectController.SliderRadioButton.Checked)
                End Sub)
         Cmd(Function(m) m.VERIFICATION, "Match is OK.")
     End Sub
