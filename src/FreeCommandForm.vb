@@ -129,7 +129,9 @@ Public Class FreeCommandForm
         Next muCnt01
         PutSendDataPosition = 0             '送信キー入力オフセットクリア
         SendTiming = False
-        Timer1.Enabled = True               '制御
+        ' Return may have hidden the form during the DoEvents above; the timer then stays off, or
+        ' the hidden terminal would go on reading the main window's replies.
+        Timer1.Enabled = Visible            '制御
     End Sub
 
     Private Sub command_jusin()
@@ -203,7 +205,7 @@ Public Class FreeCommandForm
             End If
         End While
 LogicExit:                          '何もないときはタイマーを生かしてCancel
-        Timer1.Enabled = True               '制御
+        Timer1.Enabled = Visible            '制御 (off when Return came during the read, as above)
     End Sub
 
     'Timer1
