@@ -312,7 +312,7 @@ Err_line:
 
     End Sub
 
-    Private Sub PRM0_Text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRM0_Text.TextChanged
+    Friend Sub PRM0_Text_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRM0_Text.TextChanged
 
         ' Mono's ToolStripComboBox raises TextChanged once more with the text from before the
         ' change, which Windows never does; that text was handled already.

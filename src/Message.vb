@@ -527,6 +527,10 @@ Module メッセージ
                 Main_Form.PRM0_Text.Text = "84:EWHA12A"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
         End Select
+        ' Mono's combo box keeps its old text inside after it was given a text not in its list, and
+        ' raises no TextChanged when that old text comes back, so the handler is run here. Where
+        ' the event came, the handler has seen this text already and returns at once.
+        Main_Form.PRM0_Text_TextChanged(Main_Form.PRM0_Text, EventArgs.Empty)
 
         ' Codes 30–33 fall to Case Else and get the "pushing" captions. Only 84–90 get the
         ' "gripping" captions. The rotary branch leaves the SetU_Haji captions as they were.

@@ -184,6 +184,8 @@ Public Class OfflineTests
         Assert.StartsWith("EWHA24A,,,,,,,,""", lines(0))
         Assert.Equal("P0=,A,5.00,20,,""first, point"",,,,", lines(1))
         Assert.Equal({"PRM3=,**,,,,,,,,", "PRM4=,50,,,,,,,,"}, lines.Skip(68).Take(2))
+        ' Opened on another family (set by the select form), the file brings its own back.
+        StartOffline("31:EWM5S*A-40", True)
         Ui.Run(Sub()
                    Grid("DataGrid_HandPNT").Item(5, 0).Value = ""
                    Grid("DataGrid_HandPointPRM").Item(1, 3).Value = "100"
@@ -193,6 +195,8 @@ Public Class OfflineTests
         Ui.Run(Sub()
                    Assert.Equal("first, point", CStr(Grid("DataGrid_HandPNT").Item(5, 0).Value))
                    Assert.Equal("50", CStr(Grid("DataGrid_HandPointPRM").Item(1, 3).Value))
+                   Assert.Equal("84 - 90", CStr(Grid("DataGrid_HandPointPRM").Item(2, 0).Value))
+                   Assert.EndsWith("(Hand)", Ui.Forms.Main_Form.Text)
                End Sub)
     End Sub
 
@@ -288,7 +292,8 @@ Public Class OfflineTests
                 End Sub)
         Ui.WaitFor(Function() Ui.Snapshot().Length = 1)
         Assert.Equal(message, Ui.Snapshot()(0))
-        If target = "SetA_KyoriTextBox" Then Assert.Equal("35", Ui.Read(Function() Ui.Forms.Main_Form.SetA_SpeedTextBox.Text))
+        ' The maximum is set once the answered message box has returned.
+        If target = "SetA_KyoriTextBox" Then Ui.WaitFor(Function() Ui.Forms.Main_Form.SetA_SpeedTextBox.Text = "35")
     End Sub
 
     <Fact>
