@@ -236,6 +236,12 @@ LogicExit:                          '何もないときはタイマーを生か�
         End If
     End Sub
 
+    ' Mono's text box runs its own undo for Ctrl+Z before KeyPress, and that undo breaks on the
+    ' rewritten log. Handled here, the key still reaches KeyPress, which sends ^Z.
+    Private Sub CommunucationText_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CommunucationText.KeyDown
+        If e.Control And e.KeyCode = Keys.Z Then e.Handled = True
+    End Sub
+
     '2012.10.23 その場でコピーが取れないため、一応。
     Private Sub CommunucationText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CommunucationText.KeyPress
         ' The caret is moved to the end so typed characters always go at the bottom.

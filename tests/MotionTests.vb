@@ -316,8 +316,19 @@ Public Class MotionTests
         Ui.WaitFor(Function() shown("OK"))
         Dim p = Ui.Read(Function() CDbl(Val(f.CommunucationText.Text)))
         Assert.InRange(p, -4.9, -0.1)
-        ' a parameter block closed by Ctrl-Z
-        Type("@WRITE PRM" & vbCr, "PRM35=25" & vbCr, Chr(26), "@?PRM 35" & vbCr)
+        ' a parameter block closed by Ctrl-Z from the keyboard, past the text box's own keys: the
+        ' log stays
+        Type("@WRITE PRM" & vbCr)
+        Mouse(f.CommunucationText, True)
+        Mouse(f.CommunucationText, False)
+        Process.Start("xdotool", "type PRM35=25").WaitForExit(10000)
+        Process.Start("xdotool", "key Return").WaitForExit(10000)
+        Thread.Sleep(500)
+        Dim log = Ui.Read(Function() f.CommunucationText.Text)
+        Process.Start("xdotool", "key ctrl+z").WaitForExit(10000)
+        Ui.WaitFor(Function() f.CommunucationText.Text <> log And f.CommunucationText.Text.EndsWith("OK" & vbCrLf))
+        Assert.StartsWith(log, Ui.Read(Function() f.CommunucationText.Text))
+        Type("@?PRM 35" & vbCr)
         Ui.WaitFor(Function() shown("25" & vbCrLf & "OK"))
         ' the table buttons answer in the right box
         Ui.Run(Sub() f.ZoneReceiveButton.PerformClick())
