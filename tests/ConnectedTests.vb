@@ -258,7 +258,13 @@ Public Class ConnectedTests
     <Fact>
     Public Sub MonitorShowsPositionAndIoWhileIdle()
         StandIn.Connect(84, 0)
-        Ui.WaitFor(Function() Ui.Forms.Main_Form.NOW_POS.Text = "0.00" And Ui.Forms.Main_Form.O_READY.BackColor = Drawing.Color.Magenta)
+        ' The window outlives earlier tests, so its lamps are blanked and a fresh reading is awaited.
+        Dim lamps = Function(m As Main_Form) {m.O_INPOS, m.O_BUSY, m.O_READY, m.I_P0}
+        Ui.Run(Sub()
+                   For Each l In lamps(Ui.Forms.Main_Form) : l.BackColor = Drawing.Color.Black : Next
+               End Sub)
+        Ui.WaitFor(Function() Ui.Forms.Main_Form.NOW_POS.Text = "0.00" And Ui.Forms.Main_Form.O_READY.BackColor = Drawing.Color.Magenta And
+                       Not lamps(Ui.Forms.Main_Form).Any(Function(l) l.BackColor = Drawing.Color.Black))
         Ui.Run(Sub()
                    Dim m = Ui.Forms.Main_Form
                    Assert.Equal(Drawing.Color.Magenta, m.O_INPOS.BackColor)

@@ -301,7 +301,10 @@ Public Class MotionTests
         Dim shown = Function(s As String) f.CommunucationText.Text.Contains(s)
         Idle()
         Ui.Run(Sub() m.COMMAND_Button.PerformClick())
-        Ui.WaitFor(Function() f.Visible And Not m.Visible And f.ZoneReceiveButton.Enabled)
+        ' The hand-over clears the send buffer with DoEvents between; keys typed before the main
+        ' loop has returned would be cleared with it.
+        Ui.WaitFor(Function() f.Visible And Not m.Visible And f.ZoneReceiveButton.Enabled And
+                       Not New StackTrace().GetFrames().Any(Function(s) s.GetMethod().Name = "M_LOOP_1"))
         Type("@?VER" & vbCr)
         Ui.WaitFor(Function() shown("1.05"))
         ' a typo, and a move to a point that does not exist (an alarm): NG
