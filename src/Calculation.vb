@@ -47,7 +47,7 @@ Module Calculation
                 KasokuRate = 14000
                 PulseCompare = 0.0010737865
         End Select
-        ' Only the size of the move counts, while the rotary calculation keeps the sign.
+        ' Only the size of the move counts, as in the rotary calculation.
         TotalKyori = Math.Abs(kyori)
         Maxsokudo = sokudo
         ' kasoku is a percentage of the model's rate. For example, 50% of 500 gives 250 mm/s².
@@ -182,8 +182,8 @@ Module Calculation
         Dim inatia2, r, k, KasokuBase, KasokuRoot As Single
         Dim Pulse, Kyori_Kaiten As Single
         ' Rotary distance is in degrees and speed in revolutions per second, so 360 appears
-        ' wherever the two meet.
-        TotalKyori = kyori
+        ' wherever the two meet. Only the size of the move counts.
+        TotalKyori = Math.Abs(kyori)
 
         Select Case RoboNo
             Case 50, 63 To 66 'ﾛｰﾀﾘｰ ﾓｰﾀｰ

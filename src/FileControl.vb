@@ -604,6 +604,8 @@ Data_Read_End:
         MsgBox("Completed.", MsgBoxStyle.OkOnly, "open")
         Exit Sub        'エラー処理
 err_exit:
+        ' A read error leaves file number 1 open, and the next save or open would fail on it.
+        FileClose(1)
         MsgBox("A file may be open. Check the files.", MsgBoxStyle.Critical, "open")
     End Sub
     '************************************
@@ -879,7 +881,7 @@ err_exit:
                         For i = 0 To 5
                             For j = 0 To PNTNum - 1
                                 Select Case i
-                                    Case 0, 1, 3
+                                    Case 0, 1, 2, 3
                                         ' Row j is drawn at Top + (j + 2) * 15, below the title at
                                         ' Top and the headers at Top + 15. Row 0 lands at Top + 30
                                         ' and row 3 at Top + 75.

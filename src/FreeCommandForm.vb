@@ -254,6 +254,7 @@ LogicExit:                          '何もないときはタイマーを生か�
         typeKey = e.KeyChar
         ' Ctrl+C and Ctrl+Z drop anything already typed and are sent alone at index 0.
         If typeKey = Chr(3) Then                 'キー無効のとき(ＣＴＲＬ＋ＣでIBM SUPPORTを実行制御
+            Array.Clear(データ.SendData, 0, データ.SendData.Length)
             データ.SendData(0) = 3
             PutSendDataPosition = 1
             SendTiming = True
@@ -270,10 +271,11 @@ LogicExit:                          '何もないときはタイマーを生か�
             PutSendDataPosition = PutSendDataPosition + 1
             SendTiming = True                       '送信開始
         ElseIf typeKey = Chr(26) Then
+            Array.Clear(データ.SendData, 0, データ.SendData.Length)
             データ.SendData(0) = 26
             PutSendDataPosition = 1
             SendTiming = True
-        Else
+        ElseIf PutSendDataPosition < データ.SendDataNumber - 2 Then    ' room is kept for CR LF; more is not sent
             データ.SendData(PutSendDataPosition) = Asc(e.KeyChar)        '送信データ格納
             PutSendDataPosition = PutSendDataPosition + 1           '送信オフセット
         End If
@@ -295,8 +297,9 @@ LogicExit:                          '何もないときはタイマーを生か�
     Private Sub PointParameterZone(ByVal command As String)
         If COM設定.SerialPort1.IsOpen = False Then Exit Sub     '回線OFFだったら戻る
         Dim muCnt01 As Integer
-        ' The command is copied from index 0. The byte after it must be zero, which holds because
-        ' every send clears the buffer.
+        ' The command is copied from index 0. The byte after it must be zero, so a typed line not
+        ' yet sent is cleared first.
+        Array.Clear(データ.SendData, 0, データ.SendData.Length)
         For muCnt01 = 0 To Len(command) - 1
             データ.SendData(muCnt01) = Asc(Mid(command, muCnt01 + 1, 1))
         Next muCnt01

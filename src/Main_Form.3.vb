@@ -699,7 +699,8 @@ L21:
                     outou = False
                     Exit Sub
                 ElseIf InStr(jusin, "STOP") <> False Then
-                    jusin = Mid(jusin, InStr(jusin, "STOP"), Len(jusin) - InStr(jusin, "STOP") - Len("STOP"))
+                    ' As for NG, the text from STOP on is kept, less the CR LF and NUL after it.
+                    jusin = Mid(jusin, InStr(jusin, "STOP"), Len(jusin) - InStr(jusin, "STOP") - 2)
 
                     tuusin_error = True
                     NG_Box.Text = Clock_Hyouji.Text + vbCrLf + jusin

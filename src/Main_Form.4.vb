@@ -18,27 +18,27 @@ Partial Public Class Main_Form
         Dim RType As Byte
 
         受信データ.Text = ""
-        kaisuu = 0
 
 Retry0:
 
         My.Application.DoEvents()
         s1 = ""
         RType = 0
-        ' kaisuu is not reset between passes, so each pass keeps reading RendData from the index
-        ' where the last one stopped. The GoTo loop ends only when outou is False after a call.
+        ' Each pass reads RendData from index 0, where command_jusin puts the reply. The GoTo
+        ' loop ends only when outou is False after a call.
+        kaisuu = 0
         command_jusin(1, False)
         If outou = False Then
             Exit Sub
         End If
 
         My.Application.DoEvents()
-        ' The body runs once before the terminator test, so the first character is appended even
-        ' when it is Chr(0).
-        Do
+        ' The terminator is tested before each character, so a reply that starts with Chr(0)
+        ' appends nothing.
+        Do Until Chr(データ.RendData(kaisuu)) = Chr(0)
             s1 = s1 + Chr(データ.RendData(kaisuu))
             kaisuu = kaisuu + 1
-        Loop Until Chr(データ.RendData(kaisuu)) = Chr(0)
+        Loop
         受信データ.Text = 受信データ.Text + s1
         My.Application.DoEvents()
         GoTo Retry0

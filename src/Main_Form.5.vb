@@ -1591,7 +1591,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                                     Next
                                 Next
                             Case Else
-                                For Main_Form_Timer1_Tick_kazu_X = 1 To 0
+                                For Main_Form_Timer1_Tick_kazu_X = 1 To 6
                                     For Main_Form_Timer1_Tick_kazu = 0 To データ.PNTNum - 1
                                         Select Case Main_Form_Timer1_Tick_kazu_X
                                             Case 6
@@ -1767,6 +1767,9 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         last_syori()
                         GoTo Main_Form_Timer1_Tick_OutErr
                     End If
+                    ' The Delimiter closes the @WRITE PRM block before the next query.
+                    command_sousin(Delimiter, False)
+                    jusin_kaisuu_hyouji(5, "", False)
                     ' PRM 33 is read back so the learning display shows the controller's state.
                     command_sousin("@?PRM 33", True)
                     jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_LEARNING, True)

@@ -427,11 +427,11 @@ err_line:
         PRM0_Text.Text = "84:EWHA12A"
     End Sub
     Private Sub Act_No_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        ' Only Enter, '.' and '/' pass, and every other key, digits included, is swallowed.
+        ' Only Enter, digits, '.' and '/' pass, and every other key is swallowed.
         Select Case e.KeyChar
             Case Chr(Keys.Return)
                 e.Handled = False
-            Case "."c, "/"c
+            Case "0"c To "9"c, "."c, "/"c
                 e.Handled = False
             Case Else
                 e.Handled = True
@@ -443,7 +443,6 @@ err_line:
         Dim rtn As Integer
         On Error GoTo Err_line
         Do
-            ' Unlike FormClosing, this path ends without sending command 53 or calling M_LOOP_1.
             ' Cancel just returns, and errors land on an empty handler.
             rtn = MsgBox("Do you want to save the data?", MsgBoxStyle.YesNoCancel, "save")
             Select Case rtn
@@ -463,6 +462,9 @@ err_line:
         Loop
         My.Application.DoEvents()
 
+        ' As in FormClosing, command 53 and M_LOOP_1 close the port before End.
+        Button_Command = 53
+        M_LOOP_1()
         End
 
         Exit Sub

@@ -267,7 +267,8 @@ Public Class TeachingForm
     Private Sub TeachingForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Cancelling the close keeps this form instance alive, so the window's close box hides it
         ' and it can be shown again later. The same cleanup as the Return button runs here, plus a
-        ' cancel of the taught target.
+        ' cancel of the taught target. A shutdown or exit is not held up.
+        If e.CloseReason <> CloseReason.UserClosing Then Exit Sub
         e.Cancel = True
         ReturnButton.Tag = ""            'フラグを折る
         ' Runs on every close by the close box, whether or not a run was started.

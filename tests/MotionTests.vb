@@ -254,6 +254,7 @@ Public Class MotionTests
         Ui.Run(Sub() f.SIZE_Yuukou.Checked = True)
         Job(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to enabled.")
         Assert.Equal("1", prm(16))
+        Assert.Contains("< PRM33=1|< ^Z|> OK|< @?PRM 33", Traffic().Replace(vbLf, "|"))
         Ui.Run(Sub() f.SIZE_Mukou.Checked = True)
         Job(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to disabled.")
         Assert.Equal("0", prm(16))
@@ -315,7 +316,8 @@ Public Class MotionTests
         Ui.WaitFor(Function() shown("STOP"))
         Ui.Run(Sub() f.表示クリアToolStripMenuItem.PerformClick())
         Assert.Equal("", Ui.Read(Function() f.CommunucationText.Text))
-        Type("@?POS" & vbCr)
+        ' a line typed and dropped by Ctrl-C is not sent
+        Type("xy", Chr(3), "@?POS" & vbCr)
         Ui.WaitFor(Function() shown("OK"))
         Dim p = Ui.Read(Function() CDbl(Val(f.CommunucationText.Text)))
         Assert.InRange(p, -4.9, -0.1)
@@ -333,7 +335,8 @@ Public Class MotionTests
         Assert.StartsWith(log, Ui.Read(Function() f.CommunucationText.Text))
         Type("@?PRM 35" & vbCr)
         Ui.WaitFor(Function() shown("25" & vbCrLf & "OK"))
-        ' the table buttons answer in the right box
+        ' the table buttons answer in the right box; a typed line not yet sent is not sent with them
+        Type("@?PRM 35 unsent")
         Ui.Run(Sub() f.ZoneReceiveButton.PerformClick())
         Ui.WaitFor(Function() f.PointParameterZoneReceiveText.Text.StartsWith("@READ ZON") And f.PointParameterZoneReceiveText.Text.Contains("OK"))
         Ui.Run(Sub() f.ParameterReceiveButton.PerformClick())

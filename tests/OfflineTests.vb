@@ -213,12 +213,14 @@ Public Class OfflineTests
     End Sub
 
     ''' <summary>Runs where the default printer writes PDF files to ~/PDF (CUPS with cups-pdf).</summary>
-    <Fact>
-    Public Sub PrintGivesPointAndParameterPages()
+    <Theory>
+    <InlineData("85:EWHA24A", "DataGrid_HandPNT", 5, "last point")>
+    <InlineData("64:EWHRT20A/-B", "DataGrid_RotaryPNT", 2, "123.45")>
+    Public Sub PrintGivesPointAndParameterPages(ByVal model As String, ByVal name As String, ByVal col As Integer, ByVal value As String)
         If Not Run("lpstat", "-d").Contains("PDF") Then Return
         Dim folder = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        StartOffline("85:EWHA24A", True)
-        Ui.Run(Sub() Grid("DataGrid_HandPNT").Item(5, 63).Value = "last point")
+        StartOffline(model, True)
+        Ui.Run(Sub() Grid(name).Item(col, 63).Value = value)
         Dim before = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder), {})
         Ui.Post(Sub() Ui.Forms.Main_Form.Data_Print.PerformClick())
         Dim made() As String = {}
@@ -230,7 +232,7 @@ Public Class OfflineTests
         Thread.Sleep(1000)
         Dim text = String.Join("", made.Select(Function(f) Run("pdftotext", "-layout """ & f & """ -")))
         Assert.Contains("<point data>", text)
-        Assert.Contains("last point", text)
+        Assert.Contains(value, text)
         Assert.Contains("<parameter data>", text)
     End Sub
 
@@ -258,6 +260,7 @@ Public Class OfflineTests
     <InlineData("85:EWHA24A", "SetA_", "10 20 50", "511.4", "maximum acceleration    : 1750.000 (mm/s^2)")>
     <InlineData("85:EWHA24A", "SetU_", "10 20 50 2 5", "808.9", "gripping time                 : 400.000 (ms)")>
     <InlineData("64:EWHRT20A/-B", "SetA_", "90 100 100 0", "199.7", "acceleration distance          : 15.000 (deg)")>
+    <InlineData("64:EWHRT20A/-B", "SetA_", "-90 100 100 0", "199.7", "acceleration distance          : 15.000 (deg)")>
     Public Sub TactTimeIsCalculatedWithDetails(ByVal model As String, ByVal group As String, ByVal figures As String, ByVal total As String, ByVal detail As String)
         StartOffline(model, True)
         Ui.Clear()
