@@ -50,7 +50,7 @@ Partial Public Class Main_Form
         ' Single.Parse on non-numeric text, or an implicit conversion of a non-numeric TextBox
         ' value.
         On Error GoTo Main_Form_Timer1_Tick_OutErr
-        ' The poll counter for command 52 starts from zero on every entry, so the first poll waits
+        ' The poll counter for command POS_AND_READ_DIO starts from zero on every entry, so the first poll waits
         ' a full LoopCheckCount_Judge passes.
         LoopCheckCount_Now = 0
 
@@ -92,11 +92,11 @@ Partial Public Class Main_Form
 
             ' The command is copied at the start of the pass. Handlers run during the DoEvents
             ' calls can change Button_Command mid-case, and the copy is compared at the bottom to
-            ' decide whether to park at 56.
+            ' decide whether to park at NORMAL.
             LoopCheckCount_judge_buff = Button_Command
 
             Select Case LoopCheckCount_judge_buff
-                Case 0
+                Case AllCommand.ORG
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -116,7 +116,7 @@ Partial Public Class Main_Form
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 1
+                Case AllCommand.MOVP
                     PNT_hyouji.Checked = True
                     ' When a Hand grid is visible, codes 0 to 3 are used, otherwise 4 to 7. In
                     ' both sets the order is points, point-type parameters, pulse parameters,
@@ -158,7 +158,7 @@ Partial Public Class Main_Form
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 19
+                Case AllCommand.SERVO
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -184,7 +184,7 @@ Partial Public Class Main_Form
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 20
+                Case AllCommand.SERVO_OFF
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -202,7 +202,7 @@ Partial Public Class Main_Form
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 26
+                Case AllCommand.BRK
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -232,7 +232,7 @@ Partial Public Class Main_Form
                         last_syori()
                     End If
 
-                Case 24
+                Case AllCommand.PRS
 
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
@@ -263,7 +263,7 @@ Partial Public Class Main_Form
                         last_syori()
                     End If
 
-                Case 2
+                Case AllCommand.VER
                     First_syori()
                     Bar_Start()
                     System.Windows.Forms.Application.DoEvents()
@@ -277,7 +277,7 @@ Partial Public Class Main_Form
 
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 23
+                Case AllCommand.ALARM_CLEAR
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -294,7 +294,7 @@ Partial Public Class Main_Form
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 22
+                Case AllCommand.COUNTER_CLEAR
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -313,7 +313,7 @@ Partial Public Class Main_Form
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 3
+                Case AllCommand.READ_ERR
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -335,7 +335,7 @@ Partial Public Class Main_Form
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 8
+                Case AllCommand.READ_ZON
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -383,7 +383,7 @@ Partial Public Class Main_Form
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 12
+                Case AllCommand.WRITE_ZON
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -492,7 +492,7 @@ Main_Form_Timer1_Tick_kazu_next:
                         End If
                     End If
 
-                Case 4
+                Case AllCommand.INIT_ERR
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -513,7 +513,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 17
+                Case AllCommand.INIT_ZON
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -568,7 +568,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 5
+                Case AllCommand.INIT_ORG
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -585,7 +585,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     Bar_End()
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 6
+                Case AllCommand.READ_PNT
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -640,7 +640,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 7
+                Case AllCommand.READ_PRM
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -727,7 +727,7 @@ Main_Form_Timer1_Tick_kazu_next:
 
                     last_syori()
 
-                Case 9
+                Case AllCommand.VERIFICATION
                     Main_Form_Timer1_Tick_kazu = 0
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -941,7 +941,7 @@ Main_Form_Timer1_Tick_kazu_next:
                             Exit Sub
                     End Select
 
-                Case 10
+                Case AllCommand.WRITE_PNT
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
@@ -966,7 +966,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     ' DifferentCheckStart was cleared just before InitPnt_Check, so True here can
                     ' only come from that check.
                     If データ.DifferentCheckStart = True Then
-                        If Button_Command = 53 Then
+                        If Button_Command = AllCommand.COM_SET Then
                             メッセージ.StartSupportSoftMessage()
                         Else
                             メッセージ.ChangeSupportSoftMessage()
@@ -988,7 +988,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     End If
 
                     If データ.DifferentCheckStart = True Then
-                        If Button_Command = 16 Then
+                        If Button_Command = AllCommand.INIT_PRM_NoQuestion Then
                             メッセージ.ChangeControllerMessage()
                         Else
                             メッセージ.ChangeSupportSoftMessage()
@@ -1139,7 +1139,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         last_syori()
                     End If
 
-                Case 11
+                Case AllCommand.WRITE_PRM
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
 
@@ -1162,7 +1162,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     End If
 
                     If データ.DifferentCheckStart = True Then
-                        If Button_Command = 53 Then
+                        If Button_Command = AllCommand.COM_SET Then
                             メッセージ.StartSupportSoftMessage()
                         Else
                             メッセージ.ChangeSupportSoftMessage()
@@ -1180,7 +1180,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     End If
 
                     If データ.DifferentCheckStart = True Then
-                        If Button_Command = 16 Then
+                        If Button_Command = AllCommand.INIT_PRM_NoQuestion Then
                             メッセージ.ChangeControllerMessage()
                         Else
                             メッセージ.ChangeSupportSoftMessage()
@@ -1304,7 +1304,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     last_syori()
 
-                Case 13
+                Case AllCommand.INIT_PNT
                     '　INIT PointMessage
 
                     First_syori()
@@ -1380,13 +1380,13 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         last_syori()
                     End If
 
-                Case 14, 15, 16
+                Case AllCommand.INIT_PRM_ShortCut, AllCommand.INIT_PRM_Menu, AllCommand.INIT_PRM_NoQuestion
                     '　PRM Inittype
                     First_syori()
                     System.Windows.Forms.Application.DoEvents()
                     ' Command 16 only arrives chained from case 55, which already asked
                     ' tuusin_kakunin, so the confirmation is not asked twice.
-                    If Button_Command <> 16 Then
+                    If Button_Command <> AllCommand.INIT_PRM_NoQuestion Then
                         If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
                             GoTo Main_Form_Timer1_Tick_Resume_Next0
                         End If
@@ -1416,7 +1416,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     ' Command 15 re-initialises with the type already in use. Commands 14 and 16
                     ' take the first two characters of PRM0_Text, so text starting "30" gives type
                     ' 30.
-                    If Button_Command = 15 Then
+                    If Button_Command = AllCommand.INIT_PRM_Menu Then
                         Main_Form_Timer1_Tick_Grid_PRM = データ.INIT_PRM_Menu
                     Else
                         Main_Form_Timer1_Tick_Grid_PRM = Mid(PRM0_Text.Text, 1, 2)
@@ -1457,10 +1457,10 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         Bar_End()
                         メッセージ.tuusin_Data_jusin(Button_Command)
                         last_syori()
-                        ' Undoes the TopMost that case 55 set before chaining into command 16.
+                        ' Undoes the TopMost that case TYPE_LIMIT_CHANGE set before chaining into INIT_PRM_NoQuestion.
                         Me.TopMost = False
                     End If
-                Case 18
+                Case AllCommand.READ_FIRST
 
                     ' Connection failed, so the controller-select form is put back into its choice
                     ' state and the loop is left.
@@ -1633,7 +1633,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     PRM0_Text.Tag = ""
                     データ.InitControl = False
 
-                Case 30, 31
+                Case AllCommand.GMAX, AllCommand.GMIN
                     ' An empty acceleration field stops here before anything is sent. Force and
                     ' direction are not checked.
                     If SizeDetectForm.SIZE_Sokudo.Text = "" Then
@@ -1651,7 +1651,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     ' The second prompt decides about homing. 0 homes first with @ORG, and 1 skips
                     ' it with message 33. Any other value measures without homing and without a
                     ' message.
-                    ErrNumber = メッセージ.tuusin_kakunin(0)
+                    ErrNumber = メッセージ.tuusin_kakunin(AllCommand.ORG)
 
                     First_syori()
 
@@ -1675,10 +1675,10 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             GoTo Main_Form_Timer1_Tick_Resume_Next1
                         End If
                         Bar_End()
-                        メッセージ.tuusin_Data_jusin(32)
+                        メッセージ.tuusin_Data_jusin(AllCommand.WRITE_PRM_SIZE_DETECT_AFTER_ORG)
                     Else
                         If ErrNumber = 1 Then
-                            メッセージ.tuusin_Data_jusin(33)
+                            メッセージ.tuusin_Data_jusin(AllCommand.WRITE_PRM_SIZE_DETECT_NO_ORG)
                         End If
                     End If
 
@@ -1690,7 +1690,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     '最高速測定
 
-                    If Button_Command = 30 Then
+                    If Button_Command = AllCommand.GMAX Then
                         ' "Close side" and "+ side" send C, and every other direction text sends
                         ' O.
                         If SizeDetectForm.SIZE_Houkou.Text = "Close side" Or SizeDetectForm.SIZE_Houkou.Text = "+ side" Then
@@ -1717,7 +1717,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     ' GMAX results are read back from PRM 31 and GMIN results from PRM 32, each
                     ' into its own display.
-                    If Button_Command = 30 Then
+                    If Button_Command = AllCommand.GMAX Then
                         command_sousin("@?PRM 31", True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_TH, True)
                     Else
@@ -1735,7 +1735,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 35, 36
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_POSSIBLE, AllCommand.WRITE_PRM_SIZE_DETECT_INPOSSIBLE
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
                         GoTo Main_Form_Timer1_Tick_Resume_Next1
                     End If
@@ -1752,7 +1752,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     jusin_kaisuu_hyouji(5, "", True)
                     ' 35 writes 1 and 36 writes 0 to the parameter whose number is in row 16 of
                     ' the hand point grid. This grid is used whatever the type is.
-                    If Button_Command = 35 Then
+                    If Button_Command = AllCommand.WRITE_PRM_SIZE_DETECT_POSSIBLE Then
                         ' The parameter number comes from column 0, so it follows whatever row 16
                         ' holds.
                         ZON_Temp = "PRM" & DataGrid_HandPointPRM.Item(0, 16).Value & "=1"
@@ -1777,7 +1777,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
-                Case 34
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_DATA_SEND
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
                         GoTo Main_Form_Timer1_Tick_Resume_Next1
                     End If
@@ -1838,7 +1838,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             last_syori()
                         End If
                     End If
-                Case 42
+                Case AllCommand.DIRECT_TEACH
                     ' Both teaching buttons are locked while homing runs, and are released on
                     ' every exit path.
                     TeachingForm.MethodSelectButton.Enabled = False
@@ -1944,7 +1944,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         End If
                     Loop
 
-                Case 43
+                Case AllCommand.TEACH1
                     TeachingForm.MethodSelectButton.Enabled = False
                     TeachingForm.Teach_StartButton.Enabled = False
                     If メッセージ.tuusin_kakunin(Button_Command) <> 0 Then
@@ -2034,7 +2034,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     TeachingForm.Hei.Font = New Font(TeachingForm.Hei.Font, FontStyle.Bold)
                     TeachingForm.Kai.Font = New Font(TeachingForm.Kai.Font, FontStyle.Bold)
 
-                Case 44
+                Case AllCommand.TEACH2
                     kaihei_stop = False
                     ' Jog loop that runs until Stop_Command is set or the mouse leaves the button.
                     Do Until Stop_Command = True
@@ -2106,7 +2106,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         If Mouse_Leave_Check() = 1 Then Exit Do
 
                     Loop
-                Case 45
+                Case AllCommand.TEACH3
                     ' This is the closing direction. hei_count, @X+ and @XINC mirror case 44, and
                     ' a stop resets both counters.
                     kaihei_stop = False
@@ -2172,7 +2172,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         If Mouse_Leave_Check() = 1 Then Exit Do
                     Loop
-                Case 46
+                Case AllCommand.AFTER_TEACH_ORG
                     TeachingForm.StopButton.Visible = True
 
                     Bar_Start()
@@ -2189,7 +2189,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     メッセージ.tuusin_Data_jusin(Button_Command)
                     last_syori()
 
-                Case 47
+                Case AllCommand.AFTER_TEACH_OriginShift
                     Bar_Start()
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@WRITE PRM", True)
@@ -2232,8 +2232,8 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     TeachingForm.ReturnButton.Tag = "OK"
                     ' Direct teaching turned the servo off; 49 turns it on again, as after the
                     ' other ends of direct teaching.
-                    If TeachingForm.Direct_Input.Checked = True Then Button_Command = 49
-                Case 48
+                    If TeachingForm.Direct_Input.Checked = True Then Button_Command = AllCommand.AFTER_DIRECT_TEACH_SRVO_ON
+                Case AllCommand.INPUT_NUMBER_AFTER_SET_OriginShift
                     Bar_Start()
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@WRITE PRM", True)
@@ -2256,24 +2256,24 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     last_syori()
                 ' Direct teaching turned the servo off; it is turned on again the way case 19
                 ' does, and the state is read back.
-                Case 49
+                Case AllCommand.AFTER_DIRECT_TEACH_SRVO_ON
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@SRVO 1", True)
                     jusin_kaisuu_hyouji(5, "", True)
                     command_sousin("@?SRVO", True)
                     jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_SERVO, True)
-                Case 50
+                Case AllCommand.POS
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@?POS", True)
                     jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_ZIKU, True)
                     ' One-shot position read that reports completion in a dialog.
                     MsgBox("Reception complete.", MsgBoxStyle.OkOnly, "communication")
-                Case 51
+                Case AllCommand.READ_DIO
                     jusin_kaisuu_hyoujinashi_Saisyo()
                     command_sousin("@READ DIO", True)
                     jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_IO, True)
                     MsgBox("Reception complete.", MsgBoxStyle.OkOnly, "communication")
-                Case 52
+                Case AllCommand.POS_AND_READ_DIO
                     LoopCheckCount_Now = LoopCheckCount_Now + 1
                     ' Polls only every LoopCheckCount_Judge passes. The Judge is 1 after a good
                     ' poll and WaitCheck after a failed one, so a silent controller is asked once
@@ -2285,7 +2285,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         If TeachingForm.Visible = True Then
                             jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_ZIKU2, False)
                             ' While the teaching form is shown, only the position is polled, into
-                            ' the teaching display, and the command stays at 52.
+                            ' the teaching display, and the command stays at POS_AND_READ_DIO.
                             GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_ZIKU, False)
@@ -2300,7 +2300,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         ' Another command took over during the last receive, so the rest of the
                         ' poll is dropped and that command runs on the next pass.
-                        If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                        If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                         command_sousin("@?PRM " & データ.PRMNo_PRM_NO, True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_READ, False)
@@ -2310,7 +2310,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
-                        If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                        If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                         command_sousin("@?PRM " & データ.PRMNo_TYPE_NO, True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_TYPE, False)
@@ -2320,7 +2320,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
-                        If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                        If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                         command_sousin("@?SRVO", True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_SERVO, False)
@@ -2333,7 +2333,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         ' Same type range as "Case 50 To 66". The brake state is only polled for
                         ' that range.
                         If データ.INIT_PRM_Menu > 49 And データ.INIT_PRM_Menu < 67 Then
-                            If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                            If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                             command_sousin("@?BRK", True)
                             jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_BREAK, False)
@@ -2344,7 +2344,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             End If
                         End If
 
-                        If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                        If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                         command_sousin("@READ DIO", True)
                         jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_IO, False)
@@ -2354,7 +2354,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                             GoTo Main_Form_Timer1_Tick_Resume_Next52
                         End If
 
-                        If Button_Command <> 52 Then GoTo Main_Form_Timer1_Tick_Resume_Next52
+                        If Button_Command <> AllCommand.POS_AND_READ_DIO Then GoTo Main_Form_Timer1_Tick_Resume_Next52
 
                         ' The press state is only polled for pulse type outside the 50 to 66
                         ' range. The reply check still runs for both.
@@ -2377,7 +2377,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         ' A completed poll resets the interval to every pass.
                         LoopCheckCount_Judge = 1
                     End If
-                Case 53
+                Case AllCommand.COM_SET
                     ' Closes the port and stops the timers before the COM settings form is shown.
                     ' The loop is then left.
                     COM設定.SerialPort1.Close()
@@ -2394,7 +2394,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     Me.Hide()
                     System.Windows.Forms.Application.DoEvents()
                     GoTo Main_Form_Timer1_Tick_Resume_Next1
-                Case 54
+                Case AllCommand.TYPE_CHANGE
                     SelectForm_SelectController.TransmitLabel.Visible = False
                     SelectForm_SelectController.GroupBox1.Visible = True
                     SelectForm_SelectController.GroupBox2.Visible = True
@@ -2468,7 +2468,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     GoTo Main_Form_Timer1_Tick_Resume_Next1
 
-                Case 55
+                Case AllCommand.TYPE_LIMIT_CHANGE
                     If メッセージ.tuusin_kakunin(Button_Command) = 1 Then
                         GoTo Main_Form_Timer1_Tick_Resume_Next0
                     End If
@@ -2515,9 +2515,9 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         Me.Activate()
                         Me.TopMost = True
 
-                        ' Chains into the type initialisation branch on the next pass. Because 55
-                        ' differs from 16, the park at 56 does not apply.
-                        Button_Command = 16
+                        ' Chains into the type initialisation branch on the next pass. Because TYPE_LIMIT_CHANGE
+                        ' differs from INIT_PRM_NoQuestion, the park at NORMAL does not apply.
+                        Button_Command = AllCommand.INIT_PRM_NoQuestion
                     Else
                         Me.Tag = ""
 
@@ -2532,13 +2532,13 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                         Exit Sub
                     End If
-                Case 56
+                Case AllCommand.NORMAL
                     ' Idle step that every finished command is parked on. It does one receive and
                     ' then runs ClockSet.
                     jusin_kaisuu_hyouji(5, "", False)
                     System.Windows.Forms.Application.DoEvents()
                     ClockSet()
-                Case 57
+                Case AllCommand.FREE
                     ' Timers 2 to 4 are stopped before handing over to the free command form.
                     Stop_Command = False
                     Bar_End()
@@ -2564,27 +2564,27 @@ Main_Form_Timer1_Tick_kazu_next_1:
             End Select
 
 ' A command answered No, or whose communication check failed, jumps here and ends like any
-' other pass: it is parked at 56 unless it queued another command, such as 53.
+' other pass: it is parked at NORMAL unless it queued another command, such as COM_SET.
 Main_Form_Timer1_Tick_Resume_Next0:
             System.Windows.Forms.Application.DoEvents()
 
-            ' last_syori is skipped for the monitor command 52 and while the teaching jog button
+            ' last_syori is skipped for the monitor command POS_AND_READ_DIO and while the teaching jog button
             ' Hei is enabled, so neither the poll cycle nor an active teaching session is reset
             ' after each pass.
-            If Button_Command <> 52 And TeachingForm.Hei.Enabled = False Then
+            If Button_Command <> AllCommand.POS_AND_READ_DIO And TeachingForm.Hei.Enabled = False Then
                 last_syori()
             End If
 
-            ' If the command has not changed since the start of this pass, it is parked at 56.
+            ' If the command has not changed since the start of this pass, it is parked at NORMAL.
             ' That keeps the finished command from running again. A case that sets Button_Command
             ' to something else, as case 55 sets 16, chains that command into the next pass
             ' instead.
             If LoopCheckCount_judge_buff = Button_Command Then
-                Button_Command = 56
+                Button_Command = AllCommand.NORMAL
             End If
 
 ' Jumps here still reset Stop_Command and the progress bar, but skip last_syori and the park at
-' 56. Monitoring command 52 therefore stays selected for the next pass.
+' NORMAL. Monitoring command POS_AND_READ_DIO therefore stays selected for the next pass.
 Main_Form_Timer1_Tick_Resume_Next52:
             Stop_Command = False
             Bar_End()
@@ -2594,7 +2594,7 @@ Main_Form_Timer1_Tick_Resume_Next52:
         'timer2で処理追加の場合はbutton_commandを作成、timer1を抜ける
 
 Main_Form_Timer1_Tick_Resume_Next1:
-        ' This is the normal way out of the loop for cases that must not be parked at 56.
+        ' This is the normal way out of the loop for cases that must not be parked at NORMAL.
         last_syori()    '追加　ボタンコマンドを最初に戻す
 
         Exit Sub

@@ -252,8 +252,8 @@ Retry0:
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         ' A pending 56 becomes 52 on the next Timer2 tick. Other values are left unchanged.
-        If Button_Command = 56 Then
-            Button_Command = 52
+        If Button_Command = AllCommand.NORMAL Then
+            Button_Command = AllCommand.POS_AND_READ_DIO
 
         End If
 

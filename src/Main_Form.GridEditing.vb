@@ -77,7 +77,7 @@ Partial Public Class Main_Form
 
 
     ''' <summary>
-    ''' Restarts the count at 0 with a threshold of 5. Only command 52 is changed, to 56; any other
+    ''' Restarts the count at 0 with a threshold of 5. Only POS_AND_READ_DIO is changed, to NORMAL; any other
     ''' command stays as it is.
     ''' </summary>
     Private Sub Late_POS_AND_READ_DIO()
@@ -85,8 +85,8 @@ Partial Public Class Main_Form
         LoopCheckCount_Now = 0
         LoopCheckCount_Judge = 5
         'CaseKIHONは、時間省略の為
-        If Button_Command = 52 Then
-            Button_Command = 56
+        If Button_Command = AllCommand.POS_AND_READ_DIO Then
+            Button_Command = AllCommand.NORMAL
         End If
 
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class Main_Form
 
     ''' <summary>
     ''' The Visible check skips colouring while the grid is filled before the form is shown. Column
-    ''' 0 is never coloured. Changes made while the command is 6, 10 or 13 are set to black; any
+    ''' 0 is never coloured. Changes made while the command is READ_PNT, WRITE_PNT or INIT_PNT are set to black; any
     ''' other command marks the cell red. Red stays until the same cell changes again under one of
     ''' those commands.
     ''' </summary>
@@ -104,7 +104,7 @@ Partial Public Class Main_Form
             Select Case e.ColumnIndex
                 Case 1, 2, 3, 4
                     Select Case Button_Command
-                        Case 6, 10, 13
+                        Case AllCommand.READ_PNT, AllCommand.WRITE_PNT, AllCommand.INIT_PNT
                             DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Black
                         Case Else
                             DataGrid_HandPNT.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Red
@@ -114,7 +114,7 @@ Partial Public Class Main_Form
     End Sub
 
     ''' <summary>
-    ''' Same rule as the point grid, but only for columns 1 and 2 and with commands 8, 12 and 17.
+    ''' Same rule as the point grid, but only for columns 1 and 2 and with READ_ZON, WRITE_ZON and INIT_ZON.
     ''' </summary>
     Private Sub DataGrid_HandZON_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) _
         Handles DataGrid_HandZON.CellValueChanged
@@ -122,7 +122,7 @@ Partial Public Class Main_Form
             Select Case e.ColumnIndex
                 Case 1, 2
                     Select Case Button_Command
-                        Case 8, 12, 17
+                        Case AllCommand.READ_ZON, AllCommand.WRITE_ZON, AllCommand.INIT_ZON
                             DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Black
                         Case Else
                             DataGrid_HandZON.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Red
@@ -140,7 +140,7 @@ Partial Public Class Main_Form
                 Case 1, 2, 3
 
                     Select Case Button_Command
-                        Case 6, 10, 13
+                        Case AllCommand.READ_PNT, AllCommand.WRITE_PNT, AllCommand.INIT_PNT
                             DataGrid_RotaryPNT.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Black
 
                         Case Else
@@ -155,7 +155,7 @@ Partial Public Class Main_Form
             Select Case e.ColumnIndex
                 Case 1, 2
                     Select Case Button_Command
-                        Case 8, 12, 17
+                        Case AllCommand.READ_ZON, AllCommand.WRITE_ZON, AllCommand.INIT_ZON
                             DataGrid_RotaryZON.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Black
                         Case Else
                             DataGrid_RotaryZON.Item(e.ColumnIndex, e.RowIndex).Style.ForeColor = System.Drawing.Color.Red

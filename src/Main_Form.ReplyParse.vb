@@ -256,9 +256,9 @@ Partial Public Class Main_Form
                     Next
                 End If
                 If PRM_NG = True Then
-                    メッセージ.tuusin_NG_Data_sousin(9, PRM_No)
+                    メッセージ.tuusin_NG_Data_sousin(AllCommand.VERIFICATION, PRM_No)
                 Else
-                    メッセージ.tuusin_Data_jusin(9)
+                    メッセージ.tuusin_Data_jusin(AllCommand.VERIFICATION)
                 End If
             Case "3"
                 'ＡＸポイント設定
@@ -412,9 +412,9 @@ Partial Public Class Main_Form
                 ' allowed, and any other change hides Init. A stored model outside the three
                 ' groups opens no dialog.
                 ' A model chosen from the menus or the model box while this reply was awaited is
-                ' initialised next (command 15); until then the controller has the old model, so
+                ' initialised next (INIT_PRM_Menu); until then the controller has the old model, so
                 ' it is neither compared nor taken.
-                If Button_Command = 15 Then Exit Select
+                If Button_Command = AllCommand.INIT_PRM_Menu Then Exit Select
                 If データ.DifferentCheck = False Then
                     Select Case データ.INIT_PRM_Menu
                         Case 84 To 90
@@ -424,13 +424,13 @@ Partial Public Class Main_Form
                                 Case 30 To 33
                                     Me.Enabled = False
                                     ' The dialog repeats while DifferentInitStetas is 6. Choosing
-                                    ' Init sets Button_Command to 16.
+                                    ' Init sets Button_Command to INIT_PRM_NoQuestion.
                                     Do
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.InitButton.Visible = True
                                         Question_Init_or_Change_Form.Show()
                                         If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
-                                            Button_Command = 16
+                                            Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
@@ -441,7 +441,7 @@ Partial Public Class Main_Form
                                         Question_Init_or_Change_Form.InitButton.Visible = False
                                         Question_Init_or_Change_Form.Show()
                                         If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
-                                            Button_Command = 16
+                                            Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
@@ -455,7 +455,7 @@ Partial Public Class Main_Form
                                         Question_Init_or_Change_Form.InitButton.Visible = True
                                         Question_Init_or_Change_Form.Show()
                                         If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
-                                            Button_Command = 16
+                                            Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
@@ -468,7 +468,7 @@ Partial Public Class Main_Form
                                         Question_Init_or_Change_Form.InitButton.Visible = False
                                         Question_Init_or_Change_Form.Show()
                                         If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
-                                            Button_Command = 16
+                                            Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
@@ -484,7 +484,7 @@ Partial Public Class Main_Form
                                         Question_Init_or_Change_Form.Show()
                                         Question_Init_or_Change_Form.InitButton.Visible = False
                                         If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
-                                            Button_Command = 16
+                                            Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
@@ -492,11 +492,11 @@ Partial Public Class Main_Form
                     End Select
 
 
-                    ' Status 1 queues command 53 and re-enables the form. For any other status the
+                    ' Status 1 queues COM_SET and re-enables the form. For any other status the
                     ' form stays disabled here.
                     If データ.DifferentInitStetas = 1 Then
                         データ.DifferentInitStetas = 0
-                        Button_Command = 53
+                        Button_Command = AllCommand.COM_SET
                         Me.Enabled = True
                     End If
                     Me.TopMost = False
@@ -512,7 +512,7 @@ Partial Public Class Main_Form
                 If データ.PointPulseCheck = False Then
                     ' A mismatch means the zone screen is shown while the controller reports 0, or
                     ' the point screen while it reports 1. SelectDifferentTypeKind gets True for a
-                    ' reported 0, and a Start answer queues command 53.
+                    ' reported 0, and a Start answer queues COM_SET.
                     If (ZON_hyouji.Visible = True And Int(Ver_Data) = 0) Or _
                             (PNT_hyouji.Visible = True And Int(Ver_Data) = 1) Then
                         Me.Enabled = False
@@ -527,7 +527,7 @@ Partial Public Class Main_Form
                         End If
 
                         If k = DifferentTypeData.Start Then
-                            Button_Command = 53
+                            Button_Command = AllCommand.COM_SET
                         End If
 
                         データ.DifferentCheckStart = True

@@ -81,7 +81,7 @@ Partial Public Class Main_Form
             MsgBox("Direct teaching has finished.", vbOKOnly, "direct teaching")    '20070901
 
             TeachingForm.Direct_VisibleOff()
-            Button_Command = 49
+            Button_Command = AllCommand.AFTER_DIRECT_TEACH_SRVO_ON
 
         ElseIf TeachingForm.Direct_Input.Checked = True And TeachingForm.Kasou.Checked = True Then
             Select Case INIT_PRM_Menu
@@ -113,9 +113,9 @@ Partial Public Class Main_Form
             TeachingForm.Direct_StartButton.Enabled = False
             TeachingForm.Teach_StartButton.Enabled = False
             TeachingForm.ReturnButton.Enabled = False
-            ' Virtual-origin teaching ends with command 47, while target-position teaching ends
-            ' with 49.
-            Button_Command = 47
+            ' Virtual-origin teaching ends with AFTER_TEACH_OriginShift, while target-position teaching ends
+            ' with AFTER_DIRECT_TEACH_SRVO_ON.
+            Button_Command = AllCommand.AFTER_TEACH_OriginShift
 
         ElseIf TeachingForm.Teach_Input.Checked = True And TeachingForm.Mokuhyou.Checked = True Then
             ' This branch has no PulseType split and always writes the point grid. The teaching
@@ -163,7 +163,7 @@ Partial Public Class Main_Form
             TeachingForm.Direct_StartButton.Enabled = False
             TeachingForm.Teach_StartButton.Enabled = False
             TeachingForm.ReturnButton.Enabled = False
-            Button_Command = 47
+            Button_Command = AllCommand.AFTER_TEACH_OriginShift
         End If
 
 ' Successful paths also fall through into this label, so this cleanup always runs. Empty input, a
@@ -182,17 +182,17 @@ Err_line:
 
         On Error GoTo Cncl_Err_line
 
-        ' Cancel writes nothing to the grids. Direct input ends with command 49 whether or not
+        ' Cancel writes nothing to the grids. Direct input ends with AFTER_DIRECT_TEACH_SRVO_ON whether or not
         ' Mokuhyou is checked, and teach input sets no command.
         If TeachingForm.Direct_Input.Checked = True And TeachingForm.Mokuhyou.Checked = True Then
             My.Application.DoEvents()
             MsgBox("Direct teaching has finished.", vbOKOnly, "direct teaching")   '20070901
-            Button_Command = 49
+            Button_Command = AllCommand.AFTER_DIRECT_TEACH_SRVO_ON
 
         ElseIf TeachingForm.Direct_Input.Checked = True And TeachingForm.Mokuhyou.Checked = False Then
             My.Application.DoEvents()
             MsgBox("Direct teaching has finished.", vbOKOnly, "direct teaching")   '20070901
-            Button_Command = 49
+            Button_Command = AllCommand.AFTER_DIRECT_TEACH_SRVO_ON
 
 
         ElseIf TeachingForm.Teach_Input.Checked = True And TeachingForm.Mokuhyou.Checked = True Then
@@ -225,7 +225,7 @@ Cncl_Err_line:
         kai_count = 0
         hei_count = 0
         ' Pressing resets both counters, so the check in MouseUp starts from zero for each press.
-        Button_Command = 45
+        Button_Command = AllCommand.TEACH3
     End Sub
     Public Sub Kai_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
@@ -244,7 +244,7 @@ Cncl_Err_line:
     Public Sub Hei_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         kai_count = 0
         hei_count = 0
-        Button_Command = 44
+        Button_Command = AllCommand.TEACH2
 
     End Sub
     Public Sub Hei_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -300,7 +300,7 @@ Cncl_Err_line:
 
         ' End terminates the process at once. Command 53 and M_LOOP_1 must therefore run before
         ' it, and the Exit Sub below is never reached.
-        Button_Command = 53
+        Button_Command = AllCommand.COM_SET
         M_LOOP_1()
         End
 
@@ -385,7 +385,7 @@ Err_line:
 
         TeachingLabel_PositionChangeMessage(INIT_PRM_Menu)
 
-        ' When not connected, default data is loaded locally. When connected, command 15 is queued
+        ' When not connected, default data is loaded locally. When connected, INIT_PRM_Menu is queued
         ' instead.
         If COM_Hyouji.Text = "Not connected" Then
             GRID_ALL_ENABLE(True)
@@ -407,7 +407,7 @@ Err_line:
                 If PRM0_Text.Tag = "no_check" Then
                     PRM0_Text.Tag = ""
                 Else
-                    Button_Command = 15
+                    Button_Command = AllCommand.INIT_PRM_Menu
                 End If
             Else
                 PRM0_Text.Tag = ""
@@ -462,8 +462,8 @@ err_line:
         Loop
         My.Application.DoEvents()
 
-        ' As in FormClosing, command 53 and M_LOOP_1 close the port before End.
-        Button_Command = 53
+        ' As in FormClosing, COM_SET and M_LOOP_1 close the port before End.
+        Button_Command = AllCommand.COM_SET
         M_LOOP_1()
         End
 

@@ -16,7 +16,7 @@ Partial Public Class Main_Form
     End Function
 
     ''' <summary>
-    ''' One-shot start step. It turns itself off, enables Timer2, and queues command 18, or 56 when
+    ''' One-shot start step. It turns itself off, enables Timer2, and queues READ_FIRST, or NORMAL when
     ''' データ.InitControl is False, before running M_LOOP_1 once.
     ''' </summary>
     Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
@@ -28,9 +28,9 @@ Partial Public Class Main_Form
         Timer3.Enabled = False
 
         If データ.InitControl = True Then
-            Button_Command = 18
+            Button_Command = AllCommand.READ_FIRST
         Else
-            Button_Command = 56
+            Button_Command = AllCommand.NORMAL
         End If
         M_LOOP_1()
         ' The loop also ends after an error or a refused command. It is started again while the
@@ -245,7 +245,7 @@ Partial Public Class Main_Form
                 Exit Sub
         End Select
         ' When not connected, the COM settings form is reset and shown and this form is hidden.
-        ' When connected, command 53 is queued instead.
+        ' When connected, COM_SET is queued instead.
         If COM_Hyouji.Text = "Not connected" Then
             outou = False
             Pnt_Grid = 0
@@ -256,7 +256,7 @@ Partial Public Class Main_Form
             Me.Hide()
             My.Application.DoEvents()
         Else
-            Button_Command = 53
+            Button_Command = AllCommand.COM_SET
         End If
 
     End Sub
@@ -264,12 +264,12 @@ Partial Public Class Main_Form
     Private Sub I_PNT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I_PNT.Click, 初期化ポイントToolStripMenuItem.Click
         ' Like the other command handlers, this only stores a request code in Button_Command.
         ' Nothing is sent from this handler.
-        Button_Command = 13
+        Button_Command = AllCommand.INIT_PNT
 
     End Sub
 
     Private Sub I_PRM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I_PRM.Click
-        Button_Command = 14
+        Button_Command = AllCommand.INIT_PRM_ShortCut
 
     End Sub
     ''' <summary>
@@ -279,146 +279,146 @@ Partial Public Class Main_Form
     ''' </summary>
     Private Sub EWHA12AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA12AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 84
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA24AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA24AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 85
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA36AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA36AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 86
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHA6HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA6HToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 87
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA12HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA12HToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 88
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA24HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA24HToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 89
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA36HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA36HToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 90
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHRT1AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT1AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 50
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHRT3AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT3AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 61
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT5AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT5AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 62
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT10AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT10AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 63
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT20AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT20AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 64
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT40AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT40AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 65
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT60AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT60AToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 66
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5S_20ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5S_20ToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 30
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5S_40ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5S_40ToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 31
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5H_20ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5H_20ToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 32
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWM5H_40ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5H_40ToolStripMenuItem.Click
         データ.INIT_PRM_Menu = 33
-        Button_Command = 15
+        Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub I_ZON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I_ZON.Click, 初期化ゾーンToolStripMenuItem.Click
-        Button_Command = 17
+        Button_Command = AllCommand.INIT_ZON
 
     End Sub
 
     Private Sub I_ORG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I_ORG.Click, 初期化原点ToolStripMenuItem.Click
-        Button_Command = 5
+        Button_Command = AllCommand.INIT_ORG
 
     End Sub
 
     Private Sub I_ERR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles I_ERR.Click, 初期化エラー履歴ToolStripMenuItem.Click
-        Button_Command = 4
+        Button_Command = AllCommand.INIT_ERR
 
 
 
     End Sub
 
     Private Sub W_PNT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles W_PNT.Click, 送信ポイントToolStripMenuItem.Click
-        Button_Command = 10
+        Button_Command = AllCommand.WRITE_PNT
 
     End Sub
 
     Private Sub W_PRM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles W_PRM.Click, 送信パラメータToolStripMenuItem.Click
-        Button_Command = 11
+        Button_Command = AllCommand.WRITE_PRM
 
     End Sub
 
     Private Sub W_ZON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles W_ZON.Click, 送信ゾーンToolStripMenuItem.Click
-        Button_Command = 12
+        Button_Command = AllCommand.WRITE_ZON
 
     End Sub
 
     Private Sub PNT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PNT.Click, 受信ポイントToolStripMenuItem.Click
-        Button_Command = 6
+        Button_Command = AllCommand.READ_PNT
 
     End Sub
 
     Private Sub PRM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRM.Click, 受信パラメータToolStripMenuItem.Click
-        Button_Command = 7
+        Button_Command = AllCommand.READ_PRM
 
     End Sub
 
     Private Sub ZON_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZON.Click, 受信ゾーンToolStripMenuItem.Click
-        Button_Command = 8
+        Button_Command = AllCommand.READ_ZON
 
     End Sub
 
     Private Sub R_ERR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles R_ERR.Click, エラー履歴表示ToolStripMenuItem.Click, R_ERR_Button.Click
-        Button_Command = 3
+        Button_Command = AllCommand.READ_ERR
 
     End Sub
 
     Private Sub VERIFICATION_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VERIFICATION.Click, 照合ToolStripMenuItem.Click
-        Button_Command = 9
+        Button_Command = AllCommand.VERIFICATION
 
     End Sub
 
     Private Sub CH_TYPE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CH_TYPE.Click, 機種切替ToolStripMenuItem.Click
         データ.SoftLaunchFirst = False
 
-        Button_Command = 54
+        Button_Command = AllCommand.TYPE_CHANGE
 
         ' Command 54 is queued whether connected or not. Only when not connected is the selection
         ' form opened here with its groups visible and this form disabled.
@@ -440,19 +440,19 @@ Partial Public Class Main_Form
 
     Private Sub NSスライダ機種切替ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NSスライダ機種切替ToolStripMenuItem.Click, NS_CHANGE.Click
 
-        Button_Command = 55
+        Button_Command = AllCommand.TYPE_LIMIT_CHANGE
     End Sub
 
     Private Sub COMMAND_S_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles COMMAND_Button.Click, フリーコマンド送受信ToolStripMenuItem.Click
         データ.SoftLaunchFirst = False
 
-        Button_Command = 57
+        Button_Command = AllCommand.FREE
 
     End Sub
 
 
     Private Sub Ver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ver.Click, バージョン情報ToolStripMenuItem.Click
-        Button_Command = 2
+        Button_Command = AllCommand.VER
 
         ' Offline, code 2 is passed straight to tuusin_Data_jusin from this handler.
         If COM_Hyouji.Text = "Not connected" Then
@@ -461,68 +461,68 @@ Partial Public Class Main_Form
     End Sub
 
     Private Sub ORG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ORG.Click, ZONE_ORG.Click, 原点復帰ToolStripMenuItem.Click
-        Button_Command = 0
+        Button_Command = AllCommand.ORG
 
     End Sub
 
     Private Sub MOVP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MOVP.Click, スタートToolStripMenuItem.Click
-        Button_Command = 1
+        Button_Command = AllCommand.MOVP
 
     End Sub
 
     Private Sub SERVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SERVO.Click, サーボOFFToolStripMenuItem.Click
-        Button_Command = 20
+        Button_Command = AllCommand.SERVO_OFF
 
     End Sub
 
     Private Sub ZONE_SERVO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_SERVO.Click, サーボToolStripMenuItem.Click
-        Button_Command = 19
+        Button_Command = AllCommand.SERVO
 
     End Sub
 
     Private Sub ZONE_MOVE_CHANGE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_MOVE_CHANGE.Click, 動作切替ToolStripMenuItem.Click
-        Button_Command = 24
+        Button_Command = AllCommand.PRS
 
     End Sub
 
     Private Sub ZONE_COUNTER_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_COUNTER_CLEAR.Click, カウンタクリアToolStripMenuItem.Click
-        Button_Command = 22
+        Button_Command = AllCommand.COUNTER_CLEAR
 
     End Sub
 
     Private Sub ZONE_ALARM_CLEAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZONE_ALARM_CLEAR.Click
-        Button_Command = 23
+        Button_Command = AllCommand.ALARM_CLEAR
 
     End Sub
 
     Private Sub ZONE_BRK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BRK.Click, ZONE_BRK.Click, ブレーキToolStripMenuItem.Click
-        Button_Command = 26
+        Button_Command = AllCommand.BRK
 
     End Sub
 
     Sub SIZE_Mukou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 36
+        Button_Command = AllCommand.WRITE_PRM_SIZE_DETECT_INPOSSIBLE
 
     End Sub
 
     Sub SIZE_Yuukou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 35
+        Button_Command = AllCommand.WRITE_PRM_SIZE_DETECT_POSSIBLE
 
     End Sub
 
     Sub SIZE_Saidai_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 30
+        Button_Command = AllCommand.GMAX
 
     End Sub
 
     Sub SIZE_Saisyou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 31
+        Button_Command = AllCommand.GMIN
 
     End Sub
 
 
     Sub Size_Set_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 34
+        Button_Command = AllCommand.WRITE_PRM_SIZE_DETECT_DATA_SEND
     End Sub
 
 
@@ -634,11 +634,11 @@ naiyou_error:
     End Sub
 
     Public Sub Direct_Input_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 42
+        Button_Command = AllCommand.DIRECT_TEACH
     End Sub
 
     Public Sub Teach_Input_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Button_Command = 43
+        Button_Command = AllCommand.TEACH1
     End Sub
 
     Private Sub Mokuhyou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

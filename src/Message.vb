@@ -28,42 +28,42 @@ Module メッセージ
 
             Select Case Command_data
 
-                Case 0       'return to origin complete
+                Case AllCommand.ORG       'return to origin complete
 
                     MsgBox("Completed.", , "communication")
 
-                Case 1       'point shift complete
+                Case AllCommand.MOVP       'point shift complete
 
                     MsgBox("The point shift has finished.", , "communication")
 
-                Case 19          'servo status change complete
+                Case AllCommand.SERVO          'servo status change complete
 
                     MsgBox("The servo status has changed.", , "communication")
 
-                Case 20       'servo off complete
+                Case AllCommand.SERVO_OFF       'servo off complete
 
                     MsgBox("The servo has been turned off.", , "communication")
 
-                Case 26       'brake status change complete
+                Case AllCommand.BRK       'brake status change complete
 
                     MsgBox("The brake status has changed.", , "communication")
 
-                Case 2       'version confirmation
+                Case AllCommand.VER       'version confirmation
 
                     MsgBox("Support software version : Ver." + System.Windows.Forms.Application.ProductVersion.ToString + vbCrLf + _
                            "Controller version            : Ver." + データ.Ver_Controller, , "communication")
 
-                Case 3, 6, 7, 8  'Data receive complete ( error history receive complete，point receive complete，
+                Case AllCommand.READ_ERR, AllCommand.READ_PNT, AllCommand.READ_PRM, AllCommand.READ_ZON  'Data receive complete ( error history receive complete，point receive complete，
                     'parameter receive complete，zone receive complete)
 
                     MsgBox("Reception complete.", , "communication")
 
-                Case 10, 11, 12, 41 'Data transmission complete( point data transfer complete，
+                Case AllCommand.WRITE_PNT, AllCommand.WRITE_PRM, AllCommand.WRITE_ZON, AllCommand.WRITE_PRM_OriginShift 'Data transmission complete( point data transfer complete，
                     '           parameter data transfer complete， zone data transfer complete）
 
                     MsgBox("Sending complete.", , "communication")
 
-                Case 4, 5, 13, 14, 15, 16, 17 'Data initialization complete(error history initialization complete，
+                Case AllCommand.INIT_ERR, AllCommand.INIT_ORG, AllCommand.INIT_PNT, AllCommand.INIT_PRM_ShortCut, AllCommand.INIT_PRM_Menu, AllCommand.INIT_PRM_NoQuestion, AllCommand.INIT_ZON 'Data initialization complete(error history initialization complete，
                     '    origin data initialization complete，point data initialization complete，
                     '    parameter data initialization complete，zone data initialization complete）
 
@@ -71,34 +71,34 @@ Module メッセージ
 
                 ' Cases 33 and 32 do not report a finished detection. They ask the operator to
                 ' carry out the next size-detection step and confirm with OK.
-                Case 33      'Detection operation complete
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_NO_ORG      'Detection operation complete
 
                     MsgBox("Do a size detection." & vbCrLf & _
                               "When the setup is complete, click the [OK] button.", , "size detection")
 
-                Case 32     'Origin return operation complete
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_AFTER_ORG     'Origin return operation complete
 
                     MsgBox("Return to origin complete. Next, do a size detection. " & vbCrLf & _
                             "When the setup is complete, click the [OK] button.", , "size detection")
 
-                Case 30, 31 'Detection operation setup complete
+                Case AllCommand.GMAX, AllCommand.GMIN 'Detection operation setup complete
 
                     MsgBox("Size was detected.。", , "size detection")
 
-                Case 34     'size sending complete
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_DATA_SEND     'size sending complete
                     MsgBox("Size was sent.", , "size")
 
-                Case 35     'size sensing enabled
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_POSSIBLE     'size sensing enabled
                     MsgBox("Size detection has been set to enabled.", , "size detection")
 
-                Case 36     'size sensing disabled
+                Case AllCommand.WRITE_PRM_SIZE_DETECT_INPOSSIBLE     'size sensing disabled
                     MsgBox("Size detection has been set to disabled.", , "size detection")
 
-                Case 9       'match complete
+                Case AllCommand.VERIFICATION       'match complete
 
                     MsgBox("Match is OK.", , "Match")
 
-                Case 42     'direct teaching shift data setup complete
+                Case AllCommand.DIRECT_TEACH     'direct teaching shift data setup complete
                     ' With Teach_Sentaku set, the prompt names the selected item by joining the
                     ' P_Z_SELECT text and the point number. For example, "P" and 3 give "Set the
                     ' P3 value".
@@ -115,7 +115,7 @@ Module メッセージ
                                "To cancel, press the [Cancel] button.", , "direct teaching")
                     End If
 
-                Case 43     'tracing data setup complete
+                Case AllCommand.TEACH1     'tracing data setup complete
                     If データ.Teach_Sentaku = True Then
 
                         ' Picks which jog buttons the prompt names. Codes 84–90 and 30–33 name the
@@ -210,7 +210,7 @@ Module メッセージ
 
                     End If
 
-                Case 21, 22, 23, 24, 25, 29, 46, 47, 48 'error history clear complete，
+                Case AllCommand.ACTIVE_CHANGE, AllCommand.COUNTER_CLEAR, AllCommand.ALARM_CLEAR, AllCommand.PRS, AllCommand.QPRS, AllCommand.QBRK, AllCommand.AFTER_TEACH_ORG, AllCommand.AFTER_TEACH_OriginShift, AllCommand.INPUT_NUMBER_AFTER_SET_OriginShift 'error history clear complete，
                     '   alarm clear complete，operation mode change complete， operation mode change complete，，
                     '    product number change complete，brake status change complete，servo status change complete
 
@@ -240,121 +240,121 @@ Module メッセージ
 
         Select Case Command_data
 
-            Case 0      'return origin
+            Case AllCommand.ORG      'return origin
                 Kakunin_msg = "Do you want to return to origin?"
                 buttontype = "return to origin"
 
 
-            Case 1      'point shift
+            Case AllCommand.MOVP      'point shift
                 Kakunin_msg = "Do you want to start?"
                 buttontype = "point shift"
 
-            Case 19      'begin servo
+            Case AllCommand.SERVO      'begin servo
                 Kakunin_msg = "Do you want to change the servo status?"
                 buttontype = "servo"
 
-            Case 20      'finish servo
+            Case AllCommand.SERVO_OFF      'finish servo
                 Kakunin_msg = "Do you want to turned off the servo?"
                 buttontype = "servo"
 
-            Case 23      'Alarm clear
+            Case AllCommand.ALARM_CLEAR      'Alarm clear
                 Kakunin_msg = "Do you want to clear the alarm?"
                 buttontype = "clear the alarm"
 
-            Case 22      'counter clear
+            Case AllCommand.COUNTER_CLEAR      'counter clear
                 Kakunin_msg = "Do you want to clear the counter?"
                 buttontype = "clear the counter"
 
-            Case 26      'Brake status 
+            Case AllCommand.BRK      'Brake status 
                 Kakunin_msg = "Do you want to change the brake status?"
                 buttontype = "brake status"
 
-            Case 24      'Mode change
+            Case AllCommand.PRS      'Mode change
                 Kakunin_msg = "Do you want to change the operation mode?"
                 buttontype = "operation mode"
 
-            Case 2      'Version confirmation
+            Case AllCommand.VER      'Version confirmation
                 Kakunin_msg = "Do you want to get version information?"
                 buttontype = "version information"
 
-            Case 3      'alarm history receive
+            Case AllCommand.READ_ERR      'alarm history receive
                 Kakunin_msg = "Do you want to get error history?"
                 buttontype = "error history"
 
-            Case 8      'zone receive
+            Case AllCommand.READ_ZON      'zone receive
                 Kakunin_msg = "Do you want to get zone data?"
                 buttontype = "get zone data"
 
-            Case 12      'zone transfer
+            Case AllCommand.WRITE_ZON      'zone transfer
                 Kakunin_msg = "Do you want to send zone data?"
                 buttontype = "send zone data"
 
-            Case 4      'alarm history initialize
+            Case AllCommand.INIT_ERR      'alarm history initialize
                 Kakunin_msg = "Do you want to initialize error history?"
                 buttontype = "initialize error history"
 
-            Case 17      'zone initialize
+            Case AllCommand.INIT_ZON      'zone initialize
                 Kakunin_msg = "Do you want to initialize zone data?"
                 buttontype = "initialize zone date"
 
-            Case 5      'origin Initialize
+            Case AllCommand.INIT_ORG      'origin Initialize
                 Kakunin_msg = "Do you want to initialize origin?"
                 buttontype = "initialize origin"
 
-            Case 6   ' point receive
+            Case AllCommand.READ_PNT   ' point receive
                 Kakunin_msg = "Do you want to receive point data?"
                 buttontype = "receive point data"
 
-            Case 7      'parameter receive
+            Case AllCommand.READ_PRM      'parameter receive
                 Kakunin_msg = "Do you want to receive parameter data?"
                 buttontype = "receive parameter data"
 
-            Case 9      'match
+            Case AllCommand.VERIFICATION      'match
                 Kakunin_msg = "Do you want to confirm the match?"
                 buttontype = "match"
 
-            Case 55      'switch NS slider model
+            Case AllCommand.TYPE_LIMIT_CHANGE      'switch NS slider model
                 Kakunin_msg = "Do you want to switch the controller to the NS slider?"
                 buttontype = "switch NS slider model"
 
-            Case 10      'point transfer
+            Case AllCommand.WRITE_PNT      'point transfer
                 Kakunin_msg = "Do you want to send point data?"
                 buttontype = "send point data"
 
-            Case 11     'parameter transfer
+            Case AllCommand.WRITE_PRM     'parameter transfer
                 Kakunin_msg = "Do you want to send parameter data?"
                 buttontype = "send parameter data"
 
-            Case 13     'point initialize
+            Case AllCommand.INIT_PNT     'point initialize
                 Kakunin_msg = "Do you want to initialize point data?"
                 buttontype = "initialize point data"
 
-            Case 14, 15     'parameter initialize
+            Case AllCommand.INIT_PRM_ShortCut, AllCommand.INIT_PRM_Menu     'parameter initialize
                 Kakunin_msg = "Do you want to initialize parameter data?"
                 buttontype = "initialize parameter data"
 
-            Case 30, 31      'detection operation
+            Case AllCommand.GMAX, AllCommand.GMIN      'detection operation
                 Kakunin_msg = "Do you want to do a detection operation?"
                 buttontype = "size detection"
 
-            Case 35      'size sensing enabling
+            Case AllCommand.WRITE_PRM_SIZE_DETECT_POSSIBLE      'size sensing enabling
                 Kakunin_msg = "Do you want to enable size detection?"
                 buttontype = "size detection"
 
-            Case 36      ' size sensing disabling
+            Case AllCommand.WRITE_PRM_SIZE_DETECT_INPOSSIBLE      ' size sensing disabling
                 Kakunin_msg = "Do you want to disable size detection?"
                 buttontype = "size detection"
 
-            Case 34      ' size sending
+            Case AllCommand.WRITE_PRM_SIZE_DETECT_DATA_SEND      ' size sending
                 Kakunin_msg = "Do you want to send the size?"
                 buttontype = "size"
 
-            Case 42     'direct teaching
+            Case AllCommand.DIRECT_TEACH     'direct teaching
                 Kakunin_msg = "Do direct teaching." + vbCrLf + _
                               "First, execute return to origin." + vbCrLf + _
                               "If you are ready to start return to origin, press [Yes]."
                 buttontype = "direct teaching"
-            Case 43     'teaching playback
+            Case AllCommand.TEACH1     'teaching playback
                 Kakunin_msg = "Do a teaching playback." + vbCrLf + _
                               "First, execute return to origin." + vbCrLf + _
                               "If you are ready to start return to origin, press [Yes]."
@@ -612,19 +612,19 @@ Module メッセージ
 
         Select Case Command_data
 
-            Case 10     'Point transfer start error
+            Case AllCommand.WRITE_PNT     'Point transfer start error
 
                 MsgBox("There is an error in the No." & operand_data & " point data. " & "Check the data that is being transferred.", , "Communication")
 
-            Case 11 'Parameter transfer start error
+            Case AllCommand.WRITE_PRM 'Parameter transfer start error
 
                 MsgBox("There is an error in the No." & operand_data & " parameter data. " & "Check the data that is being transferred.", , "Communication")
 
-            Case 12 'Zone data transfer start error
+            Case AllCommand.WRITE_ZON 'Zone data transfer start error
 
                 MsgBox("There is an error in the No." & operand_data & " zone data. " & "Check the data that is being transferred.", , "Communication")
 
-            Case 9 'match error
+            Case AllCommand.VERIFICATION 'match error
 
                 ' operand_data encodes the table as well as the item. Values below 100 are point
                 ' numbers, 100–199 are parameters offset by 100, and 200 and above are zone
@@ -647,7 +647,7 @@ Module メッセージ
                 End If
 
 
-            Case 30, 31, 42, 43 '  Detection operation, direct teaching or teaching playback stop error or input stop
+            Case AllCommand.GMAX, AllCommand.GMIN, AllCommand.DIRECT_TEACH, AllCommand.TEACH1 '  Detection operation, direct teaching or teaching playback stop error or input stop
 
                 MsgBox("An error has occurred or a stop has been input.", , "Communication")
 
