@@ -16,31 +16,31 @@ Module Calculation
         Dim PulseCompare As Single
 
         Select Case RoboNo
-            Case 30 To 31 'ﾊﾝﾄﾞｽﾗｲﾀﾞｰ 500 30:25mm 31:28mm 
+            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5SA40 'ﾊﾝﾄﾞｽﾗｲﾀﾞｰ 500 30:25mm 31:28mm 
                 KasokuRate = 500
                 PulseCompare = 0.00053689326
-            Case 32 To 33 'ﾊﾝﾄﾞｽﾗｲﾀﾞｰ 1400 100 32:50mm 33:60mm
+            Case Slider_ActNo.EWM5HA20 To Slider_ActNo.EWM5HA40 'ﾊﾝﾄﾞｽﾗｲﾀﾞｰ 1400 100 32:50mm 33:60mm
                 KasokuRate = 1400
                 PulseCompare = 0.0013422332
-            Case 84 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞﾀｲﾌﾟI 4000 50 b=2.5mm,d=1.8mm
+            Case Hand_ActNo.EWHA12A 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞﾀｲﾌﾟI 4000 50 b=2.5mm,d=1.8mm
                 KasokuRate = 14000
                 PulseCompare = 0.0010737865
-            Case 85 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCS 1750 25 b=3.5mm,d=2.5mm
+            Case Hand_ActNo.EWHA24A 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCS 1750 25 b=3.5mm,d=2.5mm
                 KasokuRate = 3500
                 PulseCompare = 0.0004930653
-            Case 86 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCS342000 25 b=6.5mm,d=3mm
+            Case Hand_ActNo.EWHA36A 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCS342000 25 b=6.5mm,d=3mm
                 KasokuRate = 2400
                 PulseCompare = 0.00035792886
-            Case 87 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA25 3500 50 b=2.1mm,d=1.5mm
+            Case Hand_ActNo.EWHA6H 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA25 3500 50 b=2.1mm,d=1.5mm
                 KasokuRate = 14000
                 PulseCompare = 0.002191401
-            Case 88 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA30 4500 25 b=2.8mm,d=2mm
+            Case Hand_ActNo.EWHA12H 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA30 4500 25 b=2.8mm,d=2mm
                 KasokuRate = 9000
                 PulseCompare = 0.00065449846
-            Case 89 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA35 2500 25 b=4.2mm,d=3mm
+            Case Hand_ActNo.EWHA24H 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA35 2500 25 b=4.2mm,d=3mm
                 KasokuRate = 3333
                 PulseCompare = 0.00032724923
-            Case 90 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA40 1250 25 b=7.0mm,d=5mm
+            Case Hand_ActNo.EWHA36H 'ｶｯﾌﾟｻﾞｰｽｼﾗｲﾄﾞCA40 1250 25 b=7.0mm,d=5mm
                 KasokuRate = 3333
                 PulseCompare = 0.00021475731
             Case Else
@@ -186,24 +186,24 @@ Module Calculation
         TotalKyori = Math.Abs(kyori)
 
         Select Case RoboNo
-            Case 50, 63 To 66 'ﾛｰﾀﾘｰ ﾓｰﾀｰ
+            Case Rotary_ActNo.EWHRT1, Rotary_ActNo.EWHRT10 To Rotary_ActNo.EWHRT60 'ﾛｰﾀﾘｰ ﾓｰﾀｰ
                 Select Case RoboNo
-                    Case 50
+                    Case Rotary_ActNo.EWHRT1
                         r = 42
                         k = 6 / 1000
                         Kyori_Kaiten = 1 / 2 '1/2 回転
                         Pulse = 0.013020833
-                    Case 63
+                    Case Rotary_ActNo.EWHRT10
                         r = 3.13
                         k = 1.88 / 1000
                         Kyori_Kaiten = 1.5 '1.5 回転
                         Pulse = 0.005113636
-                    Case 64
+                    Case Rotary_ActNo.EWHRT20
                         r = 1.25
                         k = 4.76 / 1000
                         Kyori_Kaiten = 2 ' 2 回転
                         Pulse = 0.00234375
-                    Case 65
+                    Case Rotary_ActNo.EWHRT40
                         r = 0.52
                         k = 13.8 / 1000
                         Kyori_Kaiten = 1 / 5 ' 1/5 回転
@@ -211,7 +211,7 @@ Module Calculation
                         ' above 2147483 overflow Integer and throw.
                         inatia = inatia * 1000
                         Pulse = 0.0020089287
-                    Case 66
+                    Case Rotary_ActNo.EWHRT60
                         r = 0.52
                         k = 13.8 / 1000
                         Kyori_Kaiten = 1 / 5 ' 1/5 回転
@@ -239,7 +239,7 @@ Module Calculation
                 GensokuKyori = KasokuKyori
                 TousokuKyori = TotalKyori - KasokuKyori - GensokuKyori
 
-            Case 61 'AC サーボモーター
+            Case Rotary_ActNo.EWHRT3 'AC サーボモーター
                 Pulse = 0.005113636
                 inatia2 = inatia / 1000
                 '加速時間
@@ -258,7 +258,7 @@ Module Calculation
                 TousokuKyori = TotalKyori - KasokuKyori - GensokuKyori
                 KasokuBase = Kasokudo
 
-            Case 62
+            Case Rotary_ActNo.EWHRT5
                 Pulse = 0.00234375
                 inatia2 = inatia / 1000
                 '加速時間
@@ -279,7 +279,7 @@ Module Calculation
         ' motor group KasokuBase·kasoku/100 is Kasokudo.
         If TousokuTime < 0 Then
             Select Case RoboNo
-                Case 61, 62
+                Case Rotary_ActNo.EWHRT3, Rotary_ActNo.EWHRT5
                     KasokuKyori = TotalKyori / 2
                     GensokuKyori = KasokuKyori
                     TousokuKyori = TotalKyori - KasokuKyori - GensokuKyori

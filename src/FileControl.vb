@@ -77,7 +77,7 @@ Module FileControl
                 If PulseType Then '２つのプログラムのモードが異なりチェックボックスが変更された
                     'Rotary
                     Select Case INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             For i = 0 To 10
                                 ' Column 4 holds the initial value, which is copied into column 1.
                                 ' The row ranges 0–10, 0–13 and 0–18 must match the row counts
@@ -94,7 +94,7 @@ Module FileControl
                 Else
                     '点列/Point
                     Select Case INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             For i = 0 To 13
                                 Main_Form.DataGrid_RotaryPointPRM.Item(1, i).Value = Main_Form.DataGrid_RotaryPointPRM.Item(4, i).Value
                                 Main_Form.DataGrid_RotaryPointPRM.Item(1, i).Style.ForeColor = System.Drawing.Color.Black
@@ -144,7 +144,7 @@ err_exit:
                 If PulseType Then
                     'Rotary
                     Select Case INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             'モータ
                             For j = 0 To 10
                                 Main_Form.DataGrid_RotaryPulsePRM.Item(1, j).Value = Main_Form.DataGrid_RotaryPulsePRM.Item(4, j).Value
@@ -181,7 +181,7 @@ err_exit:
                     End Select
                 Else
                     Select Case INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             '点列
                             For kk = 1 To 5
                                 For l = 0 To PRMNum - 1
@@ -477,7 +477,7 @@ Data_Read_End:
                                         ' up, and the line-end item, are ignored.
                                         Case 1 To 5
                                             Select Case INIT_PRM_Menu
-                                                Case 50 To 66
+                                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                                     ' Columns 1 and 2 are normalised to two decimals, so
                                                     ' "12.5" becomes "12.50". Empty text is passed
                                                     ' through unchanged, because converting "" to Single
@@ -501,7 +501,7 @@ Data_Read_End:
                             For Max_Size_Read = pno2_2 To pno2_3 - 1
                                 UDS_data = Data_Read(Max_Size_Read)
                                 Select Case INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Select Case Max_Size_Read
                                             ' This list must match the list in Data_Save_Function
                                             ' item for item. The n-th listed parameter line goes
@@ -521,7 +521,7 @@ Data_Read_End:
                             Next Max_Size_Read
                             ' Grid row 0 holds PRM0 because 0 is first in every list, so this
                             ' rereads the same menu value from the grid.
-                            If INIT_PRM_Menu >= 50 And INIT_PRM_Menu <= 66 Then
+                            If INIT_PRM_Menu >= Rotary_ActNo.EWHRT1 And INIT_PRM_Menu <= Rotary_ActNo.EWHRT60 Then
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_RotaryPulsePRM.Item(1, 0).Value)
                             Else
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_HandPulsePRM.Item(1, 0).Value)
@@ -538,7 +538,7 @@ Data_Read_End:
                                 DataPoint_number = (Max_Size_Read - pno2_1) \ SaveData_DataValue_plus_crlf_len   'ｘ行目を取り出し
                                 DataColumn_Number = (Max_Size_Read - pno2_1) Mod SaveData_DataValue_plus_crlf_len   'ｙ列目を取り出し
                                 Select Case INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Select Case DataColumn_Number
                                             Case 1 To 5
                                                 If DataColumn_Number = 2 And UDS_data <> "" Then
@@ -564,7 +564,7 @@ Data_Read_End:
                             For Max_Size_Read = pno2_2 To pno2_3 - 1
                                 UDS_data = Data_Read(Max_Size_Read)
                                 Select Case INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Select Case Max_Size_Read
                                             ' These 14 entries fill grid rows 0 to 13, the rows
                                             ' reset and printed elsewhere.
@@ -581,7 +581,7 @@ Data_Read_End:
                                         End Select
                                 End Select
                             Next Max_Size_Read
-                            If INIT_PRM_Menu >= 50 And INIT_PRM_Menu <= 66 Then
+                            If INIT_PRM_Menu >= Rotary_ActNo.EWHRT1 And INIT_PRM_Menu <= Rotary_ActNo.EWHRT60 Then
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_RotaryPointPRM.Item(1, 0).Value)
                             Else
                                 INIT_PRM_Menu = Int(Main_Form.DataGrid_HandPointPRM.Item(1, 0).Value)
@@ -687,12 +687,12 @@ err_exit:
                             ' parameters still holds.
                             If PointNumber - SaveData_PNTStart < ZONNum Then
                                 Select Case INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Select Case PRMNumber
                                             Case 0
                                                 ' The loader finds the table by this exact row-0
                                                 ' label, "Z0=" or "P0=".
-                                                Data_Save(PointNumber) = "Z" & CType(PointNumber - SaveData_PNTStart, String) & "="
+                                                Data_Save(PointNumber) = "Z" & (PointNumber - SaveData_PNTStart) & "="
                                             Case 3
                                                 ' Column 3 is the quoted field of a zone row, so
                                                 ' Input keeps it as one item even if it contains a
@@ -704,7 +704,7 @@ err_exit:
                                     Case Else
                                         Select Case PRMNumber
                                             Case 0
-                                                Data_Save(PointNumber) = "Z" & CType(PointNumber - SaveData_PNTStart, String) & "="
+                                                Data_Save(PointNumber) = "Z" & (PointNumber - SaveData_PNTStart) & "="
                                             Case 3
                                                 Data_Save(PointNumber) = Data_Save(PointNumber) & """" & Main_Form.DataGrid_HandZON.Item(PRMNumber, PointNumber - SaveData_PNTStart).Value & """"
                                             Case 1, 2, 4, 5
@@ -715,10 +715,10 @@ err_exit:
                         Case SaveData_PRMStart To NowSoft_OpenData_End - 1
                             Select Case PRMNumber
                                 Case 0
-                                    Data_Save(PointNumber) = "PRM" & CType(PointNumber - SaveData_PRMStart, String) & "="
+                                    Data_Save(PointNumber) = "PRM" & (PointNumber - SaveData_PRMStart) & "="
                                 Case 1
                                     Select Case INIT_PRM_Menu
-                                        Case 50 To 66
+                                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                             Select Case PointNumber - SaveData_PRMStart
                                                 ' This list must match the one the loader uses for
                                                 ' the same grid. Entry 53 is written only when
@@ -760,10 +760,10 @@ err_exit:
                             End If
                         Case SaveData_PNTStart To SaveData_PRMStart - 1
                             Select Case INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Select Case PRMNumber
                                         Case 0
-                                            Data_Save(PointNumber) = "P" & CType(PointNumber - SaveData_PNTStart, String) & "="
+                                            Data_Save(PointNumber) = "P" & (PointNumber - SaveData_PNTStart) & "="
                                         Case 4
                                             ' Column 4 is the quoted text field for Rotary points.
                                             ' For Hand points it is column 5.
@@ -774,7 +774,7 @@ err_exit:
                                 Case Else
                                     Select Case PRMNumber
                                         Case 0
-                                            Data_Save(PointNumber) = "P" & CType(PointNumber - SaveData_PNTStart, String) & "="
+                                            Data_Save(PointNumber) = "P" & (PointNumber - SaveData_PNTStart) & "="
                                         Case 5
                                             Data_Save(PointNumber) = Data_Save(PointNumber) & """" & Main_Form.DataGrid_HandPNT.Item(PRMNumber, PointNumber - SaveData_PNTStart).Value & """"
                                         Case 1, 2, 3, 4, 6
@@ -784,10 +784,10 @@ err_exit:
                         Case SaveData_PRMStart To SaveData_End - 1
                             Select Case PRMNumber
                                 Case 0
-                                    Data_Save(PointNumber) = "PRM" & CType(PointNumber - SaveData_PRMStart, String) & "="
+                                    Data_Save(PointNumber) = "PRM" & (PointNumber - SaveData_PRMStart) & "="
                                 Case 1
                                     Select Case INIT_PRM_Menu
-                                        Case 50 To 66
+                                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                             Select Case PointNumber - SaveData_PRMStart
                                                 Case 0, 1, 2, 3, 4, 5, 10, 21, 22, 24, 25, 30, 35, 36
                                                     Data_Save(PointNumber) = Data_Save(PointNumber) & Main_Form.DataGrid_RotaryPointPRM.Item(PRMNumber, PRMNumber2).Value
@@ -834,11 +834,11 @@ err_exit:
 
         ' The label depends only on these INIT_PRM_Menu ranges. Values outside them print the Hand
         ' label.
-        If INIT_PRM_Menu >= 84 And INIT_PRM_Menu <= 90 Then
+        If INIT_PRM_Menu >= Hand_ActNo.EWHA12A And INIT_PRM_Menu <= Hand_ActNo.EWHA36H Then
             Pen = "support software for (Hand)"
-        ElseIf INIT_PRM_Menu >= 30 And INIT_PRM_Menu <= 33 Then
+        ElseIf INIT_PRM_Menu >= Slider_ActNo.EWM5SA20 And INIT_PRM_Menu <= Slider_ActNo.EWM5HA40 Then
             Pen = "support software (NS slider) "
-        ElseIf INIT_PRM_Menu >= 50 And INIT_PRM_Menu <= 66 Then
+        ElseIf INIT_PRM_Menu >= Rotary_ActNo.EWHRT1 And INIT_PRM_Menu <= Rotary_ActNo.EWHRT60 Then
             Pen = "support software (Rotary) "
         Else
             Pen = "support software for (Hand)"
@@ -851,7 +851,7 @@ err_exit:
             Case 0
                 e.Graphics.DrawString(Pen & "<point data>       " & DateTime, New Font("Ariel", 9), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
                 Select Case INIT_PRM_Menu
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                         For i = 0 To 5
                             Select Case i
                                 Case 0, 1, 3
@@ -877,7 +877,7 @@ err_exit:
                 End Select
 
                 Select Case INIT_PRM_Menu
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                         For i = 0 To 5
                             For j = 0 To PNTNum - 1
                                 Select Case i
@@ -906,7 +906,7 @@ err_exit:
             Case 1
                 e.Graphics.DrawString(Pen & "<parameter data>       " & DateTime, New Font("Ariel", 9), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
                 Select Case INIT_PRM_Menu
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                         For i = 0 To 1
                             e.Graphics.DrawString(Main_Form.DataGrid_RotaryPointPRM.Columns.Item(i).HeaderText, New Font("Ariel", 9), Brushes.Black, e.MarginBounds.Left + i * 90, e.MarginBounds.Top + 15)
                         Next i
@@ -931,7 +931,7 @@ err_exit:
                 ' is at Top + 430 + 15 * j.
                 e.Graphics.DrawString(Pen & "<zone data>", New Font("Ariel", 9), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top + 400)
                 Select Case INIT_PRM_Menu
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                         For i = 0 To 1
                             e.Graphics.DrawString(Main_Form.DataGrid_RotaryPulsePRM.Columns.Item(i).HeaderText, New Font("Ariel", 9), Brushes.Black, e.MarginBounds.Left + i * 90, e.MarginBounds.Top + 15)
                         Next i

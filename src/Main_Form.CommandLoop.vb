@@ -141,7 +141,7 @@ Partial Public Class Main_Form
                     ' INIT_PRM_Menu 50 to 66 selects the Rotary grids, and every other value
                     ' selects the Hand grids. This same split is repeated in most cases below.
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             ' The point number sent is the grid row index, not the value in column
                             ' 0. DataGridView reports -1 when there is no current cell.
                             Pnt_Grid = DataGrid_RotaryPNT.CurrentCellAddress.Y
@@ -367,7 +367,7 @@ Partial Public Class Main_Form
                         ' rows.
                         Do While circle_X_buff <= データ.ZONNum - 1
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     DataGrid_RotaryZON.Item(zon_center_buff, circle_X_buff).Value() = ""
                                 Case Else
                                     DataGrid_HandZON.Item(zon_center_buff, circle_X_buff).Value() = ""
@@ -426,7 +426,7 @@ Partial Public Class Main_Form
                             For Main_Form_Timer1_Tick_kazu_Z = 0 To python_kazu_buff
                                 ZON_Temp = ""
                                 Select Case データ.INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Main_Form_Timer1_Tick_Grid = DataGrid_RotaryZON.Item(0, Main_Form_Timer1_Tick_kazu_Z).FormattedValue
                                         Main_Form_Timer1_Tick_Grid_X = DataGrid_RotaryZON.Item(1, Main_Form_Timer1_Tick_kazu_Z).FormattedValue
                                         Main_Form_Timer1_Tick_Grid_Y = DataGrid_RotaryZON.Item(2, Main_Form_Timer1_Tick_kazu_Z).FormattedValue
@@ -466,7 +466,7 @@ Partial Public Class Main_Form
                                 ' A row is turned black only after it was sent without error, so
                                 ' rows still in another colour were not written.
                                 Select Case データ.INIT_PRM_Menu
-                                    Case 50 To 66
+                                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                         Main_Form_Timer1_Tick_kazu_X = 1
                                         Do While Main_Form_Timer1_Tick_kazu_X <= 2
                                             DataGrid_RotaryZON.Item(Main_Form_Timer1_Tick_kazu_X, Main_Form_Timer1_Tick_kazu_Z).Style.ForeColor = Color.Black
@@ -551,7 +551,7 @@ Main_Form_Timer1_Tick_kazu_next:
                         circle_X_buff = 0
                         Do While circle_X_buff <= データ.ZONNum - 1
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     DataGrid_RotaryZON.Item(zon_center_buff, circle_X_buff).Value() = ""
                                     DataGrid_RotaryZON.Item(zon_center_buff, circle_X_buff).Style.ForeColor = Color.Black
                                 Case Else
@@ -608,7 +608,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     jusin_kaisuu_hyoujinashi_Saisyo()
 
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Main_Form_Timer1_Tick_kazu_X = 1
                             Do While Main_Form_Timer1_Tick_kazu_X <= PNT_CENTER_MAX
                                 Main_Form_Timer1_Tick_kazu = 0
@@ -687,7 +687,7 @@ Main_Form_Timer1_Tick_kazu_next:
 
                     If データ.PulseType = True Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 ' Row 0, column 1 of the parameter grid holds the controller type
                                 ' number. It is converted to Integer implicitly because Option
                                 ' Strict is off.
@@ -697,7 +697,7 @@ Main_Form_Timer1_Tick_kazu_next:
                         End Select
                     Else
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_RotaryPointPRM.Item(1, 0).Value
                             Case Else
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_HandPointPRM.Item(1, 0).Value
@@ -716,7 +716,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     ' Only point-type types outside 50 to 66 get the saved stroke value back.
                     If データ.PulseType = False Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Case Else
                                 データ.ReceiveStrokeData = python_kazu_buff
                         End Select
@@ -764,7 +764,7 @@ Main_Form_Timer1_Tick_kazu_next:
                     ' grids, and for 50 to 66, which use Rotary grids. Any other type leaves the
                     ' method.
                     Select Case データ.INIT_PRM_Menu
-                        Case 84 To 90, 30 To 33
+                        Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H, Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                             If データ.PulseType = True Then
 
                                 For Main_Form_Timer1_Tick_kazu_Z = 0 To データ.ZONNum - 1
@@ -859,7 +859,7 @@ Main_Form_Timer1_Tick_kazu_next:
                             Bar_End()
                             last_syori()
 
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             If データ.PulseType = True Then
 
                                 For Main_Form_Timer1_Tick_kazu_Z = 0 To データ.ZONNum - 1
@@ -1027,7 +1027,7 @@ Main_Form_Timer1_Tick_kazu_next:
                         For Main_Form_Timer1_Tick_kazu_P = 0 To python_kazu_buff
                             ZON_Temp = ""
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Main_Form_Timer1_Tick_Grid_P = DataGrid_RotaryPNT.Item(0, Main_Form_Timer1_Tick_kazu_P).FormattedValue
                                     Main_Form_Timer1_Tick_Grid_X = DataGrid_RotaryPNT.Item(1, Main_Form_Timer1_Tick_kazu_P).FormattedValue
                                     Main_Form_Timer1_Tick_Grid_Y = DataGrid_RotaryPNT.Item(2, Main_Form_Timer1_Tick_kazu_P).FormattedValue
@@ -1045,7 +1045,7 @@ Main_Form_Timer1_Tick_kazu_next:
                             If Main_Form_Timer1_Tick_Grid_X = "" And Main_Form_Timer1_Tick_Grid_Y = "" And Main_Form_Timer1_Tick_Grid_O = "" And Main_Form_Timer1_Tick_Grid_U = "" Then GoTo Main_Form_Timer1_Tick_kazu_next_1
 
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     If Main_Form_Timer1_Tick_Grid_X = "A" Or _
                                     Main_Form_Timer1_Tick_Grid_X = "I" Then
                                         ZON_Temp = "P" & Main_Form_Timer1_Tick_Grid_P & "=" & _
@@ -1115,7 +1115,7 @@ Main_Form_Timer1_Tick_kazu_next:
                             ' Rotary points colour value columns 1 to 3, and hand points colour
                             ' columns 1 to 4, to match what was sent.
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Main_Form_Timer1_Tick_kazu_X = 1
                                     Do While Main_Form_Timer1_Tick_kazu_X <= 3
                                         DataGrid_RotaryPNT.Item(Main_Form_Timer1_Tick_kazu_X, Main_Form_Timer1_Tick_kazu_P).Style.ForeColor = Color.Black
@@ -1221,7 +1221,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     ' must have at least that many rows plus one.
                     If データ.PulseType = True Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 For Main_Form_Timer1_Tick_kazu_PRM = 1 To 10
                                     ' Each line is "PRM<number from column 0>=<value from column
                                     ' 1>".
@@ -1260,7 +1260,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         End Select
                     Else
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 For Main_Form_Timer1_Tick_kazu_PRM = 1 To 13
                                     Sousin_Data = "PRM" & DataGrid_RotaryPointPRM.Item(0, Main_Form_Timer1_Tick_kazu_PRM).Value & "=" _
                                                         & DataGrid_RotaryPointPRM.Item(1, Main_Form_Timer1_Tick_kazu_PRM).Value
@@ -1346,7 +1346,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         ' The grid is cleared only after @INIT PNT got no error, so a failed INIT
                         ' leaves the shown table as it was.
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 Main_Form_Timer1_Tick_kazu = 0
                                 python_kazu_buff = データ.PNTNum - 1
                                 Do While Main_Form_Timer1_Tick_kazu <= python_kazu_buff
@@ -1512,14 +1512,14 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     If データ.PulseType = True Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_RotaryPulsePRM.Item(1, 0).Value
                             Case Else
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_HandPulsePRM.Item(1, 0).Value
                         End Select
                     Else
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_RotaryPointPRM.Item(1, 0).Value
                             Case Else
                                 Main_Form_Timer1_Tick_Grid_PRM = DataGrid_HandPointPRM.Item(1, 0).Value
@@ -1538,7 +1538,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     If データ.PulseType = False Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Case Else
                                 データ.ReceiveStrokeData = Main_Form_Timer1_Tick_Naked
                         End Select
@@ -1546,7 +1546,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     If データ.PulseType = True Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 ' Zone columns 4 and 5 are not cleared before @READ ZON, and keep
                                 ' their content.
                                 For Main_Form_Timer1_Tick_kazu_X = 1 To 5
@@ -1576,7 +1576,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         PRM_hyouji.Checked = True
                     Else
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 ' Rotary point column 5 is not cleared before @READ PNT.
                                 For Main_Form_Timer1_Tick_kazu_X = 1 To 5
                                     For Main_Form_Timer1_Tick_kazu = 0 To データ.PNTNum - 1
@@ -1622,7 +1622,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
                     If データ.PulseType = False Then
                         Select Case データ.INIT_PRM_Menu
-                            Case 50 To 66
+                            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Case Else
                                 データ.ReceiveStrokeData = Main_Form_Timer1_Tick_Naked
                         End Select
@@ -2197,7 +2197,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
 
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             If データ.PulseType = True Then
                                 ' PRM35 is taken from column 1 of a fixed row that depends on the
                                 ' grid: rotary pulse row 5, rotary point row 12, hand pulse row 4
@@ -2241,7 +2241,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
 
 
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             ' Point-type rows only: rotary row 12 and hand row 17.
                             command_sousin("PRM35=" & DataGrid_RotaryPointPRM.Item(1, 12).Value, True)
                         Case Else
@@ -2360,7 +2360,7 @@ Main_Form_Timer1_Tick_kazu_next_1:
                         ' range. The reply check still runs for both.
                         If データ.PulseType = True Then
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                 Case Else
                                     command_sousin("@?PRS", True)
                                     jusin_kaisuu_hyouji(5, Main_Form_Timer1_Tick_PRESS, False)
@@ -2419,14 +2419,14 @@ Main_Form_Timer1_Tick_kazu_next_1:
                     If Me.Tag = "" Then
                         If データ.PulseType = True Then
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Main_Form_Timer1_Tick_Grid_PRM = DataGrid_RotaryPulsePRM.Item(1, 0).Value
                                 Case Else
                                     Main_Form_Timer1_Tick_Grid_PRM = DataGrid_HandPulsePRM.Item(1, 0).Value
                             End Select
                         Else
                             Select Case データ.INIT_PRM_Menu
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Main_Form_Timer1_Tick_Grid_PRM = DataGrid_RotaryPointPRM.Item(1, 0).Value
                                 Case Else
                                     Main_Form_Timer1_Tick_Grid_PRM = DataGrid_HandPointPRM.Item(1, 0).Value

@@ -52,7 +52,7 @@ Retry0:
     Private Sub PNT_hyouji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PNT_hyouji.Click
 
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 GRID_ALL_VISIBLE(4)
             Case Else
                 GRID_ALL_VISIBLE(0)
@@ -63,7 +63,7 @@ Retry0:
     Private Sub PRM_hyouji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PRM_hyouji.Click
 
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 ' PulseType picks between two parameter layouts for the same menu range.
                 If データ.PulseType = True Then
                     GRID_ALL_VISIBLE(6)
@@ -83,7 +83,7 @@ Retry0:
     Private Sub ZON_hyouji_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZON_hyouji.Click
 
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 GRID_ALL_VISIBLE(7)
             Case Else
                 GRID_ALL_VISIBLE(3)
@@ -279,69 +279,69 @@ Retry0:
         Dim MAX_Value As Single
 
         Select Case Single.Parse(Microsoft.VisualBasic.Left(PRM0_Text.Text, 2))
-            Case 50
+            Case Rotary_ActNo.EWHRT1
                 'Timing
                 MIN_Value = 50
                 MAX_Value = 100
-            Case 61
+            Case Rotary_ActNo.EWHRT3
                 'Couter
                 MIN_Value = 1
                 MAX_Value = 100
-            Case 62
+            Case Rotary_ActNo.EWHRT5
                 'High Speed Counter
                 MIN_Value = 1
                 MAX_Value = 100
-            Case 63
+            Case Rotary_ActNo.EWHRT10
                 'ProductCouter
                 MIN_Value = 1
                 MAX_Value = 100
-            Case 64
+            Case Rotary_ActNo.EWHRT20
                 'Frequensy Inverter Set
                 MIN_Value = 1
                 MAX_Value = 100
-            Case 65
+            Case Rotary_ActNo.EWHRT40
                 'Siut Vent No Operation
                 MIN_Value = 1
                 MAX_Value = 100
-            Case 66
+            Case Rotary_ActNo.EWHRT60
                 'Shuto Operation
                 MIN_Value = 1
                 MAX_Value = 100
             ' This check keeps 30/31 and 32/33 apart. The approach-speed check groups 30 to 33
             ' together.
-            Case 30, 31
+            Case Slider_ActNo.EWM5SA20, Slider_ActNo.EWM5SA40
                 'PLS Punch Nomal Slide Mode
                 MIN_Value = 1
                 MAX_Value = 50
-            Case 32, 33
+            Case Slider_ActNo.EWM5HA20, Slider_ActNo.EWM5HA40
                 'PLS Punch High Speed Slide Mode
                 MIN_Value = 1
                 MAX_Value = 120
-            Case 84
+            Case Hand_ActNo.EWHA12A
                 'Temp Vent Screw
                 MIN_Value = 1
                 MAX_Value = 70
-            Case 85
+            Case Hand_ActNo.EWHA24A
                 'Z large
                 MIN_Value = 1
                 MAX_Value = 35
-            Case 86
+            Case Hand_ActNo.EWHA36A
                 'Z Mid Medium
                 MIN_Value = 1
                 MAX_Value = 24
-            Case 87
+            Case Hand_ActNo.EWHA6H
                 'Y Zero
                 MIN_Value = 1
                 MAX_Value = 140
-            Case 88
+            Case Hand_ActNo.EWHA12H
                 'Y Large
                 MIN_Value = 1
                 MAX_Value = 180
-            Case 89
+            Case Hand_ActNo.EWHA24H
                 'Y Middle Medium
                 MIN_Value = 1
                 MAX_Value = 120
-            Case 90
+            Case Hand_ActNo.EWHA36H
                 'Y Middle Small
                 MIN_Value = 1
                 MAX_Value = 100
@@ -408,31 +408,31 @@ ErrHandler:
         ' The mode is parsed before the empty-text test, so a bad mode shows the message even when
         ' the inertia box is blank.
         Select Case Single.Parse(Microsoft.VisualBasic.Left(PRM0_Text.Text, 2))
-            Case 50
+            Case Rotary_ActNo.EWHRT1
                 'Timing
                 MIN_Value = 0
                 MAX_Value = 300
-            Case 61
+            Case Rotary_ActNo.EWHRT3
                 'Couter
                 MIN_Value = 0
                 MAX_Value = 1000
-            Case 62
+            Case Rotary_ActNo.EWHRT5
                 'High Speed Counter
                 MIN_Value = 0
                 MAX_Value = 3000
-            Case 63
+            Case Rotary_ActNo.EWHRT10
                 'ProductCouter
                 MIN_Value = 0
                 MAX_Value = 2000
-            Case 64
+            Case Rotary_ActNo.EWHRT20
                 'Frequensy Inverter Set
                 MIN_Value = 0
                 MAX_Value = 20000
-            Case 65
+            Case Rotary_ActNo.EWHRT40
                 'Siut Vent No Operation
                 MIN_Value = 0
                 MAX_Value = 50
-            Case 66
+            Case Rotary_ActNo.EWHRT60
                 'Shuto Operation
                 MIN_Value = 0
                 MAX_Value = 100
@@ -471,35 +471,35 @@ ErrHandler:
         ' Only 30 to 33 and 84 to 90 have their own approach-speed limits. Every other mode, 50 to
         ' 66 included, uses 1 to 35.
         Select Case Single.Parse(Microsoft.VisualBasic.Left(PRM0_Text.Text, 2))
-            Case 30 To 33
+            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                 'PLS Punch Mode
                 MIN_Value = 1
                 MAX_Value = 10
-            Case 84
+            Case Hand_ActNo.EWHA12A
                 'Temp Vent Screw
                 MIN_Value = 1
                 MAX_Value = 35
-            Case 85
+            Case Hand_ActNo.EWHA24A
                 'Z large
                 MIN_Value = 1
                 MAX_Value = 10
-            Case 86
+            Case Hand_ActNo.EWHA36A
                 'Z Mid Medium
                 MIN_Value = 1
                 MAX_Value = 10
-            Case 87
+            Case Hand_ActNo.EWHA6H
                 'Y Zero
                 MIN_Value = 1
                 MAX_Value = 50
-            Case 88
+            Case Hand_ActNo.EWHA12H
                 'Y Large
                 MIN_Value = 1
                 MAX_Value = 35
-            Case 89
+            Case Hand_ActNo.EWHA24H
                 'Y Middle Medium
                 MIN_Value = 1
                 MAX_Value = 20
-            Case 90
+            Case Hand_ActNo.EWHA36H
                 'Y Middle Small
                 MIN_Value = 1
                 MAX_Value = 10

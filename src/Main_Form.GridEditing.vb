@@ -203,12 +203,12 @@ Partial Public Class Main_Form
                 ' 31 slider and 60 rotary. Codes outside these ranges leave the radio buttons as
                 ' they were.
                 Select Case select_int_data
-                    Case 84 To 90
+                    Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                         SelectForm_SelectController.HandRadioButton.Checked = True
 
-                    Case 30 To 33
+                    Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                         SelectForm_SelectController.SliderRadioButton.Checked = True
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                         SelectForm_SelectController.RotaryRadioButton.Checked = True
                     Case Else
                 End Select

@@ -30,7 +30,7 @@ Partial Public Class Main_Form
             DataGrid_HandPointPRM.Item(e.ColumnIndex, e.RowIndex).Value = Format(Int(DataGrid_HandPointPRM.Item(e.ColumnIndex, e.RowIndex).Value), "##0")
             ' Menu values outside 84–90 and 30–33 get the rounding only, with no range check.
             Select Case INIT_PRM_Menu
-                Case 84 To 90
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                     ' Case n checks grid row n + 1, so row 0 and rows past 18 are never range
                     ' checked. The hard-coded row numbers in each case must keep that offset.
                     Select Case e.RowIndex - 1
@@ -78,7 +78,7 @@ Partial Public Class Main_Form
                     End Select
                 ' Rows match the 84–90 branch except row 5 and the sample position limits in rows
                 ' 14 and 15, which use the SliderParameterPointType constants.
-                Case 30 To 33
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                     Select Case e.RowIndex - 1
                         Case 0
                             If PRM_PNT_ZON_JADGE(0.0, 9999.0, Int(DataGrid_HandPointPRM.Item(1, 1).Value)) = False Then DataGrid_HandPointPRM.Item(1, 1).Value = DataGrid_HandPointPRM.Item(4, 1).Value

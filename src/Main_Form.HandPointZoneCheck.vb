@@ -41,9 +41,9 @@ Partial Public Class Main_Form
                         ' This table is used only while ReceiveStrokeData is zero. For example,
                         ' menu 32 gives 4000, so the allowed stroke is -40.00 to 40.00.
                         Select Case INIT_PRM_Menu
-                            Case 30, 31
+                            Case Slider_ActNo.EWM5SA20, Slider_ActNo.EWM5SA40
                                 Buf_LmtValueTRQ_R = 2000 '5th Edition TRQ MAX
-                            Case 32, 33
+                            Case Slider_ActNo.EWM5HA20, Slider_ActNo.EWM5HA40
                                 Buf_LmtValueTRQ_R = 4000 '5th Edition TRQ MAX
                             Case 34, 35
                                 Buf_LmtValueTRQ_R = 2000 '5th Edition TRQ MAX

@@ -13,7 +13,7 @@ Partial Public Class Main_Form
             End If
             Me.DataGrid_HandPulsePRM(e.ColumnIndex, e.RowIndex).Value = Format(Int(Me.DataGrid_HandPulsePRM(e.ColumnIndex, e.RowIndex).Value), "##0")
             Select Case データ.INIT_PRM_Menu
-                Case 84 To 90
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                     Select Case e.RowIndex
                         Case 1
                             If PRM_PNT_ZON_JADGE(0, 1, CSng(Int(Me.DataGrid_HandPulsePRM(1, 1).Value))) = False Then
@@ -57,7 +57,7 @@ Partial Public Class Main_Form
                             End If
                     End Select
 
-                Case 30 To 33
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                     Select Case e.RowIndex
                         Case 1
                             If PRM_PNT_ZON_JADGE(0, 1, CSng(Int(Me.DataGrid_HandPulsePRM(1, 1).Value))) = False Then
@@ -136,26 +136,26 @@ err_Renamed:
                         End If
 
                         Select Case データ.INIT_PRM_Menu
-                            Case 50
+                            Case Rotary_ActNo.EWHRT1
                                 A = 1
                                 B = 0
-                            Case 61
+                            Case Rotary_ActNo.EWHRT3
                                 A = 1
                                 B = 0
-                            Case 62
+                            Case Rotary_ActNo.EWHRT5
                                 A = 1
                                 B = 0
-                            Case 63
+                            Case Rotary_ActNo.EWHRT10
 
                                 A = 1
                                 B = 0
-                            Case 64
+                            Case Rotary_ActNo.EWHRT20
                                 A = 1
                                 B = 0
-                            Case 65
+                            Case Rotary_ActNo.EWHRT40
                                 A = 1
                                 B = 0
-                            Case 66
+                            Case Rotary_ActNo.EWHRT60
                                 A = 1
                                 B = 0
                         End Select
@@ -175,26 +175,26 @@ err_Renamed:
                     Case "A", "I"
 
                         Select Case データ.INIT_PRM_Menu
-                            Case 50
+                            Case Rotary_ActNo.EWHRT1
                                 A = 100
                                 B = 50
-                            Case 61
+                            Case Rotary_ActNo.EWHRT3
                                 A = 100
                                 B = 1
-                            Case 62
+                            Case Rotary_ActNo.EWHRT5
                                 A = 100
                                 B = 1
-                            Case 63
+                            Case Rotary_ActNo.EWHRT10
 
                                 A = 100
                                 B = 1
-                            Case 64
+                            Case Rotary_ActNo.EWHRT20
                                 A = 100
                                 B = 1
-                            Case 65
+                            Case Rotary_ActNo.EWHRT40
                                 A = 100
                                 B = 1
-                            Case 66
+                            Case Rotary_ActNo.EWHRT60
                                 A = 100
                                 B = 1
                         End Select
@@ -229,25 +229,25 @@ err_Renamed:
         Select Case e.ColumnIndex
             Case 1
                 Select Case データ.INIT_PRM_Menu
-                    Case 50
+                    Case Rotary_ActNo.EWHRT1
                         A = 360
                         B = 0
-                    Case 61
+                    Case Rotary_ActNo.EWHRT3
                         A = 360
                         B = 0
-                    Case 62
+                    Case Rotary_ActNo.EWHRT5
                         A = 360
                         B = 0
-                    Case 63
+                    Case Rotary_ActNo.EWHRT10
                         A = 360
                         B = 0
-                    Case 64
+                    Case Rotary_ActNo.EWHRT20
                         A = 360
                         B = 0
-                    Case 65
+                    Case Rotary_ActNo.EWHRT40
                         A = 360
                         B = 0
-                    Case 66
+                    Case Rotary_ActNo.EWHRT60
                         A = 360
                         B = 0
                 End Select
@@ -257,26 +257,26 @@ err_Renamed:
                 End If
             Case 2
                 Select Case データ.INIT_PRM_Menu
-                    Case 50
+                    Case Rotary_ActNo.EWHRT1
                         A = 360
                         B = 0
-                    Case 61
+                    Case Rotary_ActNo.EWHRT3
                         A = 360
                         B = 0
-                    Case 62
+                    Case Rotary_ActNo.EWHRT5
                         A = 360
                         B = 0
-                    Case 63
+                    Case Rotary_ActNo.EWHRT10
 
                         A = 360
                         B = 0
-                    Case 64
+                    Case Rotary_ActNo.EWHRT20
                         A = 360
                         B = 0
-                    Case 65
+                    Case Rotary_ActNo.EWHRT40
                         A = 360
                         B = 0
-                    Case 66
+                    Case Rotary_ActNo.EWHRT60
                         A = 360
                         B = 0
                 End Select

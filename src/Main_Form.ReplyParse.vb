@@ -88,7 +88,7 @@ Partial Public Class Main_Form
                     ' grids. The GRID_ALL_VISIBLE argument selects the grid that is shown, and it
                     ' must match the grid filled next.
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Call GRID_ALL_VISIBLE(6)
 
                             ' Grid rows are consecutive while parameter numbers skip, so row k is
@@ -128,7 +128,7 @@ Partial Public Class Main_Form
                     End Select
                 Else
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Call GRID_ALL_VISIBLE(5)
 
                             DataGrid_RotaryPointPRM(1, 0).Value = PRMData(0)
@@ -266,7 +266,7 @@ Partial Public Class Main_Form
                 My.Application.DoEvents()
                 For i = 0 To データ.PNTNum - 1
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Call GRID_ALL_VISIBLE(4)
 
                             DataGrid_RotaryPNT(1, i).Value = PNTDataMode(i)
@@ -318,7 +318,7 @@ Partial Public Class Main_Form
                 My.Application.DoEvents()
                 For i = 0 To データ.ZONNum - 1
                     Select Case データ.INIT_PRM_Menu
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Call GRID_ALL_VISIBLE(7)
                             DataGrid_RotaryZON(1, i).Value = ZONData1(i)
                             DataGrid_RotaryZON(2, i).Value = ZONData2(i)
@@ -417,11 +417,11 @@ Partial Public Class Main_Form
                 If Button_Command = AllCommand.INIT_PRM_Menu Then Exit Select
                 If データ.DifferentCheck = False Then
                     Select Case データ.INIT_PRM_Menu
-                        Case 84 To 90
+                        Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                             Select Case Int(Ver_Data)
-                                Case 84 To 90
+                                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                                     Question_Init_or_Change_Form.InitButton.Visible = True
-                                Case 30 To 33
+                                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                                     Me.Enabled = False
                                     ' The dialog repeats while DifferentInitStetas is 6. Choosing
                                     ' Init sets Button_Command to INIT_PRM_NoQuestion.
@@ -429,7 +429,7 @@ Partial Public Class Main_Form
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.InitButton.Visible = True
                                         Question_Init_or_Change_Form.Show()
-                                        If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
+                                        If SelectDifferentInitKind(データ.INIT_PRM_Menu, Int(Ver_Data)) = DifferentInitData.Init Then
                                             Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
@@ -440,26 +440,26 @@ Partial Public Class Main_Form
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.InitButton.Visible = False
                                         Question_Init_or_Change_Form.Show()
-                                        If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
+                                        If SelectDifferentInitKind(データ.INIT_PRM_Menu, Int(Ver_Data)) = DifferentInitData.Init Then
                                             Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
                             End Select
-                        Case 30 To 33
+                        Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                             Select Case Int(Ver_Data)
-                                Case 84 To 90
+                                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                                     Me.Enabled = False
                                     Do
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.InitButton.Visible = True
                                         Question_Init_or_Change_Form.Show()
-                                        If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
+                                        If SelectDifferentInitKind(データ.INIT_PRM_Menu, Int(Ver_Data)) = DifferentInitData.Init Then
                                             Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
-                                Case 30 To 33
+                                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                                     Question_Init_or_Change_Form.InitButton.Visible = True
                                 Case Else
                                     Me.Enabled = False
@@ -467,15 +467,15 @@ Partial Public Class Main_Form
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.InitButton.Visible = False
                                         Question_Init_or_Change_Form.Show()
-                                        If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
+                                        If SelectDifferentInitKind(データ.INIT_PRM_Menu, Int(Ver_Data)) = DifferentInitData.Init Then
                                             Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6
                                     データ.DifferentCheckStart = True
                             End Select
-                        Case 50 To 66
+                        Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                             Select Case Int(Ver_Data)
-                                Case 50 To 66
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                                     Question_Init_or_Change_Form.InitButton.Visible = True
                                 Case Else
                                     Me.Enabled = False
@@ -483,7 +483,7 @@ Partial Public Class Main_Form
                                         データ.DifferentInitStetas = 0
                                         Question_Init_or_Change_Form.Show()
                                         Question_Init_or_Change_Form.InitButton.Visible = False
-                                        If SelectDifferentInitKind(Int(データ.INIT_PRM_Menu), Int(Ver_Data)) = DifferentInitData.Init Then
+                                        If SelectDifferentInitKind(データ.INIT_PRM_Menu, Int(Ver_Data)) = DifferentInitData.Init Then
                                             Button_Command = AllCommand.INIT_PRM_NoQuestion
                                         End If
                                     Loop While データ.DifferentInitStetas = 6

@@ -35,7 +35,7 @@ Partial Public Class Main_Form
         ' picks the odd number. For example, 60 with PulseType True gives 1, and 85 with PulseType
         ' False gives 2. last_syori uses the same 50 to 66 range to choose the Rotary grids, so
         ' both ranges must change together.
-        If INIT_PRM_Menu >= 50 And INIT_PRM_Menu <= 66 Then
+        If INIT_PRM_Menu >= Rotary_ActNo.EWHRT1 And INIT_PRM_Menu <= Rotary_ActNo.EWHRT60 Then
             If PulseType = True Then
                 C_TypeNo = 1
             Else
@@ -202,7 +202,7 @@ Partial Public Class Main_Form
                 ' lies outside 50 to 66, so it can only reach types 2 and 3, and Cases 0 and 1
                 ' hide the switch without a check.
                 Select Case INIT_PRM_Menu
-                    Case 84 To 90
+                    Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                         NSスライダ機種切替ToolStripMenuItem.Visible = True
                         NS_CHANGE.Visible = True
                     Case Else
@@ -245,7 +245,7 @@ Partial Public Class Main_Form
                 SetU_TactPointGroup.Visible = False
 
                 Select Case INIT_PRM_Menu
-                    Case 84 To 90
+                    Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                         NSスライダ機種切替ToolStripMenuItem.Visible = True
                         NS_CHANGE.Visible = True
                     Case Else
@@ -415,8 +415,8 @@ Partial Public Class Main_Form
         ' grids 4 to 7 are used, and outside it the Hand grids 0 to 3, in the same point, point
         ' parameter, pulse parameter, zone order. For example, code 60 with PRM_hyouji checked and
         ' PulseType True shows grid 6.
-        If INIT_PRM_Menu >= 50 And _
-            INIT_PRM_Menu <= 66 Then
+        If INIT_PRM_Menu >= Rotary_ActNo.EWHRT1 And _
+            INIT_PRM_Menu <= Rotary_ActNo.EWHRT60 Then
 
             ' Checked is read whatever the radio buttons' Visible state, and PNT_hyouji is tested
             ' first. If none is checked, no grid call is made and the grids keep their previous

@@ -35,7 +35,7 @@ Partial Public Class Main_Form
 
         If TeachingForm.Direct_Input.Checked = True And TeachingForm.Mokuhyou.Checked = True Then
             Select Case INIT_PRM_Menu
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     If PulseType Then
                         pnt = DataGrid_RotaryZON.CurrentCellAddress
                         ' In the zone grid, teaching while column 4 is current writes the value
@@ -85,7 +85,7 @@ Partial Public Class Main_Form
 
         ElseIf TeachingForm.Direct_Input.Checked = True And TeachingForm.Kasou.Checked = True Then
             Select Case INIT_PRM_Menu
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     If PulseType Then
                         ' The virtual origin is stored in hundredths, so an entry of 12.34 is
                         ' written as 1234. Text that CDbl cannot parse raises an error and jumps
@@ -121,7 +121,7 @@ Partial Public Class Main_Form
             ' This branch has no PulseType split and always writes the point grid. The teaching
             ' menu disables Teach_Input when PulseType is set.
             Select Case INIT_PRM_Menu
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     pnt = DataGrid_RotaryPNT.CurrentCellAddress
                     Pnt_Grid = CStr(pnt.Y)
                     DataGrid_RotaryPNT.Item(2, Int(Pnt_Grid)).Value = TeachingForm.TeachingForm_TextBox.Text
@@ -138,7 +138,7 @@ Partial Public Class Main_Form
 
         ElseIf TeachingForm.Teach_Input.Checked = True And TeachingForm.Kasou.Checked = True Then
             Select Case INIT_PRM_Menu
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     If PulseType Then
                         DataGrid_RotaryPulsePRM.Item(1, 5).Value = CDbl(TeachingForm.TeachingForm_TextBox.Text) * 100
                         GRID_ALL_VISIBLE(6)
@@ -343,7 +343,7 @@ Err_line:
         ' Codes 50 to 66 are rotary, and codes 84 to 90 and 30 to 33 are hand. Any other code
         ' matches no case and leaves the grids and buttons as they were.
         Select Case INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(4)
 
@@ -362,7 +362,7 @@ Err_line:
                 SERVO.Visible = True
                 BRK.Visible = True
 
-            Case 84 To 90, 30 To 33
+            Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H, Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(0)
 

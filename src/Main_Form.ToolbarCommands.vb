@@ -47,7 +47,7 @@ Partial Public Class Main_Form
         ' is repeated in Data_Open_Click, Data_Save_Click and Data_Print_Click and must be kept in
         ' step.
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(4)
                 Else
@@ -89,7 +89,7 @@ Partial Public Class Main_Form
         GRID_ALL_ENABLE(False)
         GRID_ALL_ENABLE(True)
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(4)
                 Else
@@ -129,7 +129,7 @@ Partial Public Class Main_Form
         GRID_ALL_ENABLE(False)
         GRID_ALL_ENABLE(True)
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(4)
                 Else
@@ -171,7 +171,7 @@ Partial Public Class Main_Form
         GRID_ALL_ENABLE(False)
         GRID_ALL_ENABLE(True)
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If PNT_hyouji.Checked = True Then
                     GRID_ALL_VISIBLE(4)
                 Else
@@ -278,83 +278,83 @@ Partial Public Class Main_Form
     ''' layouts.
     ''' </summary>
     Private Sub EWHA12AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA12AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 84
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA12A
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA24AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA24AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 85
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA24A
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA36AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA36AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 86
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA36A
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHA6HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA6HToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 87
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA6H
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA12HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA12HToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 88
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA12H
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA24HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA24HToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 89
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA24H
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHA36HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHA36HToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 90
+        データ.INIT_PRM_Menu = Hand_ActNo.EWHA36H
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHRT1AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT1AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 50
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT1
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWHRT3AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT3AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 61
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT3
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT5AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT5AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 62
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT5
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT10AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT10AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 63
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT10
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT20AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT20AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 64
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT20
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT40AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT40AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 65
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT40
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWHRT60AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWHRT60AToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 66
+        データ.INIT_PRM_Menu = Rotary_ActNo.EWHRT60
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5S_20ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5S_20ToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 30
+        データ.INIT_PRM_Menu = Slider_ActNo.EWM5SA20
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5S_40ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5S_40ToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 31
+        データ.INIT_PRM_Menu = Slider_ActNo.EWM5SA40
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
     Private Sub EWM5H_20ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5H_20ToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 32
+        データ.INIT_PRM_Menu = Slider_ActNo.EWM5HA20
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
     Private Sub EWM5H_40ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EWM5H_40ToolStripMenuItem.Click
-        データ.INIT_PRM_Menu = 33
+        データ.INIT_PRM_Menu = Slider_ActNo.EWM5HA40
         Button_Command = AllCommand.INIT_PRM_Menu
     End Sub
 
@@ -545,7 +545,7 @@ Partial Public Class Main_Form
               CSng(SetA_AccerationTextBox.Text) <= 0 Then
         Else
             Select Case Syu
-                Case 84 To 90
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                     Call HandSlider_CalculationTime( _
                             CSng(SetA_KyoriTextBox.Text), _
                             CSng(SetA_SpeedTextBox.Text), _
@@ -553,10 +553,10 @@ Partial Public Class Main_Form
                             0, _
                             0, _
                             Syu)
-                Case 30 To 33
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                         Call HandSlider_CalculationTime(CSng(SetA_KyoriTextBox.Text), CSng(SetA_SpeedTextBox.Text), CSng(SetA_AccerationTextBox.Text), 0, 0, Syu)
 
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     ' CInt rounds the inertia to a whole number, halves to even: 2.5 gives 2, 3.5
                     ' gives 4.
                     Call Rotary_CalculationTime(CSng(SetA_KyoriTextBox.Text), CSng(SetA_SpeedTextBox.Text), CSng(SetA_AccerationTextBox.Text), CInt(CSng(SetA_InertiaTextBox.Text)), Syu)
@@ -569,7 +569,7 @@ Partial Public Class Main_Form
             ' The result buttons follow データ.INIT_PRM_Menu, not Syu. Codes 50 to 66 pass False as
             ' the second flag, and all others pass True.
             Select Case データ.INIT_PRM_Menu
-                Case 50 To 66
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     Call SelectKeisanButton(True, False, データ.PulseType)
                 Case Else
                     Call SelectKeisanButton(True, True, データ.PulseType)
@@ -607,9 +607,9 @@ naiyou_error:
             End If
 
             Select Case Syu
-                Case 84 To 90
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                     Call HandSlider_CalculationTime(CSng(SetU_KyoriTextBox.Text), CSng(SetU_SpeedTextBox.Text), CSng(SetU_AccerationTextBox.Text), CSng(SetU_HajiTextBox.Text), CSng(SetU_HajiSpeedTextBox.Text), Syu)
-                Case 30 To 33
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                     Call HandSlider_CalculationTime(CSng(SetU_KyoriTextBox.Text), CSng(SetU_SpeedTextBox.Text), CSng(SetU_AccerationTextBox.Text), CSng(SetU_HajiTextBox.Text), CSng(SetU_HajiSpeedTextBox.Text), Syu)
                 ' Rotary codes 50 to 66 have no bounce calculation here and exit without a
                 ' message.
@@ -644,7 +644,7 @@ naiyou_error:
     Private Sub Mokuhyou_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         PNT_hyouji.Checked = True
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 Call GRID_ALL_VISIBLE(4)
             Case Else
                 Call GRID_ALL_VISIBLE(0)
@@ -659,7 +659,7 @@ naiyou_error:
         ' Parameter view picks layout 6 or 2 with pulse type and 5 or 1 without, by model range.
         ' This is the same choice New_Data_Click makes.
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                 If データ.PulseType = True Then
                     Call GRID_ALL_VISIBLE(6)
                 Else

@@ -123,10 +123,10 @@ Module メッセージ
                         ' back to the open/close wording.
                         Select Case データ.INIT_PRM_Menu
 
-                            Case 84 To 90  'for slider
+                            Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'for slider
                                 Nani = 1
 
-                            Case 30 To 33  'for slider
+                            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'for slider
                                 Nani = 1
                             Case Else
                                 Nani = 0
@@ -143,7 +143,7 @@ Module メッセージ
 
                             Select Case データ.INIT_PRM_Menu
 
-                                Case 50 To 66  'for rotate
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                                     Nani = 1
 
                                 Case Else
@@ -169,10 +169,10 @@ Module メッセージ
                         ' first line.
                         Select Case データ.INIT_PRM_Menu
 
-                            Case 84 To 90  'for slider
+                            Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'for slider
                                 Nani = 1
 
-                            Case 30 To 33  'for slider
+                            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'for slider
                                 Nani = 1
                             Case Else
                                 Nani = 0
@@ -188,7 +188,7 @@ Module メッセージ
 
                             Select Case データ.INIT_PRM_Menu
 
-                                Case 50 To 66  'for rotate
+                                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                                     Nani = 1
 
                                 Case Else
@@ -405,9 +405,9 @@ Module メッセージ
         ' ranges leaves the list untouched.
         Select Case データ.INIT_PRM_Menu
 
-            Case 84 To 90  'for slider
+            Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'for slider
                 Select Case データ.BEFORE_INIT_PRM_Menu  ' Change parameters
-                    Case 84 To 90
+                    Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H
                     Case Else
                         ' Clear keeps the text. Removing the items one by one would, under Mono,
                         ' move the selection and with it the text, raising TextChanged.
@@ -415,17 +415,17 @@ Module メッセージ
                         データ.PRM0TextChanged = True
                 End Select
 
-            Case 50 To 66  'for rotate
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                 Select Case データ.BEFORE_INIT_PRM_Menu
-                    Case 50 To 66
+                    Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60
                     Case Else
                         Main_Form.PRM0_Text.Items.Clear()
                         データ.PRM0TextChanged = True
                 End Select
 
-            Case 30 To 33  'for slider
+            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'for slider
                 Select Case データ.BEFORE_INIT_PRM_Menu  ' Change parameters
-                    Case 30 To 33
+                    Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40
                     Case Else
                         Main_Form.PRM0_Text.Items.Clear()
                         データ.PRM0TextChanged = True
@@ -438,7 +438,7 @@ Module メッセージ
         If データ.PRM0TextChanged Then
             Select Case データ.INIT_PRM_Menu
 
-                Case 84 To 90  'for slider
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'for slider
                     Main_Form.PRM0_Text.Items.Add("84:EWHA12A")
                     Main_Form.PRM0_Text.Items.Add("85:EWHA24A")
                     Main_Form.PRM0_Text.Items.Add("86:EWHA36A")
@@ -448,7 +448,7 @@ Module メッセージ
                     Main_Form.PRM0_Text.Items.Add("90:EWHA36H")
 
                 ' This family covers 50–66, but only 50 and 61–66 get entries.
-                Case 50 To 66  'for rotate
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                     Main_Form.PRM0_Text.Items.Add("50:EWHRT1A")
                     Main_Form.PRM0_Text.Items.Add("61:EWHRT3A/-B")
                     Main_Form.PRM0_Text.Items.Add("62:EWHRT5A/-B")
@@ -457,7 +457,7 @@ Module メッセージ
                     Main_Form.PRM0_Text.Items.Add("65:EWHRT40A/-B")
                     Main_Form.PRM0_Text.Items.Add("66:EWHRT60A/-B")
 
-                Case 30 To 33  'for slider
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'for slider
                     Main_Form.PRM0_Text.Items.Add("30:EWM5S*A-20")
                     Main_Form.PRM0_Text.Items.Add("31:EWM5S*A-40")
                     Main_Form.PRM0_Text.Items.Add("32:EWM5H*A-20")
@@ -469,58 +469,58 @@ Module メッセージ
         ' the inertia unit. 50–64 show -6, 65–66 show -3, and non-rotary models show none. Any
         ' code not listed here selects "84:EWHA12A".
         Select Case データ.INIT_PRM_Menu
-            Case 30         'EWMS20
+            Case Slider_ActNo.EWM5SA20         'EWMS20
                 Main_Form.PRM0_Text.Text = "30:EWM5S*A-20"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 31
+            Case Slider_ActNo.EWM5SA40
                 Main_Form.PRM0_Text.Text = "31:EWM5S*A-40"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 32
+            Case Slider_ActNo.EWM5HA20
                 Main_Form.PRM0_Text.Text = "32:EWM5H*A-20"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 33
+            Case Slider_ActNo.EWM5HA40
                 Main_Form.PRM0_Text.Text = "33:EWM5H*A-40"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 50
+            Case Rotary_ActNo.EWHRT1
                 Main_Form.PRM0_Text.Text = "50:EWHRT1A"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-6"
-            Case 61
+            Case Rotary_ActNo.EWHRT3
                 Main_Form.PRM0_Text.Text = "61:EWHRT3A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-6"
-            Case 62
+            Case Rotary_ActNo.EWHRT5
                 Main_Form.PRM0_Text.Text = "62:EWHRT5A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-6"
-            Case 63
+            Case Rotary_ActNo.EWHRT10
                 Main_Form.PRM0_Text.Text = "63:EWHRT10A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-6"
-            Case 64
+            Case Rotary_ActNo.EWHRT20
                 Main_Form.PRM0_Text.Text = "64:EWHRT20A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-6"
-            Case 65
+            Case Rotary_ActNo.EWHRT40
                 Main_Form.PRM0_Text.Text = "65:EWHRT40A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-3"
-            Case 66
+            Case Rotary_ActNo.EWHRT60
                 Main_Form.PRM0_Text.Text = "66:EWHRT60A/-B"
                 Main_Form.SetA_Inertia10UnitLabel.Text = "-3"
-            Case 84
+            Case Hand_ActNo.EWHA12A
                 Main_Form.PRM0_Text.Text = "84:EWHA12A"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 85
+            Case Hand_ActNo.EWHA24A
                 Main_Form.PRM0_Text.Text = "85:EWHA24A"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 86
+            Case Hand_ActNo.EWHA36A
                 Main_Form.PRM0_Text.Text = "86:EWHA36A"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 87
+            Case Hand_ActNo.EWHA6H
                 Main_Form.PRM0_Text.Text = "87:EWHA6H"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 88
+            Case Hand_ActNo.EWHA12H
                 Main_Form.PRM0_Text.Text = "88:EWHA12H"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 89
+            Case Hand_ActNo.EWHA24H
                 Main_Form.PRM0_Text.Text = "89:EWHA24H"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
-            Case 90
+            Case Hand_ActNo.EWHA36H
                 Main_Form.PRM0_Text.Text = "90:EWHA36H"
                 Main_Form.SetA_Inertia10UnitLabel.Text = ""
             Case Else
@@ -535,7 +535,7 @@ Module メッセージ
         ' Codes 30–33 fall to Case Else and get the "pushing" captions. Only 84–90 get the
         ' "gripping" captions. The rotary branch leaves the SetU_Haji captions as they were.
         Select Case データ.INIT_PRM_Menu
-            Case 50 To 66  'for rotate
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                 Main_Form.SetA_KyoriNameLabel.Text = "moving angle"
                 Main_Form.SetA_SpeedNameLabel.Text = "angular velocity"
                 Main_Form.SetA_AccerationNameLabel.Text = "angular acceleration"
@@ -556,7 +556,7 @@ Module メッセージ
                 ' base unit text rather than hidden by it.
                 Main_Form.SetA_Inertia10UnitLabel.BringToFront()
                 Main_Form.SetA_InertiamUnitLabel.BringToFront()
-            Case 84 To 90  'for slider
+            Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'for slider
                 Main_Form.SetA_KyoriNameLabel.Text = "moving distance"
                 Main_Form.SetA_SpeedNameLabel.Text = "moving speed"
                 Main_Form.SetA_AccerationNameLabel.Text = "acceleration"
@@ -674,7 +674,7 @@ Module メッセージ
         Select Case int_data
             ' The rotary branch does not touch SizeDetectForm, so those captions keep whatever an
             ' earlier call set.
-            Case 50 To 66  'for rotate
+            Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                 TeachingForm.Hei.Text = "CCW"
                 TeachingForm.Kai.Text = "CW"
                 TeachingForm.Teach_Label2.Text = "After confirming the return to origin operation," + vbCrLf + _
@@ -687,7 +687,7 @@ Module メッセージ
                 Main_Form.ZONE_position_label_mm.Visible = False
                 Main_Form.ZONE_position_label_deg.Visible = True
 
-            Case 30 To 33  'for slider
+            Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'for slider
                 TeachingForm.Hei.Text = "-"
                 TeachingForm.Kai.Text = "+"
 
@@ -783,7 +783,7 @@ Module メッセージ
     Public Sub I_O_LabelChange()
         If (データ.PulseType = True) Then
             Select Case データ.INIT_PRM_Menu
-                Case 50 To 66  'for rotate
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                     Main_Form.O_READY.Text = "READY"
                     Main_Form.O_BUSY.Text = "ENABLE"
                     Main_Form.O_INPOS.Text = "INPOS"
@@ -818,7 +818,7 @@ Module メッセージ
             End Select
         Else
             Select Case データ.INIT_PRM_Menu
-                Case 50 To 66  'for rotate
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'for rotate
                     Main_Form.O_READY.Text = "READY"
                     Main_Form.O_BUSY.Text = "BUSY"
                     Main_Form.O_INPOS.Text = "INPOS"

@@ -32,7 +32,7 @@ Module グリッド変更
             Select Case Robo_No
                 ' Hand models 84 to 90 share one set of pulse ranges and defaults. No per-model
                 ' case follows and no limits are stored here, unlike the rotary branch.
-                Case 84 To 90  'ハンド
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'ハンド
                     With Main_Form
                         '表示許容範囲
                         .DataGrid_HandPulsePRM.Item(2, 0).Value = CStr(84) & " - " & CStr(90)  '行番号
@@ -124,7 +124,7 @@ Module グリッド変更
                 ' the hand models. Only the option text of rows 1 and 3 and the descriptions of
                 ' rows 6 and 10 differ, so whichever model was filled last decides what those
                 ' cells show.
-                Case 30 To 33  'スライダ
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'スライダ
                     With Main_Form
                         '表示許容範囲
                         .DataGrid_HandPulsePRM.Item(2, 0).Value = CStr(30) & " - " & CStr(33)  '行番号
@@ -204,7 +204,7 @@ Module グリッド変更
                 ' Rotary pulse uses its own grid, and its row order differs from the hand grid.
                 ' Row 1 is angular acceleration, row 2 origin return direction and row 3 origin
                 ' return speed, so row numbers cannot be shared between the two.
-                Case 50 To 66  'ロータリ
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'ロータリ
                     With Main_Form
                         '表示許容範囲
                         .DataGrid_RotaryPulsePRM.Item(2, 0).Value = CStr(50) & " - " & CStr(66)  '行番号
@@ -277,7 +277,7 @@ Module グリッド変更
                             ' return speed, min and max both 50, which is 0.50 rps at the 0.01 rps
                             ' unit in row 3. Its shift speed runs 50 to 100, i.e. 0.50 to 1.00
                             ' rps.
-                            Case 50
+                            Case Rotary_ActNo.EWHRT1
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(50) & " - " & CStr(50)         '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(50) & " - " & CStr(100)        '原点復帰シフト速度
 
@@ -292,7 +292,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 50
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 61
+                            Case Rotary_ActNo.EWHRT3
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -309,7 +309,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 1
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 62
+                            Case Rotary_ActNo.EWHRT5
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -322,7 +322,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 1
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 63
+                            Case Rotary_ActNo.EWHRT10
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -335,7 +335,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 1
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 64
+                            Case Rotary_ActNo.EWHRT20
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -348,7 +348,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 1
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 65
+                            Case Rotary_ActNo.EWHRT40
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -361,7 +361,7 @@ Module グリッド変更
 
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Min = 1
                                 ParameterPulseTypeData.RotaryParameterPulseType_OrgShiftSpeed_No_Max = 100
-                            Case 66
+                            Case Rotary_ActNo.EWHRT60
                                 .DataGrid_RotaryPulsePRM.Item(2, 3).Value = CStr(1) & " - " & CStr(50)          '原点復帰速度
                                 .DataGrid_RotaryPulsePRM.Item(2, 6).Value = CStr(1) & " - " & CStr(100)         '原点復帰シフト速度
 
@@ -414,7 +414,7 @@ Module グリッド変更
             'ポイントタイプの時の処理を行う
             '<パラメータの文字>
             Select Case Robo_No
-                Case 84 To 90  'ハンド
+                Case Hand_ActNo.EWHA12A To Hand_ActNo.EWHA36H  'ハンド
                     With Main_Form
                         '表示許容範囲
                         .DataGrid_HandPointPRM.Item(2, 0).Value = CStr(84) & " - " & CStr(90)  '行番号
@@ -523,7 +523,7 @@ Module グリッド変更
                             ' ParameterPointTypeData; keep them equal to the column 2 text written
                             ' just above them. For model 84, gripping speed is 1 to 35 mm/s and
                             ' both sample positions are -700 to 700, i.e. -7.00 to 7.00 mm.
-                            Case 84
+                            Case Hand_ActNo.EWHA12A
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(35)            '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-700) & " - " & CStr(700) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-700) & " - " & CStr(700) '最小押し付け位置
@@ -539,7 +539,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -700
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 700
-                            Case 85
+                            Case Hand_ActNo.EWHA24A
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(10)            '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-1000) & " - " & CStr(1000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-1000) & " - " & CStr(1000) '最小押し付け位置
@@ -555,7 +555,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -1000
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 1000
-                            Case 86
+                            Case Hand_ActNo.EWHA36A
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(10)            '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-1000) & " - " & CStr(1000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-1000) & " - " & CStr(1000) '最小押し付け位置
@@ -571,7 +571,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -1000
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 1000
-                            Case 87
+                            Case Hand_ActNo.EWHA6H
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(50)            '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-700) & " - " & CStr(700) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-700) & " - " & CStr(700) '最小押し付け位置
@@ -587,7 +587,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -700
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 700
-                            Case 88
+                            Case Hand_ActNo.EWHA12H
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(35)          '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-1100) & " - " & CStr(1100) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-1100) & " - " & CStr(1100) '最小押し付け位置
@@ -603,7 +603,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -1100
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 1100
-                            Case 89
+                            Case Hand_ActNo.EWHA24H
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(20)            '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-1300) & " - " & CStr(1300) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-1300) & " - " & CStr(1300) '最小押し付け位置
@@ -619,7 +619,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Min = -1300
                                 ParameterPointTypeData.HandParameterPointType_SamplePositionMin_No_Max = 1300
-                            Case 90
+                            Case Hand_ActNo.EWHA36H
                                 .DataGrid_HandPointPRM.Item(2, 5).Value = CStr(1) & " - " & CStr(10)           '移動速度
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-1300) & " - " & CStr(1300) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-1300) & " - " & CStr(1300) '最小押し付け位置
@@ -672,7 +672,7 @@ Module グリッド変更
                 ' Sliders in point mode share DataGrid_HandPointPRM and its nineteen-row layout
                 ' with the hand models. Row 4 options name the cable side instead of open and
                 ' close, and rows 5 and 12 speak of pushing rather than gripping.
-                Case 30 To 33  'スライダー
+                Case Slider_ActNo.EWM5SA20 To Slider_ActNo.EWM5HA40  'スライダー
 
                     With Main_Form
                         '表示許容範囲
@@ -776,7 +776,7 @@ Module グリッド変更
                             ' Slider limits go to the Slider fields, separate from the Hand fields
                             ' set in the hand case, so filling one model type leaves the other's
                             ' stored limits untouched.
-                            Case 30
+                            Case Slider_ActNo.EWM5SA20
                                 '変更する範囲の設定
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-2000) & " - " & CStr(2000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-2000) & " - " & CStr(2000) '最小押し付け位置
@@ -786,7 +786,7 @@ Module グリッド変更
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMax_No_Max = 2000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Min = -2000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Max = 2000
-                            Case 31
+                            Case Slider_ActNo.EWM5SA40
                                 '変更する範囲の設定
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-4000) & " - " & CStr(4000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-4000) & " - " & CStr(4000) '最小押し付け位置
@@ -796,7 +796,7 @@ Module グリッド変更
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMax_No_Max = 4000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Min = -4000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Max = 4000
-                            Case 32
+                            Case Slider_ActNo.EWM5HA20
                                 '変更する範囲の設定
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-2000) & " - " & CStr(2000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-2000) & " - " & CStr(2000) '最小押し付け位置
@@ -806,7 +806,7 @@ Module グリッド変更
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMax_No_Max = 2000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Min = -2000
                                 ParameterPointTypeData.SliderParameterPointType_SamplePositionMin_No_Max = 2000
-                            Case 33
+                            Case Slider_ActNo.EWM5HA40
                                 '変更する範囲の設定
                                 .DataGrid_HandPointPRM.Item(2, 14).Value = CStr(-4000) & " - " & CStr(4000) '最大押し付け位置
                                 .DataGrid_HandPointPRM.Item(2, 15).Value = CStr(-4000) & " - " & CStr(4000) '最小押し付け位置
@@ -852,7 +852,7 @@ Module グリッド変更
                 ' 66 in the Select below. Models 51 to 60 keep 16777215 in both range text and
                 ' default. For those models the stored Inertia, OrgSpeed, TeachSpeed and
                 ' OrgShiftSpeed limits keep whatever an earlier call left.
-                Case 50 To 66  'ロータリー
+                Case Rotary_ActNo.EWHRT1 To Rotary_ActNo.EWHRT60  'ロータリー
                     With Main_Form
                         '表示許容範囲
                         .DataGrid_RotaryPointPRM.Item(2, 0).Value = CStr(50) & " - " & CStr(66)  '行番号
@@ -935,7 +935,7 @@ Module グリッド変更
                         Select Case Robo_No
                             ' Model 50 accepts only origin return speed 50, i.e. 0.50 rps. Its
                             ' teach and shift speeds start at 50 rather than 1.
-                            Case 50
+                            Case Rotary_ActNo.EWHRT1
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(300)                '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(50) & " - " & CStr(50)                '原点復帰速度
@@ -960,7 +960,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 50
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 61
+                            Case Rotary_ActNo.EWHRT3
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(1000)                '負荷イナーシャ
                                 ' Models 61 to 66 share these speed ranges and differ only in
@@ -989,7 +989,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 1
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 62
+                            Case Rotary_ActNo.EWHRT5
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(3000)                '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(1) & " - " & CStr(50)                '原点復帰速度
@@ -1014,7 +1014,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 1
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 63
+                            Case Rotary_ActNo.EWHRT10
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(2000)                '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(1) & " - " & CStr(50)                '原点復帰速度
@@ -1039,7 +1039,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 1
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 64
+                            Case Rotary_ActNo.EWHRT20
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(20000)              '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(1) & " - " & CStr(50)                '原点復帰速度
@@ -1064,7 +1064,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 1
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 65
+                            Case Rotary_ActNo.EWHRT40
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(50)                '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(1) & " - " & CStr(50)                '原点復帰速度
@@ -1089,7 +1089,7 @@ Module グリッド変更
 
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Min = 1
                                 ParameterPointTypeData.RotaryParameterPointType_OrgShiftSpeed_No_Max = 100
-                            Case 66
+                            Case Rotary_ActNo.EWHRT60
                                 'パラメータの範囲
                                 .DataGrid_RotaryPointPRM.Item(2, 3).Value = CStr(0) & " - " & CStr(100)                '負荷イナーシャ
                                 .DataGrid_RotaryPointPRM.Item(2, 6).Value = CStr(1) & " - " & CStr(50)                '原点復帰速度
