@@ -1,5 +1,5 @@
 ''' <summary>
-''' Data jobs against the controller stand-in on a pseudo-terminal.
+''' Data transfers against the controller stand-in on a pseudo-terminal.
 ''' </summary>
 <Collection("ui")>
 Public Class ConnectedTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Motion jobs against the controller stand-in: origin return, moves, servo, brake, zone
+''' Motion commands against the controller stand-in: origin return, moves, servo, brake, zone
 ''' operations, stop, teaching, size detection and the free command terminal.
 ''' </summary>
 <Collection("ui")>
@@ -10,10 +10,10 @@ Public Class MotionTests
     Private Shared Sub Idle()
         Dim m = Ui.Read(Function() Ui.Forms.Main_Form)
         Dim cmd = m.GetType().GetField("Button_Command", Hidden)
-        Ui.WaitFor(Function() m.Timer2.Enabled And Not m.Timer3.Enabled And CInt(cmd.GetValue(m)) >= 52)
+        Ui.WaitFor(Function() m.Timer2.Enabled And Not m.Timer3.Enabled And CInt(cmd.GetValue(m)) >= AllCommand.POS_AND_READ_DIO)
     End Sub
 
-    ''' <summary>Starts a job as the user does and waits for a message; answers go to its boxes.</summary>
+    ''' <summary>Starts a command as the user does and waits for a message; answers go to its boxes.</summary>
     Private Shared Sub Go(ByVal start As Action, ByVal message As String, ParamArray answers() As String)
         Ui.Clear()
         Ui.Answer(answers)
@@ -21,14 +21,14 @@ Public Class MotionTests
         Ui.WaitMessage(message)
     End Sub
 
-    ''' <summary>A main window job: from an idle loop to an idle loop.</summary>
-    Private Shared Sub Job(ByVal start As Action, ByVal message As String, ParamArray answers() As String)
+    ''' <summary>A main window command: from an idle loop to an idle loop.</summary>
+    Private Shared Sub RunCommand(ByVal start As Action, ByVal message As String, ParamArray answers() As String)
         Idle()
         Go(start, message, answers)
         Idle()
     End Sub
 
-    ''' <summary>Starts a job, presses a stop once it moves, and waits for the job's last message.</summary>
+    ''' <summary>Starts a command, presses a stop once it moves, and waits for its last message.</summary>
     Private Shared Sub Interrupt(ByVal start As Action, ByVal moving As String, ByVal halt As Action, ByVal message As String, ParamArray answers() As String)
         Go(start, moving, answers)
         Thread.Sleep(400)
@@ -50,7 +50,7 @@ Public Class MotionTests
                    m.DataGrid_HandPNT.Item(3, n).Value = "50"
                    m.DataGrid_HandPNT.CurrentCell = m.DataGrid_HandPNT.Item(1, n)
                End Sub)
-        Job(Sub() m.W_PNT.PerformClick(), "Sending complete.")
+        RunCommand(Sub() m.W_PNT.PerformClick(), "Sending complete.")
     End Sub
 
     ''' <summary>A click on a grid cell: it becomes current and the grid's CellMouseDown runs.</summary>
@@ -101,24 +101,24 @@ Public Class MotionTests
         Dim pos = Function() Ui.Read(Function() m.NOW_POS.Text)
         ' a move to point 5, which is not set: the controller answers NG
         Ui.Run(Sub() m.DataGrid_HandPNT.CurrentCell = m.DataGrid_HandPNT.Item(1, 5))
-        Job(Sub() m.MOVP.PerformClick(), "An error was generated.")
+        RunCommand(Sub() m.MOVP.PerformClick(), "An error was generated.")
         SendPoint(1, "3.50")
-        Job(Sub() m.MOVP.PerformClick(), "The point shift has finished.")
+        RunCommand(Sub() m.MOVP.PerformClick(), "The point shift has finished.")
         Assert.Equal("3.50", pos())
-        Job(Sub() m.原点復帰ToolStripMenuItem.PerformClick(), "Completed.")
+        RunCommand(Sub() m.原点復帰ToolStripMenuItem.PerformClick(), "Completed.")
         Assert.Equal("0.00", pos())
-        Job(Sub() m.スタートToolStripMenuItem.PerformClick(), "Do you want to start?", "No")
-        Job(Sub() m.スタートToolStripMenuItem.PerformClick(), "The point shift has finished.")
+        RunCommand(Sub() m.スタートToolStripMenuItem.PerformClick(), "Do you want to start?", "No")
+        RunCommand(Sub() m.スタートToolStripMenuItem.PerformClick(), "The point shift has finished.")
         Assert.Equal("3.50", pos())
         ' servo off: a move is refused (NG) until homing has turned it on again
-        Job(Sub() m.SERVO.PerformClick(), "The servo has been turned off.")
+        RunCommand(Sub() m.SERVO.PerformClick(), "The servo has been turned off.")
         Ui.WaitFor(Function() Not データ.SERVOType)
-        Job(Sub() m.MOVP.PerformClick(), "An error was generated.")
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.MOVP.PerformClick(), "An error was generated.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
         Ui.WaitFor(Function() データ.SERVOType And m.NOW_POS.Text = "0.00")
-        Job(Sub() m.サーボOFFToolStripMenuItem.PerformClick(), "The servo has been turned off.")
+        RunCommand(Sub() m.サーボOFFToolStripMenuItem.PerformClick(), "The servo has been turned off.")
         Ui.WaitFor(Function() Not データ.SERVOType)
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -136,7 +136,7 @@ Public Class MotionTests
         Idle()
         Assert.InRange(pos(), p + 0.1, -0.1)
         Assert.True(Ui.Read(Function() m.STOP_C.Enabled And m.ストップToolStripMenuItem.Enabled))
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
         Assert.Equal("0.00", Ui.Read(Function() m.NOW_POS.Text))
     End Sub
 
@@ -169,7 +169,7 @@ Public Class MotionTests
         Ui.WaitFor(Function() データ.SERVOType)
         Assert.Equal("1.25", cell(1))
         Ui.Run(Sub() t.ReturnButton.PerformClick())
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -211,7 +211,7 @@ Public Class MotionTests
         Go(Sub() t.Teach_CancelButton.PerformClick(), "Finish the teaching shift.")
         Assert.Equal(taught, Ui.Read(Function() CStr(m.DataGrid_HandPNT.Item(2, 2).Value)))
         Ui.Run(Sub() t.ReturnButton.PerformClick())
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -240,7 +240,7 @@ Public Class MotionTests
             Idle()
         Next
         Go(Sub() t.ReturnButton.PerformClick(), "Always do a return to origin")
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -252,11 +252,11 @@ Public Class MotionTests
         Ui.Run(Sub() m.SetSize_Button.PerformClick())
         Assert.True(Ui.Read(Function() f.Visible And Not m.Visible))
         Ui.Run(Sub() f.SIZE_Yuukou.Checked = True)
-        Job(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to enabled.")
+        RunCommand(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to enabled.")
         Assert.Equal("1", prm(16))
         Assert.Contains("< PRM33=1|< ^Z|> OK|< @?PRM 33", Traffic().Replace(vbLf, "|"))
         Ui.Run(Sub() f.SIZE_Mukou.Checked = True)
-        Job(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to disabled.")
+        RunCommand(Sub() f.SIZE_YuukouMukouButton.PerformClick(), "Size detection has been set to disabled.")
         Assert.Equal("0", prm(16))
         ' no acceleration: refused before anything is sent
         Ui.Run(Sub()
@@ -264,16 +264,16 @@ Public Class MotionTests
                    f.SIZE_Sokudo.Text = ""
                End Sub)
         Ui.WaitFor(Function() f.SIZE_Saidai.CanSelect)
-        Job(Sub() f.SIZE_Saidai.PerformClick(), "Check the acceleration.")
+        RunCommand(Sub() f.SIZE_Saidai.PerformClick(), "Check the acceleration.")
         ' maximum with homing first, minimum without; the values come back from PRM31/32
         Ui.Run(Sub()
                    f.SIZE_Sokudo.Text = "50"
                    f.SIZE_Hajiryoku.Text = "5"
                    f.SIZE_Houkou.Text = "Close side"
                End Sub)
-        Job(Sub() f.SIZE_Saidai.PerformClick(), "Size was detected.")
+        RunCommand(Sub() f.SIZE_Saidai.PerformClick(), "Size was detected.")
         Assert.Equal("-2.80 -280", Ui.Read(Function() f.SIZE_Saidai_Iti.Text) & " " & prm(14))
-        Job(Sub() f.SIZE_Saisyou.PerformClick(), "Size was detected.", "Yes", "No")
+        RunCommand(Sub() f.SIZE_Saisyou.PerformClick(), "Size was detected.", "Yes", "No")
         Assert.Equal("-4.90 -490", Ui.Read(Function() f.SIZE_Saisyou_Iti.Text) & " " & prm(15))
         Assert.Contains("< @ORG|> OK|< @GMAX C,50,5", Traffic().Replace(vbLf, "|"))
         Assert.Contains("< @GMIN C,50,5", Traffic())
@@ -282,7 +282,7 @@ Public Class MotionTests
                    f.SIZE_Saidai_Iti.Text = "-2.5"
                    f.SIZE_Saisyou_Iti.Text = "-4"
                End Sub)
-        Job(Sub() f.SIZE_Set.PerformClick(), "Size was sent.")
+        RunCommand(Sub() f.SIZE_Set.PerformClick(), "Size was sent.")
         Assert.Equal("-2.50 -400", Ui.Read(Function() f.SIZE_Saidai_Iti.Text) & " " & prm(15))
         ' a stop while detecting (the window has no stop control: the main window's is used)
         Ui.Run(Sub() f.SIZE_Houkou.Text = "Open side")
@@ -291,7 +291,7 @@ Public Class MotionTests
         Assert.Contains("< @GMAX O,50,5|< ^C|> STOP", Traffic().Replace(vbLf, "|"))
         Assert.Equal("-2.50", Ui.Read(Function() f.SIZE_Saidai_Iti.Text))
         Ui.Run(Sub() f.ReturnButton.PerformClick())
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -349,19 +349,19 @@ Public Class MotionTests
         Ui.WaitFor(Function() f.FREE_Port_Stetas.Text = "connected" And f.ParameterReceiveButton.Enabled)
         Thread.Sleep(500)
         Assert.False(Ui.Read(Function() shown("1.05")))
-        ' back to the main window: it polls again (the alarm: not ready) and its zone jobs run
+        ' back to the main window: it polls again (the alarm: not ready) and its zone commands run
         Ui.Run(Sub() f.メニューToolStripMenuItem.PerformClick())
         Assert.True(Ui.Read(Function() m.Visible And Not f.Visible))
         Ui.WaitFor(Function() m.O_READY.BackColor = Drawing.Color.Silver And m.ZONE_NOW_POS.Text = p.ToString("0.00"))
-        Job(Sub() m.ZONE_ALARM_CLEAR.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ZONE_ALARM_CLEAR.PerformClick(), "Completed.")
         Ui.WaitFor(Function() m.O_READY.BackColor = Drawing.Color.Magenta)
         Interrupt(Sub() m.ZONE_ORG.PerformClick(), "Do you want to return to origin?", Sub() m.ZONE_STOP.PerformClick(), "An error was generated.")
         Idle()
         Dim q = Ui.Read(Function() CDbl(m.ZONE_NOW_POS.Text))
         Assert.InRange(q, p + 0.05, -0.05)
-        Job(Sub() m.ZONE_COUNTER_CLEAR.PerformClick(), "Do you want to clear the counter?", "No")
+        RunCommand(Sub() m.ZONE_COUNTER_CLEAR.PerformClick(), "Do you want to clear the counter?", "No")
         Assert.Equal(q, Ui.Read(Function() CDbl(m.ZONE_NOW_POS.Text)))
-        Job(Sub() m.カウンタクリアToolStripMenuItem.PerformClick(), "Completed.")
+        RunCommand(Sub() m.カウンタクリアToolStripMenuItem.PerformClick(), "Completed.")
         Assert.Equal("0.00", Ui.Read(Function() m.ZONE_NOW_POS.Text))
         ' with a point type controller the point button is offered instead of the zone button
         StandIn.Connect(84, 0)
@@ -371,7 +371,7 @@ Public Class MotionTests
         Ui.Run(Sub() f.PointReceiveButton.PerformClick())
         Ui.WaitFor(Function() f.PointParameterZoneReceiveText.Text.StartsWith("@READ PNT") And f.PointParameterZoneReceiveText.Text.Contains("OK"))
         Ui.Run(Sub() f.メニューToolStripMenuItem.PerformClick())
-        Job(Sub() m.ORG.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ORG.PerformClick(), "Completed.")
     End Sub
 
     <Fact>
@@ -381,15 +381,15 @@ Public Class MotionTests
         Dim t = Ui.Read(Function() Ui.Forms.TeachingForm)
         Dim zone = Function() Ui.Read(Function() m.DataGrid_HandZON.Item(1, 1).Value & " " & m.DataGrid_HandZON.Item(2, 1).Value)
         Ui.WaitFor(Function() データ.SERVOType)
-        Job(Sub() m.ZONE_SERVO.PerformClick(), "The servo status has changed.")
+        RunCommand(Sub() m.ZONE_SERVO.PerformClick(), "The servo status has changed.")
         Assert.False(データ.SERVOType)
-        Job(Sub() m.サーボToolStripMenuItem.PerformClick(), "The servo status has changed.")
+        RunCommand(Sub() m.サーボToolStripMenuItem.PerformClick(), "The servo status has changed.")
         Assert.True(データ.SERVOType)
-        Job(Sub() m.ZONE_MOVE_CHANGE.PerformClick(), "Do you want to change the operation mode?", "No")
+        RunCommand(Sub() m.ZONE_MOVE_CHANGE.PerformClick(), "Do you want to change the operation mode?", "No")
         Assert.False(データ.PRSType)
-        Job(Sub() m.ZONE_MOVE_CHANGE.PerformClick(), "Completed.")
+        RunCommand(Sub() m.ZONE_MOVE_CHANGE.PerformClick(), "Completed.")
         Assert.True(データ.PRSType)
-        Job(Sub() m.動作切替ToolStripMenuItem.PerformClick(), "Completed.")
+        RunCommand(Sub() m.動作切替ToolStripMenuItem.PerformClick(), "Completed.")
         Assert.False(データ.PRSType)
         ' zone 1 taught directly (playback is not offered): column 5 sets its second value,
         ' column 4 its first
@@ -415,11 +415,11 @@ Public Class MotionTests
         Dim t = Ui.Read(Function() Ui.Forms.TeachingForm)
         Idle()
         Assert.False(データ.BRKType)
-        Job(Sub() m.BRK.PerformClick(), "The brake status has changed.")
+        RunCommand(Sub() m.BRK.PerformClick(), "The brake status has changed.")
         Assert.True(データ.BRKType)
-        Job(Sub() m.ブレーキToolStripMenuItem.PerformClick(), "Do you want to change the brake status?", "No")
+        RunCommand(Sub() m.ブレーキToolStripMenuItem.PerformClick(), "Do you want to change the brake status?", "No")
         Assert.True(データ.BRKType)
-        Job(Sub() m.ブレーキToolStripMenuItem.PerformClick(), "The brake status has changed.")
+        RunCommand(Sub() m.ブレーキToolStripMenuItem.PerformClick(), "The brake status has changed.")
         Assert.False(データ.BRKType)
         ' a B point opens no teaching; point 4 is taught with CW
         Ui.Run(Sub() m.DataGrid_RotaryPNT.Item(1, 3).Value = "B")
@@ -437,7 +437,7 @@ Public Class MotionTests
         ' a pulse type rotary: the zone buttons' brake, and its zone grid
         StandIn.Connect(50, 1)
         Idle()
-        Job(Sub() m.ZONE_BRK.PerformClick(), "The brake status has changed.")
+        RunCommand(Sub() m.ZONE_BRK.PerformClick(), "The brake status has changed.")
         Assert.True(データ.BRKType)
         Ui.Run(Sub() m.DataGrid_RotaryZON.Item(2, 0).Value = "90")
         ClickCell(m.DataGrid_RotaryZON, 5, 0)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs that work without a controller: start "Not connected", choose a model, edit, files,
+''' Work done without a controller: start "Not connected", choose a model, edit, files,
 ''' calculation.
 ''' </summary>
 <Collection("ui")>
