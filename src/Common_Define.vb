@@ -3,11 +3,11 @@
 '''----------------------------------------------------------------------------------------------------
 '''概　要：コマンド文字列
 '''---------------------------------------------------------------------------------------------------- 
+''' <summary>
+''' Members have no explicit values, so each value is its position; inserting a member
+''' shifts every later value.
+''' </summary>
 Friend Enum AllCommand
-    ''' <summary>
-    ''' Members have no explicit values, so each value is its position; inserting a member
-    ''' shifts every later value.
-    ''' </summary>
     ORG
     MOVP
     VER
@@ -84,11 +84,11 @@ End Enum
 '''----------------------------------------------------------------------------------------------------
 '''概　要：受信結果判定用 列挙体
 '''---------------------------------------------------------------------------------------------------- 
+''' <summary>
+''' Values follow member order as in AllCommand, but the two lists do not share numbers: VER
+''' is 2 in AllCommand and 0 here.
+''' </summary>
 Friend Enum AllCommandReceive
-    ''' <summary>
-    ''' Values follow member order as in AllCommand, but the two lists do not share numbers: VER
-    ''' is 2 in AllCommand and 0 here.
-    ''' </summary>
     VER
     CHECK_ORG
     READ_ERR
@@ -126,10 +126,10 @@ End Enum
 '''----------------------------------------------------------------------------------------------------
 '''概　要：Different用 列挙体
 '''---------------------------------------------------------------------------------------------------- 
+''' <summary>
+''' Num (7) counts the states before it.
+''' </summary>
 Friend Enum DifferentInitData
-    ''' <summary>
-    ''' Num (7) counts the states before it.
-    ''' </summary>
     Non
     Start
     Init
@@ -140,10 +140,10 @@ Friend Enum DifferentInitData
     Num
 End Enum
 
+''' <summary>
+''' Num (4) counts the states before it.
+''' </summary>
 Friend Enum DifferentTypeData
-    ''' <summary>
-    ''' Num (4) counts the states before it.
-    ''' </summary>
     Non
     Change
     Start
@@ -157,10 +157,10 @@ End Enum
 '''----------------------------------------------------------------------------------------------------
 '''概　要：ポイントデータEditGrid用 列挙体
 '''---------------------------------------------------------------------------------------------------- 
+''' <summary>
+''' Implicit values are grid column indexes from 0; Num (7) is the column count.
+''' </summary>
 Friend Enum Hand_PNT_Col
-    ''' <summary>
-    ''' Implicit values are grid column indexes from 0; Num (7) is the column count.
-    ''' </summary>
     PNT_No
     Mode
     Iti
@@ -171,11 +171,11 @@ Friend Enum Hand_PNT_Col
     Num
 End Enum
 
+''' <summary>
+''' Same as Hand_PNT_Col without Tikara, so Comment and Teach fall one column earlier (4 and
+''' 5 instead of 5 and 6) and Num is 6, not 7.
+''' </summary>
 Friend Enum Rotary_PNT_Col
-    ''' <summary>
-    ''' Same as Hand_PNT_Col without Tikara, so Comment and Teach fall one column earlier (4 and
-    ''' 5 instead of 5 and 6) and Num is 6, not 7.
-    ''' </summary>
     PNT_No
     Mode
     Iti
@@ -190,10 +190,10 @@ End Enum
 
 #Region "パラメータ"
 
+''' <summary>
+''' Column indexes 0 to 5; Num (6) is the column count.
+''' </summary>
 Friend Enum PRM_Col
-    ''' <summary>
-    ''' Column indexes 0 to 5; Num (6) is the column count.
-    ''' </summary>
     PRM_No
     InputData
     InputRange
@@ -257,15 +257,15 @@ End Module
 
 
 'PRM
+''' <summary>
+''' Values are parameter slot numbers with gaps (3, 6 and 11 to 21 among others are not
+''' listed). Num is 37, one past the highest slot 36, so anything sized by Num has 37
+''' entries though only 19 are named.
+''' </summary>
 Friend Enum Hand_PRM_PointType_No
     ''2015.10.06
     ''カタログ機
     ActuatorType = 0                'メーカー不明項目
-    ''' <summary>
-    ''' Values are parameter slot numbers with gaps (3, 6 and 11 to 21 among others are not
-    ''' listed). Num is 37, one past the highest slot 36, so anything sized by Num has 37
-    ''' entries though only 19 are named.
-    ''' </summary>
     LimitPlus = 1
     LimitMinus = 2
     Acceration = 4
@@ -287,15 +287,15 @@ Friend Enum Hand_PRM_PointType_No
     Num = 37
 End Enum
 
+''' <summary>
+''' Implicit values 0 to 18 follow the member order of Hand_PRM_PointType_No, so the n-th
+''' member here matches the n-th slot there. A new slot has to go in at the same place in
+''' both enums; Num here (19) is the count.
+''' </summary>
 Friend Enum Hand_PRM_PointType_Title
     ''2015.10.06
     ''カタログ機
     ActuatorType            'メーカー不明項目
-    ''' <summary>
-    ''' Implicit values 0 to 18 follow the member order of Hand_PRM_PointType_No, so the n-th
-    ''' member here matches the n-th slot there. A new slot has to go in at the same place in
-    ''' both enums; Num here (19) is the count.
-    ''' </summary>
     LimitPlus
     LimitMinus
     Acceration
@@ -318,13 +318,13 @@ Friend Enum Hand_PRM_PointType_Title
 End Enum
 
 
+''' <summary>
+''' Slot numbers with gaps; Num is 54, one past InposTime (53), not the count of eleven
+''' entries.
+''' </summary>
 Friend Enum Hand_PRM_PulseType_No
     ''2015.10.06
     ActuatorType = 0                    '0車種
-    ''' <summary>
-    ''' Slot numbers with gaps; Num is 54, one past InposTime (53), not the count of eleven
-    ''' entries.
-    ''' </summary>
     OrgDirection = 5                    '13蓋がある方向
     OrgSpeed = 10                       '17初速
     Language = 22                       '97言語
@@ -338,13 +338,13 @@ Friend Enum Hand_PRM_PulseType_No
     Num = 54
 End Enum
 
+''' <summary>
+''' Implicit values 0 to 10 in the same order as Hand_PRM_PulseType_No; Num (11) is the
+''' count.
+''' </summary>
 Friend Enum Hand_PRM_PulseType_Title
     ''2015.10.06
     ActuatorType                        '0種類
-    ''' <summary>
-    ''' Implicit values 0 to 10 in the same order as Hand_PRM_PulseType_No; Num (11) is the
-    ''' count.
-    ''' </summary>
     OrgDirection                        '1蓋がある方向
     OrgSpeed                            '2初速
     Language                            '3言語
@@ -358,14 +358,14 @@ Friend Enum Hand_PRM_PulseType_Title
     Num
 End Enum
 
+''' <summary>
+''' Shares its slot numbers with Hand_PRM_PointType_No and adds Inertia (3) and Distance
+''' (21); Num stays 37.
+''' </summary>
 Friend Enum Rotary_PRM_PointType_No
     ''2015.10.07
     ''カタログ機
     ActuatorType = 0                'ーーーー      車種カタログ
-    ''' <summary>
-    ''' Shares its slot numbers with Hand_PRM_PointType_No and adds Inertia (3) and Distance
-    ''' (21); Num stays 37.
-    ''' </summary>
     LimitPlus = 1                   '13+ｿﾌﾄﾘﾐｯﾄ   +側ｿﾌﾄﾘﾐｯﾄ
     LimitMinus = 2                  '14-ｿﾌﾄﾘﾐｯﾄ   -側ｿﾌﾄﾘﾐｯﾄ
     Inertia = 3                     '41慣性        慣性
@@ -382,15 +382,15 @@ Friend Enum Rotary_PRM_PointType_No
     Num = 37
 End Enum
 
+''' <summary>
+''' Explicit values 0 to 13 follow the member order of Rotary_PRM_PointType_No, so from
+''' OrgSpeed on, the row number differs from the slot number (OrgSpeed is row 6 but slot
+''' 10).
+''' </summary>
 Friend Enum Rotary_PRM_PointType_Title
     ''2015.10.07
     ''カタログ機
     ActuatorType = 0                'ーーーー      車種カタログ
-    ''' <summary>
-    ''' Explicit values 0 to 13 follow the member order of Rotary_PRM_PointType_No, so from
-    ''' OrgSpeed on, the row number differs from the slot number (OrgSpeed is row 6 but slot
-    ''' 10).
-    ''' </summary>
     LimitPlus = 1                   '13+ｿﾌﾄﾘﾐｯﾄ   +側ｿﾌﾄﾘﾐｯﾄ
     LimitMinus = 2                  '14-ｿﾌﾄﾘﾐｯﾄ   -側ｿﾌﾄﾘﾐｯﾄ
     Inertia = 3                     '41慣性        慣性
@@ -407,14 +407,14 @@ Friend Enum Rotary_PRM_PointType_Title
     Num = 14
 End Enum
 
+''' <summary>
+''' Slot 4 is Acceration here, while Hand_PRM_PulseType_No has no slot 4 and has Power at 37
+''' instead, so the two pulse lists do not line up.
+''' </summary>
 Friend Enum Rotary_PRM_PulseType_No
     ''2015.10.07
     ''カタログ機
     ActuatorType = 0
-    ''' <summary>
-    ''' Slot 4 is Acceration here, while Hand_PRM_PulseType_No has no slot 4 and has Power at 37
-    ''' instead, so the two pulse lists do not line up.
-    ''' </summary>
     Acceration = 4
     OrgDirection = 5
     OrgSpeed = 10
@@ -428,12 +428,12 @@ Friend Enum Rotary_PRM_PulseType_No
     Num = 54
 End Enum
 
+''' <summary>
+''' Rows 0 to 10 in the same order as Rotary_PRM_PulseType_No; Num (11) is the count.
+''' </summary>
 Friend Enum Rotary_PRM_PulseType_Title
     ''2015.10.07
     ActuatorType = 0
-    ''' <summary>
-    ''' Rows 0 to 10 in the same order as Rotary_PRM_PulseType_No; Num (11) is the count.
-    ''' </summary>
     Acceration = 1
     OrgDirection = 2
     OrgSpeed = 3
@@ -455,10 +455,10 @@ End Enum
 '''----------------------------------------------------------------------------------------------------
 '''概　要：ゾーンデータEditGrid用 列挙体
 '''---------------------------------------------------------------------------------------------------- 
+''' <summary>
+''' Two data columns and two teach columns; Num (6) is the column count.
+''' </summary>
 Friend Enum ZON_Col
-    ''' <summary>
-    ''' Two data columns and two teach columns; Num (6) is the column count.
-    ''' </summary>
     ZON_No
     InputData1
     InputData2
@@ -474,12 +474,12 @@ End Enum
 #Region "IO"
 
 
+''' <summary>
+''' Each value is a position, not the input number: InputN sits at N + 3. Num (13) is one
+''' past Input9, so the range from Input0 up to Num covers all ten inputs, while starting at
+''' 0 would also take positions 0 to 2.
+''' </summary>
 Friend Enum IO_InputPosition
-    ''' <summary>
-    ''' Each value is a position, not the input number: InputN sits at N + 3. Num (13) is one
-    ''' past Input9, so the range from Input0 up to Num covers all ten inputs, while starting at
-    ''' 0 would also take positions 0 to 2.
-    ''' </summary>
     Input0 = 3
     Input1 = 4
     Input2 = 5
@@ -493,11 +493,11 @@ Friend Enum IO_InputPosition
     Num = 13
 End Enum
 
+''' <summary>
+''' OutputN sits at N + 4, one later than the inputs; Num (9) is one past Output4, so from
+''' Output0 up to Num covers five outputs.
+''' </summary>
 Friend Enum IO_OutputPosition
-    ''' <summary>
-    ''' OutputN sits at N + 4, one later than the inputs; Num (9) is one past Output4, so from
-    ''' Output0 up to Num covers five outputs.
-    ''' </summary>
     Output0 = 4
     Output1 = 5
     Output2 = 6
@@ -512,11 +512,11 @@ End Enum
 #Region "スライダー"
 
 'Slider_ActNo
+''' <summary>
+''' Codes run 29 to 33 and Num becomes 34, one past the last code rather than the five
+''' models.
+''' </summary>
 Friend Enum Slider_ActNo
-    ''' <summary>
-    ''' Codes run 29 to 33 and Num becomes 34, one past the last code rather than the five
-    ''' models.
-    ''' </summary>
     EWM5 = 29                   '「New EWM5」
     EWM5SA20 = 30               '「New EWM5SA20」
     EWM5SA40 = 31               '「New EWM5SA40」
@@ -531,12 +531,12 @@ End Enum
 #Region "回転"
 
 'Rotary_ActNo
+''' <summary>
+''' Each value is a character code: Asc("1") is 49 and Asc("=") is 61, so the codes jump
+''' from 50 to 61 between EWHRT1 and EWHRT3. Num takes the next value after EWHRT60
+''' (Asc("B") is 66), so Num is 67, not a count of models.
+''' </summary>
 Friend Enum Rotary_ActNo
-    ''' <summary>
-    ''' Each value is a character code: Asc("1") is 49 and Asc("=") is 61, so the codes jump
-    ''' from 50 to 61 between EWHRT1 and EWHRT3. Num takes the next value after EWHRT60
-    ''' (Asc("B") is 66), so Num is 67, not a count of models.
-    ''' </summary>
     EWHRT = Asc("1")             '「New EWHRT」
     EWHRT1 = Asc("2")            '「New EWHRT1」
     EWHRT3 = Asc("=")            '「New EWHRT3」
@@ -554,11 +554,11 @@ End Enum
 #Region "ハンドモジュール"
 
 'Hand_ActNo
+''' <summary>
+''' Character codes S through Z run 83 to 90 with no gaps, so Num becomes 91 and is not a
+''' count.
+''' </summary>
 Friend Enum Hand_ActNo
-    ''' <summary>
-    ''' Character codes S through Z run 83 to 90 with no gaps, so Num becomes 91 and is not a
-    ''' count.
-    ''' </summary>
     EWHA = Asc("S")
     EWHA12A = Asc("T")
     EWHA24A = Asc("U")
