@@ -827,7 +827,6 @@ err_exit:
     '  Subroutine:Printページ設定
     '************************************
     Public Sub Print_PrintPage_Set(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal page As Integer)
-        Dim Point As System.Drawing.Rectangle
         Dim i, j As Integer
         Dim DateTime As String
         Dim Pen As String

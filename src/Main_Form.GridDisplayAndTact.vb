@@ -100,10 +100,8 @@ Retry0:
     Private Function PRM_Grid_hyouji(ByVal RendData_chr As String) As Integer
 
         Dim i As Integer
-        Dim PRM_Text As String
         Dim x As Integer
         Dim y As Integer
-        Dim z As Integer
 
         For i = 0 To データ.PRMNum - 1
 
@@ -125,16 +123,12 @@ Retry0:
 
         Dim i As Integer
         Dim l As Integer
-        Dim PNT_Text As String
         Dim x As Integer
-        Dim y As Integer
-        Dim z As Integer
         Dim s1 As String
         Dim y1 As Integer
         Dim y2 As Integer
         Dim y3 As Integer
         Dim y4 As Integer
-        Dim y5 As Integer
 
         ' Every row is cleared first, so indices that no record names stay blank.
         For i = 0 To データ.PNTNum - 1
@@ -205,10 +199,8 @@ Retry0:
 
         Dim i As Integer
         Dim l As Integer
-        Dim PNT_Text As String
         Dim x As Integer
         Dim y As Integer
-        Dim z As Integer
         Dim s1 As String
         Dim y1 As Integer
 

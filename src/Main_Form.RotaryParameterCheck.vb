@@ -2,7 +2,6 @@ Imports System.Runtime.InteropServices
 Imports Microsoft.Win32
 Imports System.Double
 Imports EVVIZO.ParameterPointTypeData
-Imports EVVIZO.ParameterZoneTypeData
 Imports EVVIZO.ParameterPulseTypeData
 
 Partial Public Class Main_Form
